@@ -1,0 +1,26 @@
+Imports Infragistics.Win.Misc
+Imports Infragistics.Win.Misc.UltraTilePanel
+Imports Infragistics.Win
+
+''' <summary>
+''' Carries the same settings as the text box, but all are plain stored values with no effect on the
+''' panel's look.
+''' </summary>
+Public Class TelnoToTilePanel
+    Inherits UltraTilePanel
+    Implements iTelnoToControlProperty
+
+    Public Property TelnoToUseFontStyle As Framework.PropertyListBAS.ENUM_TRUEFALSE
+    Public Property TelnoToUseTelnoToStyle As Framework.PropertyListBAS.ENUM_TRUEFALSE
+    Public Property TelnoToDataProtect As Framework.PropertyListBAS.ENUM_TRUEFALSE
+    Public Property TelnoToDataType As Framework.PropertyListBAS.ENUM_PROTECTDATA
+    Public Property TelnoToBindDTL As Framework.PropertyListBAS.ENUM_BINDDETAIL
+    Public Property TelnoToBindMaster As Framework.PropertyListBAS.ENUM_BINDMASTER
+
+    ''' <summary>
+    ''' Empty, so font style requests leave the panel unchanged.
+    ''' </summary>
+    Public Sub TelnoToSetFontStyle(ByVal peFontStyle As Framework.PropertyListBAS.ENUM_TRUEFALSE) Implements iTelnoToControlProperty.TelnoToSetFontStyle
+
+    End Sub
+End Class
