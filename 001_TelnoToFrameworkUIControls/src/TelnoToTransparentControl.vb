@@ -1,4 +1,3 @@
-Imports System.Windows.Forms.VisualStyles
 Imports System.ComponentModel
 Imports System.ComponentModel.Design
 Imports System.Drawing.Drawing2D
