@@ -16,6 +16,7 @@ Public Module PropertyListBAS
         ''' </summary>
         [DEFAULT] = CInt(0)
         NONE = CInt(1)
+        GRID = CInt(2)
     End Enum
     ''' <summary>
     ''' 날짜형식 속성
@@ -28,6 +29,9 @@ Public Module PropertyListBAS
         DATETIME = CInt(3)
         DATETIMESEC = CInt(4)
         DATEWEEKDAY = CInt(5)
+        LogCreateDay = CInt(6)
+        LogCreateTime = CInt(7)
+        LogEndDay = CInt(8)
     End Enum
     ''' <summary>
     ''' 사용자 버튼형식
@@ -54,6 +58,8 @@ Public Module PropertyListBAS
         CONFIRM = CInt(10)
         CANCEL = CInt(11)
         CLOSE = CInt(12)
+        POPUP_BTN = CInt(13)
+        SIMPLE = CInt(14)
     End Enum
     ''' <summary>
     ''' MaskEdit Format 속성
@@ -67,6 +73,11 @@ Public Module PropertyListBAS
         DATETIMESEC = CInt(4)
         TIME = CInt(5)
         TIMESEC = CInt(6)
+        LogCreateDay = CInt(7)
+        LogCreateTime = CInt(8)
+        LogEndDay = CInt(9)
+        LogStartTime = CInt(10)
+        LogEndTime = CInt(11)
     End Enum
     ''' <summary>
     ''' 색상형식 속성
@@ -93,6 +104,7 @@ Public Module PropertyListBAS
         HUNDRED_HUNDRED = CInt(17)
         ICD = CInt(18)
         GUB = CInt(19)
+        LightSkyBlue = CInt(20)
     End Enum
     ''' <summary>
     ''' Enum사용 형식 속성
@@ -130,6 +142,8 @@ Public Module PropertyListBAS
         READ_RIGHT = CInt(4)
         WRITE_MIDDLE = CInt(5)
         READ_MIDDLE = CInt(6)
+        MODIFY = CInt(7)
+        TEXTBOX_TEXT = CInt(8)
     End Enum
     ''' <summary>
     ''' Label사용 형식 속성
@@ -173,6 +187,7 @@ Public Module PropertyListBAS
         TITLE = CInt(1)
         BOTTOM = CInt(2)
         TOP = CInt(3)
+        PANEL = CInt(4)
     End Enum
     ''' <summary>
     ''' CheckBox사용 타입 속성 
@@ -182,6 +197,7 @@ Public Module PropertyListBAS
         NONE = CInt(0)
         CHECKBOX = CInt(1)
         BUTTON = CInt(2)
+        RadioBox = CInt(3)
     End Enum
     ''' <summary>
     ''' 사용 이미지 속성

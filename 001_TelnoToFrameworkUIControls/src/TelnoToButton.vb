@@ -165,7 +165,7 @@ Public Class TelnoToButton
             Case PropertyListBAS.ENUM_BUTTONTYPE.NONE
                 Me.StyleLibraryName = "None"
 
-            Case PropertyListBAS.ENUM_BUTTONTYPE.SAVE_BTN, PropertyListBAS.ENUM_BUTTONTYPE.POPUP_BTN
+            Case PropertyListBAS.ENUM_BUTTONTYPE.SAVE, PropertyListBAS.ENUM_BUTTONTYPE.POPUP_BTN
                 Me.StyleLibraryName = "None"
                 Me.Appearance.BackColor = moUIControlsCommonCLS.TelnoToSaveButtonBackColor
                 Me.Appearance.BackColor2 = moUIControlsCommonCLS.TelnoToSaveButtonBackColor2
@@ -179,7 +179,7 @@ Public Class TelnoToButton
                 Me.ButtonStyle = Infragistics.Win.UIElementButtonStyle.Flat
                 Me.Appearance.FontData.Bold = DefaultableBoolean.True
 
-            Case PropertyListBAS.ENUM_BUTTONTYPE.DEL_BTN
+            Case PropertyListBAS.ENUM_BUTTONTYPE.REMOVE
                 Me.StyleLibraryName = "None"
                 Me.Appearance.BackColor = moUIControlsCommonCLS.TelnoToRemoveButtonBackColor
                 Me.Appearance.BackColor2 = moUIControlsCommonCLS.TelnoToRemoveButtonBackColor2
@@ -196,7 +196,7 @@ Public Class TelnoToButton
         End Select
 
         Select Case meButtonType
-            Case PropertyListBAS.ENUM_BUTTONTYPE.SAVE_BTN, PropertyListBAS.ENUM_BUTTONTYPE.DEL_BTN, PropertyListBAS.ENUM_BUTTONTYPE.POPUP_BTN
+            Case PropertyListBAS.ENUM_BUTTONTYPE.SAVE, PropertyListBAS.ENUM_BUTTONTYPE.REMOVE, PropertyListBAS.ENUM_BUTTONTYPE.POPUP_BTN
                 ' The rounded region is set only at run time, so the designer shows the plain
                 ' rectangle.
                 If Not DesignMode Then

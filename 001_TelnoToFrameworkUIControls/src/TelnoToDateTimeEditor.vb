@@ -88,25 +88,25 @@ Public Class TelnoToDateTimeEditor
             Dim liWidth5 As Integer = 170
 
             Select Case meDateTimeType
-                Case Is = PropertyListBAS.ENUM_DATETYPE.YYYYMM
+                Case Is = PropertyListBAS.ENUM_DATETYPE.MONTH
                     lstrMaskInput = "{LOC}yyyy/mm"
                     ' FormatString is cleared so the display follows the mask. Only the Korean
                     ' type shows a different format from the one typed.
                     Me.FormatString = Nothing
                     Me.Size = New Size(liWidth1, Me.Size.Height)
-                Case Is = PropertyListBAS.ENUM_DATETYPE.YYYYMMDD
+                Case Is = PropertyListBAS.ENUM_DATETYPE.DATE
                     lstrMaskInput = "{LOC}yyyy/mm/dd"
                     Me.FormatString = Nothing
                     Me.Size = New Size(liWidth2, Me.Size.Height)
-                Case Is = PropertyListBAS.ENUM_DATETYPE.YYYYMMDDHHMM
+                Case Is = PropertyListBAS.ENUM_DATETYPE.DATETIME
                     lstrMaskInput = "{LOC}yyyy/mm/dd hh:mm"
                     Me.FormatString = Nothing
                     Me.Size = New Size(liWidth3, Me.Size.Height)
-                Case Is = PropertyListBAS.ENUM_DATETYPE.YYYYMMDDHHMMSS
+                Case Is = PropertyListBAS.ENUM_DATETYPE.DATETIMESEC
                     lstrMaskInput = "{LOC}yyyy/mm/dd hh:mm:ss"
                     Me.FormatString = Nothing
                     Me.Size = New Size(liWidth4, Me.Size.Height)
-                Case Is = PropertyListBAS.ENUM_DATETYPE.YYYYMMDD_KOR
+                Case Is = PropertyListBAS.ENUM_DATETYPE.DATEWEEKDAY
                     lstrMaskInput = "yyyy년mm월dd일"
                     ' The display format adds the weekday name (dddd). Width 170 leaves room
                     ' for it. The mask uses mm for months, while the display format uses MM.
@@ -132,15 +132,15 @@ Public Class TelnoToDateTimeEditor
                 ' Silver marks the empty placeholder. ValueChanged switches to black once a
                 ' value is present.
                 Me.Appearance.ForeColor = Color.Silver
-                ' YYYYMMDD_KOR has no case, so its placeholder stays an empty string.
+                ' DATEWEEKDAY has no case, so its placeholder stays an empty string.
                 Select Case meDateTimeType
-                    Case Is = PropertyListBAS.ENUM_DATETYPE.YYYYMM
+                    Case Is = PropertyListBAS.ENUM_DATETYPE.MONTH
                         lstrNullText = "____-__"
-                    Case Is = PropertyListBAS.ENUM_DATETYPE.YYYYMMDD
+                    Case Is = PropertyListBAS.ENUM_DATETYPE.DATE
                         lstrNullText = "____-__-__"
-                    Case Is = PropertyListBAS.ENUM_DATETYPE.YYYYMMDDHHMM
+                    Case Is = PropertyListBAS.ENUM_DATETYPE.DATETIME
                         lstrNullText = "____-__-__ __:__"
-                    Case Is = PropertyListBAS.ENUM_DATETYPE.YYYYMMDDHHMMSS
+                    Case Is = PropertyListBAS.ENUM_DATETYPE.DATETIMESEC
                         lstrNullText = "____-__-__ __:__:__"
                 End Select
 

@@ -166,17 +166,17 @@ Public Class TelnoToLabel
             Me.Appearance.TextVAlign = VAlign.Middle
             If Me.meLabelStyle = PropertyListBAS.ENUM_LABELSTYLE.LABEL Then
                 Select Case Me.meLabelType
-                    Case PropertyListBAS.ENUM_LABELTYPE.LABEL_LEFT, PropertyListBAS.ENUM_LABELTYPE.HEADER_LEFT
+                    Case PropertyListBAS.ENUM_LABELTYPE.TITLE_LEFT, PropertyListBAS.ENUM_LABELTYPE.VALUE_LEFT
                         Me.Appearance.TextHAlign = HAlign.Left
-                    Case PropertyListBAS.ENUM_LABELTYPE.LABEL_CENTER, PropertyListBAS.ENUM_LABELTYPE.HEADER_CENTER
+                    Case PropertyListBAS.ENUM_LABELTYPE.TITLE_MIDDLE, PropertyListBAS.ENUM_LABELTYPE.VALUE_MIDDLE
                         Me.Appearance.TextHAlign = HAlign.Center
-                    Case PropertyListBAS.ENUM_LABELTYPE.LABEL_RIGHT, PropertyListBAS.ENUM_LABELTYPE.HEADER_RIGHT
+                    Case PropertyListBAS.ENUM_LABELTYPE.TITLE_RIGHT, PropertyListBAS.ENUM_LABELTYPE.VALUE_RIGHT
                         Me.Appearance.TextHAlign = HAlign.Right
                 End Select
                 Select Case Me.meLabelType
-                    ' LABEL_* types are bold dark grey (60,60,60). HEADER_* and any other type are
+                    ' TITLE_* types are bold dark grey (60,60,60). VALUE_* and any other type are
                     ' plain black.
-                    Case PropertyListBAS.ENUM_LABELTYPE.LABEL_LEFT, PropertyListBAS.ENUM_LABELTYPE.LABEL_CENTER, PropertyListBAS.ENUM_LABELTYPE.LABEL_RIGHT
+                    Case PropertyListBAS.ENUM_LABELTYPE.TITLE_LEFT, PropertyListBAS.ENUM_LABELTYPE.TITLE_MIDDLE, PropertyListBAS.ENUM_LABELTYPE.TITLE_RIGHT
                         Me.Appearance.ForeColor = Color.FromArgb(60, 60, 60)
                         Me.Appearance.FontData.Bold = DefaultableBoolean.True
                     Case Else
@@ -208,7 +208,7 @@ Public Class TelnoToLabel
         ' NONE and unlisted values match no case, so earlier colours stay. Each swatch's border
         ' uses BackColor, the gradient's start colour.
         Select Case peLabelHelpColor
-            Case PropertyListBAS.ENUM_COMMONCOLOR.OUTPATITNT
+            Case PropertyListBAS.ENUM_COMMONCOLOR.OUTPATIENT
                 Appearance.BackColor = moUIControlsCommon.TelnoToOutPatientBackColor
                 Appearance.BackColor2 = moUIControlsCommon.TelnoToOutPatientBackColor2
                 Appearance.BorderColor = moUIControlsCommon.TelnoToOutPatientBackColor
@@ -216,7 +216,7 @@ Public Class TelnoToLabel
                 Appearance.BackColor = moUIControlsCommon.TelnoToInPatientBackColor
                 Appearance.BackColor2 = moUIControlsCommon.TelnoToInPatientBackColor2
                 Appearance.BorderColor = moUIControlsCommon.TelnoToInPatientBackColor
-            Case PropertyListBAS.ENUM_COMMONCOLOR.DEREGIST
+            Case PropertyListBAS.ENUM_COMMONCOLOR.DEREGISTER
                 Appearance.BackColor = moUIControlsCommon.TelnoToDeregisterBackColor
                 Appearance.BackColor2 = moUIControlsCommon.TelnoToDeregisterBackColor2
                 Appearance.BorderColor = moUIControlsCommon.TelnoToDeregisterBackColor
@@ -224,11 +224,11 @@ Public Class TelnoToLabel
                 Appearance.BackColor = moUIControlsCommon.TelnoToReservationBackColor
                 Appearance.BackColor2 = moUIControlsCommon.TelnoToReservationBackColor2
                 Appearance.BorderColor = moUIControlsCommon.TelnoToReservationBackColor
-            Case PropertyListBAS.ENUM_COMMONCOLOR.SECONDINSURANCE
+            Case PropertyListBAS.ENUM_COMMONCOLOR.SECOND_INSURANCE
                 Appearance.BackColor = moUIControlsCommon.TelnoToSecondInsuranceBackColor
                 Appearance.BackColor2 = moUIControlsCommon.TelnoToSecondInsuranceBackColor2
                 Appearance.BorderColor = moUIControlsCommon.TelnoToSecondInsuranceBackColor
-            Case PropertyListBAS.ENUM_COMMONCOLOR.THIRDINSURANCE
+            Case PropertyListBAS.ENUM_COMMONCOLOR.THIRD_INSURANCE
                 Appearance.BackColor = moUIControlsCommon.TelnoToThirdInsuranceBackColor
                 Appearance.BackColor2 = moUIControlsCommon.TelnoToThirdInsuranceBackColor2
                 Appearance.BorderColor = moUIControlsCommon.TelnoToThirdInsuranceBackColor
@@ -236,11 +236,11 @@ Public Class TelnoToLabel
                 Appearance.BackColor = moUIControlsCommon.TelnoToDischargeOrderBackColor
                 Appearance.BackColor2 = moUIControlsCommon.TelnoToDischargeOrderBackColor2
                 Appearance.BorderColor = moUIControlsCommon.TelnoToDischargeOrderBackColor
-            Case PropertyListBAS.ENUM_COMMONCOLOR.DISCHARGE_SIMSA_ORDER
+            Case PropertyListBAS.ENUM_COMMONCOLOR.DISCHARGE_SIMSA_REQ
                 Appearance.BackColor = moUIControlsCommon.TelnoToDischargeSIMSAOrderBackColor
                 Appearance.BackColor2 = moUIControlsCommon.TelnoToDischargeSIMSAOrderBackColor2
                 Appearance.BorderColor = moUIControlsCommon.TelnoToDischargeSIMSAOrderBackColor
-            Case PropertyListBAS.ENUM_COMMONCOLOR.DISCHARGE_SIMSA_COMPLETE
+            Case PropertyListBAS.ENUM_COMMONCOLOR.DISCHARGE_SIMSA_END
                 Appearance.BackColor = moUIControlsCommon.TelnoToDischargeSIMSACompleteBackColor
                 Appearance.BackColor2 = moUIControlsCommon.TelnoToDischargeSIMSACompleteBackColor2
                 Appearance.BorderColor = moUIControlsCommon.TelnoToDischargeSIMSACompleteBackColor
@@ -248,15 +248,15 @@ Public Class TelnoToLabel
                 Appearance.BackColor = moUIControlsCommon.TelnoToDischargeBackColor
                 Appearance.BackColor2 = moUIControlsCommon.TelnoToDischargeBackColor2
                 Appearance.BorderColor = moUIControlsCommon.TelnoToDischargeBackColor
-            Case PropertyListBAS.ENUM_COMMONCOLOR.FAKEDISCHARGE
+            Case PropertyListBAS.ENUM_COMMONCOLOR.FAKE_DISCHARGE
                 Appearance.BackColor = moUIControlsCommon.TelnoToFakeDischargeBackColor
                 Appearance.BackColor2 = moUIControlsCommon.TelnoToFakeDischargeBackColor2
                 Appearance.BorderColor = moUIControlsCommon.TelnoToFakeDischargeBackColor
-            Case PropertyListBAS.ENUM_COMMONCOLOR.FAKEDISCHARGE_SIMSA_COMPLETE
+            Case PropertyListBAS.ENUM_COMMONCOLOR.FAKE_DISCHARGE_SIMSA_END
                 Appearance.BackColor = moUIControlsCommon.TelnoToFakeDischargeSIMSACompleteBackColor
                 Appearance.BackColor2 = moUIControlsCommon.TelnoToFakeDischargeSIMSACompleteBackColor2
                 Appearance.BorderColor = moUIControlsCommon.TelnoToFakeDischargeSIMSACompleteBackColor
-            Case PropertyListBAS.ENUM_COMMONCOLOR.GROUPCODE
+            Case PropertyListBAS.ENUM_COMMONCOLOR.GROUP
                 Appearance.BackColor = moUIControlsCommon.TelnoToGroupCodeBackColor
                 Appearance.BackColor2 = moUIControlsCommon.TelnoToGroupCodeBackColor2
                 Appearance.BorderColor = moUIControlsCommon.TelnoToGroupCodeBackColor
@@ -264,15 +264,15 @@ Public Class TelnoToLabel
                 Appearance.BackColor = moUIControlsCommon.TelnoToExpirationBackColor
                 Appearance.BackColor2 = moUIControlsCommon.TelnoToExpirationBackColor2
                 Appearance.BorderColor = moUIControlsCommon.TelnoToExpirationBackColor
-            Case PropertyListBAS.ENUM_COMMONCOLOR.INSURANCEHUNDRED
+            Case PropertyListBAS.ENUM_COMMONCOLOR.INSURANCE_HUNDRED
                 Appearance.BackColor = moUIControlsCommon.TelnoToInsuranceHundredBackColor
                 Appearance.BackColor2 = moUIControlsCommon.TelnoToInsuranceHundredBackColor2
                 Appearance.BorderColor = moUIControlsCommon.TelnoToInsuranceHundredBackColor
-            Case PropertyListBAS.ENUM_COMMONCOLOR.NOGUBHUNDRED
+            Case PropertyListBAS.ENUM_COMMONCOLOR.NOGUB
                 Appearance.BackColor = moUIControlsCommon.TelnoToNoGubBackColor
                 Appearance.BackColor2 = moUIControlsCommon.TelnoToNoGubBackColor2
                 Appearance.BorderColor = moUIControlsCommon.TelnoToNoGubBackColor
-            Case PropertyListBAS.ENUM_COMMONCOLOR.HUNDREDHUNDRED
+            Case PropertyListBAS.ENUM_COMMONCOLOR.HUNDRED_HUNDRED
                 Appearance.BackColor = moUIControlsCommon.TelnoToHundredHundredBackColor
                 Appearance.BackColor2 = moUIControlsCommon.TelnoToHundredHundredBackColor2
                 Appearance.BorderColor = moUIControlsCommon.TelnoToHundredHundredBackColor

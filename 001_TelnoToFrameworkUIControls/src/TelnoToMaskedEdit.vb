@@ -103,30 +103,30 @@ Public Class TelnoToMaskedEdit
         Const GRID_INPUTMASK_CHAR_TIME_SHORT = 50
 
         Select Case meMaskFormat
-            Case PropertyListBAS.ENUM_MASKFORMAT.생년월일
+            Case PropertyListBAS.ENUM_MASKFORMAT.REGISTERNUMBER
                 ' Six digits, a hyphen and seven digits. It uses the same width as the date
                 ' formats.
                 Me.InputMask = "######-#######"        '//주민번호
                 Me.Size = New Size(GRID_INPUTMASK_CHAR_DATE, Me.Size.Height)
 
-            Case PropertyListBAS.ENUM_MASKFORMAT.연월일
+            Case PropertyListBAS.ENUM_MASKFORMAT.DATE
                 Me.InputMask = "{LOC}yyyy/mm/dd"        '//년월일
                 Me.Size = New Size(GRID_INPUTMASK_CHAR_DATE, Me.Size.Height)
 
-            Case PropertyListBAS.ENUM_MASKFORMAT.연월일시분
+            Case PropertyListBAS.ENUM_MASKFORMAT.DATETIME
                 Me.InputMask = "{LOC}yyyy/mm/dd hh:mm"  '//년월일 시분
                 Me.Size = New Size(GRID_INPUTMASK_CHAR_DATETIME, Me.Size.Height)
 
-            Case PropertyListBAS.ENUM_MASKFORMAT.연월일시분초
+            Case PropertyListBAS.ENUM_MASKFORMAT.DATETIMESEC
                 Me.InputMask = "{LOC}yyyy/mm/dd hh:mm:ss"  '//년월일 시분초
                 Me.Size = New Size(GRID_INPUTMASK_CHAR_DATETIME_LONG, Me.Size.Height)
 
-            Case PropertyListBAS.ENUM_MASKFORMAT.시분
+            Case PropertyListBAS.ENUM_MASKFORMAT.TIME
                 Me.InputMask = "{LOC}hh:mm"
                 ' 시분 uses the short width (50) and 시분초 uses 70.
                 Me.Size = New Size(GRID_INPUTMASK_CHAR_TIME_SHORT, Me.Size.Height)
 
-            Case PropertyListBAS.ENUM_MASKFORMAT.시분초
+            Case PropertyListBAS.ENUM_MASKFORMAT.TIMESEC
                 Me.InputMask = "{LOC}hh:mm:ss"
                 Me.Size = New Size(GRID_INPUTMASK_CHAR_TIME, Me.Size.Height)
 
@@ -164,7 +164,7 @@ Public Class TelnoToMaskedEdit
         Dim oForeColor As Color
         Select Case meTextBoxType
             Case PropertyListBAS.ENUM_TEXTBOXTYPE.READ_LEFT,
-                    PropertyListBAS.ENUM_TEXTBOXTYPE.READ_CENTER,
+                    PropertyListBAS.ENUM_TEXTBOXTYPE.READ_MIDDLE,
                     PropertyListBAS.ENUM_TEXTBOXTYPE.READ_RIGHT
                 Me.ReadOnly = True
                 ' Read types drop the style library, OS theming and border. Then they set fixed
@@ -176,7 +176,7 @@ Public Class TelnoToMaskedEdit
                 Me.Appearance.BackColor = Color.FromArgb(235, 237, 238)
 
             Case PropertyListBAS.ENUM_TEXTBOXTYPE.WRITE_LEFT,
-                    PropertyListBAS.ENUM_TEXTBOXTYPE.WRITE_CENTER,
+                    PropertyListBAS.ENUM_TEXTBOXTYPE.WRITE_MIDDLE,
                     PropertyListBAS.ENUM_TEXTBOXTYPE.WRITE_RIGHT
                 ' Going from a read type back to a write type does not reset BorderStyle or
                 ' UseOsThemes.
@@ -194,8 +194,8 @@ Public Class TelnoToMaskedEdit
             Case PropertyListBAS.ENUM_TEXTBOXTYPE.WRITE_LEFT,
                     PropertyListBAS.ENUM_TEXTBOXTYPE.READ_LEFT
                 Appearance.TextHAlign = Infragistics.Win.HAlign.Left '//텍스트 정렬
-            Case PropertyListBAS.ENUM_TEXTBOXTYPE.WRITE_CENTER,
-                    PropertyListBAS.ENUM_TEXTBOXTYPE.READ_CENTER
+            Case PropertyListBAS.ENUM_TEXTBOXTYPE.WRITE_MIDDLE,
+                    PropertyListBAS.ENUM_TEXTBOXTYPE.READ_MIDDLE
                 Appearance.TextHAlign = Infragistics.Win.HAlign.Center '//텍스트 정렬
             Case PropertyListBAS.ENUM_TEXTBOXTYPE.WRITE_RIGHT,
                     PropertyListBAS.ENUM_TEXTBOXTYPE.READ_RIGHT

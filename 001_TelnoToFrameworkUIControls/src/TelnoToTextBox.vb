@@ -15,12 +15,12 @@ Public Class TelnoToTextBox
     ''' Defaults only seed the fields; the constructor never applies them, so the styling for
     ''' WRITE_LEFT and the icon handlers take effect only once the matching property is assigned.
     ''' </summary>
-    Private meTextBoxType As PropertyListBAS.ENUM_TEXTBOXTYPE = Framework.PropertyListBAS.ENUM_TEXTBOXTYPE.WRITE_LEFT
-    Private meDataType As PropertyListBAS.ENUM_PROTECTDATA = Framework.PropertyListBAS.ENUM_PROTECTDATA.NONE
-    Private meDataProtect As PropertyListBAS.ENUM_TRUEFALSE = Framework.PropertyListBAS.ENUM_TRUEFALSE.NONE
-    Private meUseFontStyle As PropertyListBAS.ENUM_TRUEFALSE = Framework.PropertyListBAS.ENUM_TRUEFALSE.NONE
-    Private meUseTelnoToStyle As PropertyListBAS.ENUM_TRUEFALSE = Framework.PropertyListBAS.ENUM_TRUEFALSE.NONE
-    Private meTextBoxImageType As PropertyListBAS.ENUM_IMAGETYPE = Framework.PropertyListBAS.ENUM_IMAGETYPE.NONE
+    Private meTextBoxType As PropertyListBAS.ENUM_TEXTBOXTYPE = PropertyListBAS.ENUM_TEXTBOXTYPE.WRITE_LEFT
+    Private meDataType As PropertyListBAS.ENUM_PROTECTDATA = PropertyListBAS.ENUM_PROTECTDATA.NONE
+    Private meDataProtect As PropertyListBAS.ENUM_TRUEFALSE = PropertyListBAS.ENUM_TRUEFALSE.NONE
+    Private meUseFontStyle As PropertyListBAS.ENUM_TRUEFALSE = PropertyListBAS.ENUM_TRUEFALSE.NONE
+    Private meUseTelnoToStyle As PropertyListBAS.ENUM_TRUEFALSE = PropertyListBAS.ENUM_TRUEFALSE.NONE
+    Private meTextBoxImageType As PropertyListBAS.ENUM_IMAGETYPE = PropertyListBAS.ENUM_IMAGETYPE.NONE
     ''' <summary>
     ''' TelnoToUseFontStyle
     ''' </summary>
@@ -135,7 +135,7 @@ Public Class TelnoToTextBox
         ' in the second Select. NONE matches neither case, so read-only state, colours and
         ' alignment stay as they were.
         Select Case meTextBoxType
-            Case PropertyListBAS.ENUM_TEXTBOXTYPE.READ_LEFT, PropertyListBAS.ENUM_TEXTBOXTYPE.READ_CENTER, PropertyListBAS.ENUM_TEXTBOXTYPE.READ_RIGHT
+            Case PropertyListBAS.ENUM_TEXTBOXTYPE.READ_LEFT, PropertyListBAS.ENUM_TEXTBOXTYPE.READ_MIDDLE, PropertyListBAS.ENUM_TEXTBOXTYPE.READ_RIGHT
                 Me.ReadOnly = True
                 ' Read types also change the style library and turn off OS themes alongside the
                 ' fixed grey colours, giving them a look separate from the write types.
@@ -144,7 +144,7 @@ Public Class TelnoToTextBox
                 Me.BorderStyle = Infragistics.Win.UIElementBorderStyle.Rounded1
                 Me.Appearance.ForeColor = Color.FromArgb(100, 100, 100)
                 Me.Appearance.BackColor = Color.FromArgb(235, 237, 238)
-            Case PropertyListBAS.ENUM_TEXTBOXTYPE.WRITE_LEFT, PropertyListBAS.ENUM_TEXTBOXTYPE.WRITE_CENTER, PropertyListBAS.ENUM_TEXTBOXTYPE.WRITE_RIGHT
+            Case PropertyListBAS.ENUM_TEXTBOXTYPE.WRITE_LEFT, PropertyListBAS.ENUM_TEXTBOXTYPE.WRITE_MIDDLE, PropertyListBAS.ENUM_TEXTBOXTYPE.WRITE_RIGHT
                 Me.ReadOnly = False
                 ' Colours go back to Nothing so a box switched from a read type drops the grey.
                 Me.Appearance.ForeColor = Nothing
@@ -154,7 +154,7 @@ Public Class TelnoToTextBox
         Select Case meTextBoxType
             Case PropertyListBAS.ENUM_TEXTBOXTYPE.WRITE_LEFT, PropertyListBAS.ENUM_TEXTBOXTYPE.READ_LEFT
                 Appearance.TextHAlign = Infragistics.Win.HAlign.Left
-            Case PropertyListBAS.ENUM_TEXTBOXTYPE.WRITE_CENTER, PropertyListBAS.ENUM_TEXTBOXTYPE.READ_CENTER
+            Case PropertyListBAS.ENUM_TEXTBOXTYPE.WRITE_MIDDLE, PropertyListBAS.ENUM_TEXTBOXTYPE.READ_MIDDLE
                 Appearance.TextHAlign = Infragistics.Win.HAlign.Center
             Case PropertyListBAS.ENUM_TEXTBOXTYPE.WRITE_RIGHT, PropertyListBAS.ENUM_TEXTBOXTYPE.READ_RIGHT
                 Appearance.TextHAlign = Infragistics.Win.HAlign.Right
@@ -187,11 +187,11 @@ Public Class TelnoToTextBox
     Private Sub TelnoToTextBoxFocusIn(ByVal sender As Object, ByVal e As EventArgs)
         ' The type is checked again here because hover calls this directly, even when no handlers
         ' are attached.
-        If meTextBoxImageType = Framework.PropertyListBAS.ENUM_IMAGETYPE.HELP Then
+        If meTextBoxImageType = PropertyListBAS.ENUM_IMAGETYPE.HELP Then
             Me.AutoSize = False
             Appearance.Image = My.Resources.Help
             Appearance.ImageHAlign = HAlign.Center
-        ElseIf meTextBoxImageType = Framework.PropertyListBAS.ENUM_IMAGETYPE.SEARCH Then
+        ElseIf meTextBoxImageType = PropertyListBAS.ENUM_IMAGETYPE.SEARCH Then
             Me.AutoSize = False
             Appearance.Image = My.Resources.search_textbox
             Appearance.ImageHAlign = HAlign.Center
@@ -202,7 +202,7 @@ Public Class TelnoToTextBox
     ''' </summary>
     Private Sub TelnoToTextBoxFocusOut(ByVal sender As Object, ByVal e As EventArgs)
         ' The image is cleared only for HELP or SEARCH, so an image set on another type is kept.
-        If meTextBoxImageType = PropertyListBAS.ENUM_IMAGETYPE.HELP OrElse meTextBoxImageType = Framework.PropertyListBAS.ENUM_IMAGETYPE.SEARCH Then
+        If meTextBoxImageType = PropertyListBAS.ENUM_IMAGETYPE.HELP OrElse meTextBoxImageType = PropertyListBAS.ENUM_IMAGETYPE.SEARCH Then
             Me.AutoSize = False
             Appearance.Image = Nothing
         End If
@@ -215,10 +215,10 @@ Public Class TelnoToTextBox
     Public Sub TelnoToSetFontStyle(ByVal peFontStyle As PropertyListBAS.ENUM_TRUEFALSE) Implements iTelnoToControlProperty.TelnoToSetFontStyle
         ' TRUE sets the fixed font name at 9 pt, FALSE clears both back to defaults, and NONE
         ' leaves the font untouched.
-        If peFontStyle = Framework.PropertyListBAS.ENUM_TRUEFALSE.TRUE Then
+        If peFontStyle = PropertyListBAS.ENUM_TRUEFALSE.TRUE Then
             Appearance.FontData.Name = "맑은 고딕"
             Appearance.FontData.SizeInPoints = 9.0F
-        ElseIf peFontStyle = Framework.PropertyListBAS.ENUM_TRUEFALSE.FALSE Then
+        ElseIf peFontStyle = PropertyListBAS.ENUM_TRUEFALSE.FALSE Then
             Appearance.FontData.Name = Nothing
             Appearance.FontData.SizeInPoints = Nothing
         End If
@@ -229,7 +229,7 @@ Public Class TelnoToTextBox
     Private Sub TelnoToSetTelnoToStyle()
         ' Only TRUE applies anything; FALSE or NONE do not undo a border, display style or theme
         ' setting already made.
-        If meUseTelnoToStyle = Framework.PropertyListBAS.ENUM_TRUEFALSE.TRUE Then
+        If meUseTelnoToStyle = PropertyListBAS.ENUM_TRUEFALSE.TRUE Then
             BorderStyle = Infragistics.Win.UIElementBorderStyle.Rounded1
             DisplayStyle = Infragistics.Win.EmbeddableElementDisplayStyle.Standard
             UseOsThemes = Infragistics.Win.DefaultableBoolean.False

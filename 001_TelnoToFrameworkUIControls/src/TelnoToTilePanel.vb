@@ -10,17 +10,17 @@ Public Class TelnoToTilePanel
     Inherits UltraTilePanel
     Implements iTelnoToControlProperty
 
-    Public Property TelnoToUseFontStyle As Framework.PropertyListBAS.ENUM_TRUEFALSE
-    Public Property TelnoToUseTelnoToStyle As Framework.PropertyListBAS.ENUM_TRUEFALSE
-    Public Property TelnoToDataProtect As Framework.PropertyListBAS.ENUM_TRUEFALSE
-    Public Property TelnoToDataType As Framework.PropertyListBAS.ENUM_PROTECTDATA
-    Public Property TelnoToBindDTL As Framework.PropertyListBAS.ENUM_BINDDETAIL
-    Public Property TelnoToBindMaster As Framework.PropertyListBAS.ENUM_BINDMASTER
+    Public Property TelnoToUseFontStyle As PropertyListBAS.ENUM_TRUEFALSE
+    Public Property TelnoToUseTelnoToStyle As PropertyListBAS.ENUM_TRUEFALSE
+    Public Property TelnoToDataProtect As PropertyListBAS.ENUM_TRUEFALSE
+    Public Property TelnoToDataType As PropertyListBAS.ENUM_PROTECTDATA
+    Public Property TelnoToBindDTL As PropertyListBAS.ENUM_BINDDETAIL
+    Public Property TelnoToBindMaster As PropertyListBAS.ENUM_BINDMASTER
 
     ''' <summary>
     ''' Empty, so font style requests leave the panel unchanged.
     ''' </summary>
-    Public Sub TelnoToSetFontStyle(ByVal peFontStyle As Framework.PropertyListBAS.ENUM_TRUEFALSE) Implements iTelnoToControlProperty.TelnoToSetFontStyle
+    Public Sub TelnoToSetFontStyle(ByVal peFontStyle As PropertyListBAS.ENUM_TRUEFALSE) Implements iTelnoToControlProperty.TelnoToSetFontStyle
 
     End Sub
 End Class

@@ -71,11 +71,11 @@ Partial Class Form2
         Me.TelnoToToolbarsManager1.DesignerFlags = 1
         Me.TelnoToToolbarsManager1.DockWithinContainer = Me
         Me.TelnoToToolbarsManager1.DockWithinContainerBaseType = GetType(System.Windows.Forms.Form)
-        Me.TelnoToToolbarsManager1.TelnoToBindDTL = TelnoTo.Framework.UIControls.PropertyListBAS.ENUM_BINDDETAIL.NOT_APPLICABLE
-        Me.TelnoToToolbarsManager1.TelnoToBindMaster = TelnoTo.Framework.UIControls.PropertyListBAS.ENUM_BINDMASTER.NOT_APPLICABLE
+        Me.TelnoToToolbarsManager1.TelnoToBindDTL = TelnoTo.Framework.UIControls.PropertyListBAS.ENUM_BINDDETAIL.NONE
+        Me.TelnoToToolbarsManager1.TelnoToBindMaster = TelnoTo.Framework.UIControls.PropertyListBAS.ENUM_BINDMASTER.NONE
         Me.TelnoToToolbarsManager1.TelnoToCaptionBelowImage = TelnoTo.Framework.UIControls.PropertyListBAS.ENUM_TRUEFALSE.FALSE
         Me.TelnoToToolbarsManager1.TelnoToDataProtect = TelnoTo.Framework.UIControls.PropertyListBAS.ENUM_TRUEFALSE.FALSE
-        Me.TelnoToToolbarsManager1.TelnoToDataType = TelnoTo.Framework.UIControls.PropertyListBAS.ENUM_PROTECTDATA.NOT_APPLICABLE
+        Me.TelnoToToolbarsManager1.TelnoToDataType = TelnoTo.Framework.UIControls.PropertyListBAS.ENUM_PROTECTDATA.NONE
         Me.TelnoToToolbarsManager1.TelnoToUseFontStyle = TelnoTo.Framework.UIControls.PropertyListBAS.ENUM_TRUEFALSE.FALSE
         Me.TelnoToToolbarsManager1.TelnoToUseLargeImagesOnToolbar = TelnoTo.Framework.UIControls.PropertyListBAS.ENUM_TRUEFALSE.FALSE
         Me.TelnoToToolbarsManager1.TelnoToUseTelnoToStyle = TelnoTo.Framework.UIControls.PropertyListBAS.ENUM_TRUEFALSE.FALSE

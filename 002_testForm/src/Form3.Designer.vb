@@ -86,14 +86,14 @@ Partial Class Form3
         Me.TelnoToButton2.ButtonStyle = Infragistics.Win.UIElementButtonStyle.Flat
         Me.TelnoToButton2.DialogResult = System.Windows.Forms.DialogResult.Cancel
         Me.TelnoToButton2.Location = New System.Drawing.Point(303, 214)
-        Me.TelnoToButton2.TelnoToBindDTL = TelnoTo.Framework.UIControls.PropertyListBAS.ENUM_BINDDETAIL.BIND_NONE
-        Me.TelnoToButton2.TelnoToBindMaster = TelnoTo.Framework.UIControls.PropertyListBAS.ENUM_BINDMASTER.BIND_NONE
-        Me.TelnoToButton2.TelnoToButtonAutoSize = TelnoTo.Framework.UIControls.PropertyListBAS.ENUM_TRUEFALSE.TELNOTO_TRUE
-        Me.TelnoToButton2.TelnoToButtonType = TelnoTo.Framework.UIControls.PropertyListBAS.ENUM_BUTTONTYPE.BUTTON_NONE
-        Me.TelnoToButton2.TelnoToDataProtect = TelnoTo.Framework.UIControls.PropertyListBAS.ENUM_TRUEFALSE.TELNOTO_FALSE
-        Me.TelnoToButton2.TelnoToDataType = TelnoTo.Framework.UIControls.PropertyListBAS.ENUM_PROTECTDATA.DATATYPE_NONE
-        Me.TelnoToButton2.TelnoToUseFontStyle = TelnoTo.Framework.UIControls.PropertyListBAS.ENUM_TRUEFALSE.TELNOTO_TRUE
-        Me.TelnoToButton2.TelnoToUseTelnoToStyle = TelnoTo.Framework.UIControls.PropertyListBAS.ENUM_TRUEFALSE.TELNOTO_FALSE
+        Me.TelnoToButton2.TelnoToBindDTL = TelnoTo.Framework.UIControls.PropertyListBAS.ENUM_BINDDETAIL.NONE
+        Me.TelnoToButton2.TelnoToBindMaster = TelnoTo.Framework.UIControls.PropertyListBAS.ENUM_BINDMASTER.NONE
+        Me.TelnoToButton2.TelnoToButtonAutoSize = TelnoTo.Framework.UIControls.PropertyListBAS.ENUM_TRUEFALSE.TRUE
+        Me.TelnoToButton2.TelnoToButtonType = TelnoTo.Framework.UIControls.PropertyListBAS.ENUM_BUTTONTYPE.NONE
+        Me.TelnoToButton2.TelnoToDataProtect = TelnoTo.Framework.UIControls.PropertyListBAS.ENUM_TRUEFALSE.FALSE
+        Me.TelnoToButton2.TelnoToDataType = TelnoTo.Framework.UIControls.PropertyListBAS.ENUM_PROTECTDATA.NONE
+        Me.TelnoToButton2.TelnoToUseFontStyle = TelnoTo.Framework.UIControls.PropertyListBAS.ENUM_TRUEFALSE.TRUE
+        Me.TelnoToButton2.TelnoToUseTelnoToStyle = TelnoTo.Framework.UIControls.PropertyListBAS.ENUM_TRUEFALSE.FALSE
         Me.TelnoToButton2.Name = "TelnoToButton2"
         Me.TelnoToButton2.Size = New System.Drawing.Size(50, 28)
         Me.TelnoToButton2.StyleLibraryName = "None"
@@ -109,14 +109,14 @@ Partial Class Form3
         Me.TelnoToTextBox1.Appearance = Appearance2
         Me.TelnoToTextBox1.BorderStyle = Infragistics.Win.UIElementBorderStyle.Rounded1
         Me.TelnoToTextBox1.Location = New System.Drawing.Point(197, 217)
-        Me.TelnoToTextBox1.TelnoToBindDTL = TelnoTo.Framework.UIControls.PropertyListBAS.ENUM_BINDDETAIL.BIND_NONE
-        Me.TelnoToTextBox1.TelnoToBindMaster = TelnoTo.Framework.UIControls.PropertyListBAS.ENUM_BINDMASTER.BIND_NONE
-        Me.TelnoToTextBox1.TelnoToDataProtect = TelnoTo.Framework.UIControls.PropertyListBAS.ENUM_TRUEFALSE.TELNOTO_FALSE
-        Me.TelnoToTextBox1.TelnoToDataType = TelnoTo.Framework.UIControls.PropertyListBAS.ENUM_PROTECTDATA.DATATYPE_NONE
-        Me.TelnoToTextBox1.TelnoToImageType = TelnoTo.Framework.UIControls.PropertyListBAS.ENUM_IMAGETYPE.IMAGE_NONE
+        Me.TelnoToTextBox1.TelnoToBindDTL = TelnoTo.Framework.UIControls.PropertyListBAS.ENUM_BINDDETAIL.NONE
+        Me.TelnoToTextBox1.TelnoToBindMaster = TelnoTo.Framework.UIControls.PropertyListBAS.ENUM_BINDMASTER.NONE
+        Me.TelnoToTextBox1.TelnoToDataProtect = TelnoTo.Framework.UIControls.PropertyListBAS.ENUM_TRUEFALSE.FALSE
+        Me.TelnoToTextBox1.TelnoToDataType = TelnoTo.Framework.UIControls.PropertyListBAS.ENUM_PROTECTDATA.NONE
+        Me.TelnoToTextBox1.TelnoToImageType = TelnoTo.Framework.UIControls.PropertyListBAS.ENUM_IMAGETYPE.NONE
         Me.TelnoToTextBox1.TelnoToTextBoxType = TelnoTo.Framework.UIControls.PropertyListBAS.ENUM_TEXTBOXTYPE.TEXTBOX_TEXT
-        Me.TelnoToTextBox1.TelnoToUseFontStyle = TelnoTo.Framework.UIControls.PropertyListBAS.ENUM_TRUEFALSE.TELNOTO_TRUE
-        Me.TelnoToTextBox1.TelnoToUseTelnoToStyle = TelnoTo.Framework.UIControls.PropertyListBAS.ENUM_TRUEFALSE.TELNOTO_TRUE
+        Me.TelnoToTextBox1.TelnoToUseFontStyle = TelnoTo.Framework.UIControls.PropertyListBAS.ENUM_TRUEFALSE.TRUE
+        Me.TelnoToTextBox1.TelnoToUseTelnoToStyle = TelnoTo.Framework.UIControls.PropertyListBAS.ENUM_TRUEFALSE.TRUE
         Me.TelnoToTextBox1.Name = "TelnoToTextBox1"
         Me.TelnoToTextBox1.Size = New System.Drawing.Size(100, 25)
         Me.TelnoToTextBox1.TabIndex = 5
@@ -129,14 +129,14 @@ Partial Class Form3
         '
         Me.TelnoToPanel1.ClientArea.Controls.Add(Me.TelnoToGroupBox1)
         Me.TelnoToPanel1.Location = New System.Drawing.Point(22, 18)
-        Me.TelnoToPanel1.TelnoToBindDTL = TelnoTo.Framework.UIControls.PropertyListBAS.ENUM_BINDDETAIL.BIND_NONE
-        Me.TelnoToPanel1.TelnoToBindMaster = TelnoTo.Framework.UIControls.PropertyListBAS.ENUM_BINDMASTER.BIND_NONE
-        Me.TelnoToPanel1.TelnoToDataProtect = TelnoTo.Framework.UIControls.PropertyListBAS.ENUM_TRUEFALSE.TELNOTO_FALSE
-        Me.TelnoToPanel1.TelnoToDataType = TelnoTo.Framework.UIControls.PropertyListBAS.ENUM_PROTECTDATA.DATATYPE_NONE
+        Me.TelnoToPanel1.TelnoToBindDTL = TelnoTo.Framework.UIControls.PropertyListBAS.ENUM_BINDDETAIL.NONE
+        Me.TelnoToPanel1.TelnoToBindMaster = TelnoTo.Framework.UIControls.PropertyListBAS.ENUM_BINDMASTER.NONE
+        Me.TelnoToPanel1.TelnoToDataProtect = TelnoTo.Framework.UIControls.PropertyListBAS.ENUM_TRUEFALSE.FALSE
+        Me.TelnoToPanel1.TelnoToDataType = TelnoTo.Framework.UIControls.PropertyListBAS.ENUM_PROTECTDATA.NONE
         Me.TelnoToPanel1.TelnoToPanelTitle = ""
         Me.TelnoToPanel1.TelnoToPanelType = TelnoTo.Framework.UIControls.PropertyListBAS.ENUM_PANEL.PANEL
-        Me.TelnoToPanel1.TelnoToUseFontStyle = TelnoTo.Framework.UIControls.PropertyListBAS.ENUM_TRUEFALSE.TELNOTO_FALSE
-        Me.TelnoToPanel1.TelnoToUseTelnoToStyle = TelnoTo.Framework.UIControls.PropertyListBAS.ENUM_TRUEFALSE.TELNOTO_FALSE
+        Me.TelnoToPanel1.TelnoToUseFontStyle = TelnoTo.Framework.UIControls.PropertyListBAS.ENUM_TRUEFALSE.FALSE
+        Me.TelnoToPanel1.TelnoToUseTelnoToStyle = TelnoTo.Framework.UIControls.PropertyListBAS.ENUM_TRUEFALSE.FALSE
         Me.TelnoToPanel1.Name = "TelnoToPanel1"
         Me.TelnoToPanel1.Size = New System.Drawing.Size(438, 186)
         Me.TelnoToPanel1.TabIndex = 68
@@ -145,12 +145,12 @@ Partial Class Form3
         '
         Me.TelnoToGroupBox1.Controls.Add(Me.TelnoToSpread2)
         Me.TelnoToGroupBox1.Location = New System.Drawing.Point(15, 9)
-        Me.TelnoToGroupBox1.TelnoToBindDTL = TelnoTo.Framework.UIControls.PropertyListBAS.ENUM_BINDDETAIL.BIND_NONE
-        Me.TelnoToGroupBox1.TelnoToBindMaster = TelnoTo.Framework.UIControls.PropertyListBAS.ENUM_BINDMASTER.BIND_NONE
-        Me.TelnoToGroupBox1.TelnoToDataProtect = TelnoTo.Framework.UIControls.PropertyListBAS.ENUM_TRUEFALSE.TELNOTO_FALSE
-        Me.TelnoToGroupBox1.TelnoToDataType = TelnoTo.Framework.UIControls.PropertyListBAS.ENUM_PROTECTDATA.DATATYPE_NONE
-        Me.TelnoToGroupBox1.TelnoToUseFontStyle = TelnoTo.Framework.UIControls.PropertyListBAS.ENUM_TRUEFALSE.TELNOTO_FALSE
-        Me.TelnoToGroupBox1.TelnoToUseTelnoToStyle = TelnoTo.Framework.UIControls.PropertyListBAS.ENUM_TRUEFALSE.TELNOTO_FALSE
+        Me.TelnoToGroupBox1.TelnoToBindDTL = TelnoTo.Framework.UIControls.PropertyListBAS.ENUM_BINDDETAIL.NONE
+        Me.TelnoToGroupBox1.TelnoToBindMaster = TelnoTo.Framework.UIControls.PropertyListBAS.ENUM_BINDMASTER.NONE
+        Me.TelnoToGroupBox1.TelnoToDataProtect = TelnoTo.Framework.UIControls.PropertyListBAS.ENUM_TRUEFALSE.FALSE
+        Me.TelnoToGroupBox1.TelnoToDataType = TelnoTo.Framework.UIControls.PropertyListBAS.ENUM_PROTECTDATA.NONE
+        Me.TelnoToGroupBox1.TelnoToUseFontStyle = TelnoTo.Framework.UIControls.PropertyListBAS.ENUM_TRUEFALSE.FALSE
+        Me.TelnoToGroupBox1.TelnoToUseTelnoToStyle = TelnoTo.Framework.UIControls.PropertyListBAS.ENUM_TRUEFALSE.FALSE
         Me.TelnoToGroupBox1.Name = "TelnoToGroupBox1"
         Me.TelnoToGroupBox1.Size = New System.Drawing.Size(408, 174)
         Me.TelnoToGroupBox1.TabIndex = 63
@@ -170,15 +170,15 @@ Partial Class Form3
         Me.TelnoToSpread2.HorizontalScrollBar.Renderer = Nothing
         Me.TelnoToSpread2.HorizontalScrollBar.TabIndex = 2
         Me.TelnoToSpread2.Location = New System.Drawing.Point(6, 21)
-        Me.TelnoToSpread2.TelnoToBindDTL = TelnoTo.Framework.UIControls.PropertyListBAS.ENUM_BINDDETAIL.BIND_NONE
-        Me.TelnoToSpread2.TelnoToBindMaster = TelnoTo.Framework.UIControls.PropertyListBAS.ENUM_BINDMASTER.BIND_NONE
-        Me.TelnoToSpread2.TelnoToColumnHeaderVisible = TelnoTo.Framework.UIControls.PropertyListBAS.ENUM_TRUEFALSE.TELNOTO_FALSE
-        Me.TelnoToSpread2.TelnoToDataProtect = TelnoTo.Framework.UIControls.PropertyListBAS.ENUM_TRUEFALSE.TELNOTO_FALSE
-        Me.TelnoToSpread2.TelnoToDataType = TelnoTo.Framework.UIControls.PropertyListBAS.ENUM_PROTECTDATA.DATATYPE_NONE
-        Me.TelnoToSpread2.TelnoToRowHeaderVisible = TelnoTo.Framework.UIControls.PropertyListBAS.ENUM_TRUEFALSE.TELNOTO_TRUE
-        Me.TelnoToSpread2.TelnoToUseFontStyle = TelnoTo.Framework.UIControls.PropertyListBAS.ENUM_TRUEFALSE.TELNOTO_TRUE
-        Me.TelnoToSpread2.TelnoToUseTelnoToStyle = TelnoTo.Framework.UIControls.PropertyListBAS.ENUM_TRUEFALSE.TELNOTO_TRUE
-        Me.TelnoToSpread2.TelnoToUseSearchButton = TelnoTo.Framework.UIControls.PropertyListBAS.ENUM_TRUEFALSE.TELNOTO_TRUE
+        Me.TelnoToSpread2.TelnoToBindDTL = TelnoTo.Framework.UIControls.PropertyListBAS.ENUM_BINDDETAIL.NONE
+        Me.TelnoToSpread2.TelnoToBindMaster = TelnoTo.Framework.UIControls.PropertyListBAS.ENUM_BINDMASTER.NONE
+        Me.TelnoToSpread2.TelnoToColumnHeaderVisible = TelnoTo.Framework.UIControls.PropertyListBAS.ENUM_TRUEFALSE.FALSE
+        Me.TelnoToSpread2.TelnoToDataProtect = TelnoTo.Framework.UIControls.PropertyListBAS.ENUM_TRUEFALSE.FALSE
+        Me.TelnoToSpread2.TelnoToDataType = TelnoTo.Framework.UIControls.PropertyListBAS.ENUM_PROTECTDATA.NONE
+        Me.TelnoToSpread2.TelnoToRowHeaderVisible = TelnoTo.Framework.UIControls.PropertyListBAS.ENUM_TRUEFALSE.TRUE
+        Me.TelnoToSpread2.TelnoToUseFontStyle = TelnoTo.Framework.UIControls.PropertyListBAS.ENUM_TRUEFALSE.TRUE
+        Me.TelnoToSpread2.TelnoToUseTelnoToStyle = TelnoTo.Framework.UIControls.PropertyListBAS.ENUM_TRUEFALSE.TRUE
+        Me.TelnoToSpread2.TelnoToUseSearchButton = TelnoTo.Framework.UIControls.PropertyListBAS.ENUM_TRUEFALSE.TRUE
         Me.TelnoToSpread2.Name = "TelnoToSpread2"
         Me.TelnoToSpread2.Sheets.AddRange(New FarPoint.Win.Spread.SheetView() {Me.TelnoToSpread2_Sheet1})
         Me.TelnoToSpread2.Size = New System.Drawing.Size(382, 125)
@@ -242,14 +242,14 @@ Partial Class Form3
         Me.TelnoToButton1.ButtonStyle = Infragistics.Win.UIElementButtonStyle.Flat
         Me.TelnoToButton1.DialogResult = System.Windows.Forms.DialogResult.Cancel
         Me.TelnoToButton1.Location = New System.Drawing.Point(405, 210)
-        Me.TelnoToButton1.TelnoToBindDTL = TelnoTo.Framework.UIControls.PropertyListBAS.ENUM_BINDDETAIL.BIND_NONE
-        Me.TelnoToButton1.TelnoToBindMaster = TelnoTo.Framework.UIControls.PropertyListBAS.ENUM_BINDMASTER.BIND_NONE
-        Me.TelnoToButton1.TelnoToButtonAutoSize = TelnoTo.Framework.UIControls.PropertyListBAS.ENUM_TRUEFALSE.TELNOTO_TRUE
-        Me.TelnoToButton1.TelnoToButtonType = TelnoTo.Framework.UIControls.PropertyListBAS.ENUM_BUTTONTYPE.BUTTON_NONE
-        Me.TelnoToButton1.TelnoToDataProtect = TelnoTo.Framework.UIControls.PropertyListBAS.ENUM_TRUEFALSE.TELNOTO_FALSE
-        Me.TelnoToButton1.TelnoToDataType = TelnoTo.Framework.UIControls.PropertyListBAS.ENUM_PROTECTDATA.DATATYPE_NONE
-        Me.TelnoToButton1.TelnoToUseFontStyle = TelnoTo.Framework.UIControls.PropertyListBAS.ENUM_TRUEFALSE.TELNOTO_TRUE
-        Me.TelnoToButton1.TelnoToUseTelnoToStyle = TelnoTo.Framework.UIControls.PropertyListBAS.ENUM_TRUEFALSE.TELNOTO_FALSE
+        Me.TelnoToButton1.TelnoToBindDTL = TelnoTo.Framework.UIControls.PropertyListBAS.ENUM_BINDDETAIL.NONE
+        Me.TelnoToButton1.TelnoToBindMaster = TelnoTo.Framework.UIControls.PropertyListBAS.ENUM_BINDMASTER.NONE
+        Me.TelnoToButton1.TelnoToButtonAutoSize = TelnoTo.Framework.UIControls.PropertyListBAS.ENUM_TRUEFALSE.TRUE
+        Me.TelnoToButton1.TelnoToButtonType = TelnoTo.Framework.UIControls.PropertyListBAS.ENUM_BUTTONTYPE.NONE
+        Me.TelnoToButton1.TelnoToDataProtect = TelnoTo.Framework.UIControls.PropertyListBAS.ENUM_TRUEFALSE.FALSE
+        Me.TelnoToButton1.TelnoToDataType = TelnoTo.Framework.UIControls.PropertyListBAS.ENUM_PROTECTDATA.NONE
+        Me.TelnoToButton1.TelnoToUseFontStyle = TelnoTo.Framework.UIControls.PropertyListBAS.ENUM_TRUEFALSE.TRUE
+        Me.TelnoToButton1.TelnoToUseTelnoToStyle = TelnoTo.Framework.UIControls.PropertyListBAS.ENUM_TRUEFALSE.FALSE
         Me.TelnoToButton1.Name = "TelnoToButton1"
         Me.TelnoToButton1.Size = New System.Drawing.Size(40, 28)
         Me.TelnoToButton1.StyleLibraryName = "None"
@@ -292,14 +292,14 @@ Partial Class Form3
         Appearance9.Image = CType(resources.GetObject("Appearance9.Image"), Object)
         Me.TelnoToFormManager1.FormStyleSettings.DefaultCaptionButtonsAppearances.MaximizeButtonAppearances.Appearance = Appearance9
         Me.TelnoToFormManager1.FormStyleSettings.Style = Infragistics.Win.UltraWinForm.UltraFormStyle.Format1
-        Me.TelnoToFormManager1.TelnoToBindDTL = TelnoTo.Framework.UIControls.PropertyListBAS.ENUM_BINDDETAIL.BIND_NONE
-        Me.TelnoToFormManager1.TelnoToBindMaster = TelnoTo.Framework.UIControls.PropertyListBAS.ENUM_BINDMASTER.BIND_NONE
-        Me.TelnoToFormManager1.TelnoToDataProtect = TelnoTo.Framework.UIControls.PropertyListBAS.ENUM_TRUEFALSE.TELNOTO_FALSE
-        Me.TelnoToFormManager1.TelnoToDataType = TelnoTo.Framework.UIControls.PropertyListBAS.ENUM_PROTECTDATA.DATATYPE_NONE
-        Me.TelnoToFormManager1.TelnoToUseEffectForm = TelnoTo.Framework.UIControls.PropertyListBAS.ENUM_USEEFFECT.EFFECT_NONE
-        Me.TelnoToFormManager1.TelnoToUseESCCloseForm = TelnoTo.Framework.UIControls.PropertyListBAS.ENUM_TRUEFALSE.TELNOTO_TRUE
-        Me.TelnoToFormManager1.TelnoToUseFontStyle = TelnoTo.Framework.UIControls.PropertyListBAS.ENUM_TRUEFALSE.TELNOTO_FALSE
-        Me.TelnoToFormManager1.TelnoToUseTelnoToStyle = TelnoTo.Framework.UIControls.PropertyListBAS.ENUM_TRUEFALSE.TELNOTO_TRUE
+        Me.TelnoToFormManager1.TelnoToBindDTL = TelnoTo.Framework.UIControls.PropertyListBAS.ENUM_BINDDETAIL.NONE
+        Me.TelnoToFormManager1.TelnoToBindMaster = TelnoTo.Framework.UIControls.PropertyListBAS.ENUM_BINDMASTER.NONE
+        Me.TelnoToFormManager1.TelnoToDataProtect = TelnoTo.Framework.UIControls.PropertyListBAS.ENUM_TRUEFALSE.FALSE
+        Me.TelnoToFormManager1.TelnoToDataType = TelnoTo.Framework.UIControls.PropertyListBAS.ENUM_PROTECTDATA.NONE
+        Me.TelnoToFormManager1.TelnoToUseEffectForm = TelnoTo.Framework.UIControls.PropertyListBAS.ENUM_USEEFFECT.FALSE
+        Me.TelnoToFormManager1.TelnoToUseESCCloseForm = TelnoTo.Framework.UIControls.PropertyListBAS.ENUM_TRUEFALSE.TRUE
+        Me.TelnoToFormManager1.TelnoToUseFontStyle = TelnoTo.Framework.UIControls.PropertyListBAS.ENUM_TRUEFALSE.FALSE
+        Me.TelnoToFormManager1.TelnoToUseTelnoToStyle = TelnoTo.Framework.UIControls.PropertyListBAS.ENUM_TRUEFALSE.TRUE
         '
         '_Form3_UltraFormManager_Dock_Area_Right
         '

@@ -57,14 +57,14 @@ Partial Class Form5
         Appearance2.Cursor = System.Windows.Forms.Cursors.Default
         Me.TelnoToLabel1.HotTrackAppearance = Appearance2
         Me.TelnoToLabel1.Location = New System.Drawing.Point(108, 81)
-        Me.TelnoToLabel1.TelnoToDataProtect = TelnoTo.Framework.UIControls.PropertyListBAS.ENUM_TRUEFALSE.ENUM_FALSE
-        Me.TelnoToLabel1.TelnoToDataType = TelnoTo.Framework.UIControls.PropertyListBAS.ENUM_PROTECTDATA.DEFAULT
+        Me.TelnoToLabel1.TelnoToDataProtect = TelnoTo.Framework.UIControls.PropertyListBAS.ENUM_TRUEFALSE.FALSE
+        Me.TelnoToLabel1.TelnoToDataType = TelnoTo.Framework.UIControls.PropertyListBAS.ENUM_PROTECTDATA.NONE
         Me.TelnoToLabel1.TelnoToHelpColor = TelnoTo.Framework.UIControls.PropertyListBAS.ENUM_COMMONCOLOR.LightSkyBlue
-        Me.TelnoToLabel1.TelnoToLabelStyle = TelnoTo.Framework.UIControls.PropertyListBAS.ENUM_LABELSTYLE.DEFAULT
-        Me.TelnoToLabel1.TelnoToLabelType = TelnoTo.Framework.UIControls.PropertyListBAS.ENUM_LABELTYPE.DEFAULT
-        Me.TelnoToLabel1.TelnoToUseAutoSize = TelnoTo.Framework.UIControls.PropertyListBAS.ENUM_LABELAUTOSIZE.DEFAULT
-        Me.TelnoToLabel1.TelnoToUseFontStyle = TelnoTo.Framework.UIControls.PropertyListBAS.ENUM_TRUEFALSE.ENUM_TRUE
-        Me.TelnoToLabel1.TelnoToUseTelnoToStyle = TelnoTo.Framework.UIControls.PropertyListBAS.ENUM_TRUEFALSE.DEFAULT
+        Me.TelnoToLabel1.TelnoToLabelStyle = TelnoTo.Framework.UIControls.PropertyListBAS.ENUM_LABELSTYLE.LABEL
+        Me.TelnoToLabel1.TelnoToLabelType = TelnoTo.Framework.UIControls.PropertyListBAS.ENUM_LABELTYPE.NONE
+        Me.TelnoToLabel1.TelnoToUseAutoSize = TelnoTo.Framework.UIControls.PropertyListBAS.ENUM_LABELAUTOSIZE.NONE
+        Me.TelnoToLabel1.TelnoToUseFontStyle = TelnoTo.Framework.UIControls.PropertyListBAS.ENUM_TRUEFALSE.TRUE
+        Me.TelnoToLabel1.TelnoToUseTelnoToStyle = TelnoTo.Framework.UIControls.PropertyListBAS.ENUM_TRUEFALSE.NONE
         Me.TelnoToLabel1.Name = "TelnoToLabel1"
         Me.TelnoToLabel1.Size = New System.Drawing.Size(69, 30)
         Me.TelnoToLabel1.TabIndex = 0
@@ -89,12 +89,12 @@ Partial Class Form5
         Appearance6.Image = CType(resources.GetObject("Appearance6.Image"), Object)
         Me.TelnoToFormManager1.FormStyleSettings.CaptionButtonsAppearances.MinimizeButtonAppearances.Appearance = Appearance6
         Me.TelnoToFormManager1.FormStyleSettings.Style = CType(9, Infragistics.Win.UltraWinForm.UltraFormStyle)
-        Me.TelnoToFormManager1.TelnoToDataProtect = TelnoTo.Framework.UIControls.PropertyListBAS.ENUM_TRUEFALSE.DEFAULT
-        Me.TelnoToFormManager1.TelnoToDataType = TelnoTo.Framework.UIControls.PropertyListBAS.ENUM_PROTECTDATA.DEFAULT
-        Me.TelnoToFormManager1.TelnoToUseEffectForm = TelnoTo.Framework.UIControls.PropertyListBAS.ENUM_USEEFFECT.ENUM_FALSE
-        Me.TelnoToFormManager1.TelnoToUseESCCloseForm = TelnoTo.Framework.UIControls.PropertyListBAS.ENUM_TRUEFALSE.ENUM_TRUE
-        Me.TelnoToFormManager1.TelnoToUseFontStyle = TelnoTo.Framework.UIControls.PropertyListBAS.ENUM_TRUEFALSE.DEFAULT
-        Me.TelnoToFormManager1.TelnoToUseTelnoToStyle = TelnoTo.Framework.UIControls.PropertyListBAS.ENUM_TRUEFALSE.ENUM_TRUE
+        Me.TelnoToFormManager1.TelnoToDataProtect = TelnoTo.Framework.UIControls.PropertyListBAS.ENUM_TRUEFALSE.NONE
+        Me.TelnoToFormManager1.TelnoToDataType = TelnoTo.Framework.UIControls.PropertyListBAS.ENUM_PROTECTDATA.NONE
+        Me.TelnoToFormManager1.TelnoToUseEffectForm = TelnoTo.Framework.UIControls.PropertyListBAS.ENUM_USEEFFECT.FALSE
+        Me.TelnoToFormManager1.TelnoToUseESCCloseForm = TelnoTo.Framework.UIControls.PropertyListBAS.ENUM_TRUEFALSE.TRUE
+        Me.TelnoToFormManager1.TelnoToUseFontStyle = TelnoTo.Framework.UIControls.PropertyListBAS.ENUM_TRUEFALSE.NONE
+        Me.TelnoToFormManager1.TelnoToUseTelnoToStyle = TelnoTo.Framework.UIControls.PropertyListBAS.ENUM_TRUEFALSE.TRUE
         '
         'Form5_Fill_Panel
         '
@@ -160,12 +160,12 @@ Partial Class Form5
         'TelnoToPanel1
         '
         Me.TelnoToPanel1.Location = New System.Drawing.Point(305, 81)
-        Me.TelnoToPanel1.TelnoToDataProtect = TelnoTo.Framework.UIControls.PropertyListBAS.ENUM_TRUEFALSE.DEFAULT
-        Me.TelnoToPanel1.TelnoToDataType = TelnoTo.Framework.UIControls.PropertyListBAS.ENUM_PROTECTDATA.DEFAULT
+        Me.TelnoToPanel1.TelnoToDataProtect = TelnoTo.Framework.UIControls.PropertyListBAS.ENUM_TRUEFALSE.NONE
+        Me.TelnoToPanel1.TelnoToDataType = TelnoTo.Framework.UIControls.PropertyListBAS.ENUM_PROTECTDATA.NONE
         Me.TelnoToPanel1.TelnoToPanelTitle = ""
-        Me.TelnoToPanel1.TelnoToPanelType = TelnoTo.Framework.UIControls.PropertyListBAS.ENUM_PANEL.DEFAULT
-        Me.TelnoToPanel1.TelnoToUseFontStyle = TelnoTo.Framework.UIControls.PropertyListBAS.ENUM_TRUEFALSE.DEFAULT
-        Me.TelnoToPanel1.TelnoToUseTelnoToStyle = TelnoTo.Framework.UIControls.PropertyListBAS.ENUM_TRUEFALSE.DEFAULT
+        Me.TelnoToPanel1.TelnoToPanelType = TelnoTo.Framework.UIControls.PropertyListBAS.ENUM_PANEL.NONE
+        Me.TelnoToPanel1.TelnoToUseFontStyle = TelnoTo.Framework.UIControls.PropertyListBAS.ENUM_TRUEFALSE.NONE
+        Me.TelnoToPanel1.TelnoToUseTelnoToStyle = TelnoTo.Framework.UIControls.PropertyListBAS.ENUM_TRUEFALSE.NONE
         Me.TelnoToPanel1.Name = "TelnoToPanel1"
         Me.TelnoToPanel1.Size = New System.Drawing.Size(200, 100)
         Me.TelnoToPanel1.TabIndex = 1
