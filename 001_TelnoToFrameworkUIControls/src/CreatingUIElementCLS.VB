@@ -16,7 +16,7 @@ Public Class CreatingUIElementCLS
         Dim tabGroupUIElement As Infragistics.Win.UltraWinTabs.TabGroupUIElement
 
         Select Case meControl
-            Case mLControls.ENUM_CONTROL.RIBBONTOOLBAR, mLControls.ENUM_CONTROL.TAB
+            Case mLControls.ENUM_CONTROL.RIBBONTOOLBAR, mLControls.ENUM_CONTROL.TOOLBAR
                 If meControl = mLControls.ENUM_CONTROL.RIBBONTOOLBAR Then
 
                     ribbonTabItemUIElement = TryCast(parent, RibbonTabItemUIElement)
@@ -31,7 +31,7 @@ Public Class CreatingUIElementCLS
                 If Not qatQuickCustomizeToolUIElement Is Nothing Then
                     qatQuickCustomizeToolUIElement.Rect = New Rectangle(qatQuickCustomizeToolUIElement.Rect.X, qatQuickCustomizeToolUIElement.Rect.Y, 0, 0) 'Hide QAT Down Arrow
                 End If
-            Case mLControls.ENUM_CONTROL.TABGROUP
+            Case mLControls.ENUM_CONTROL.DOCKINGMGR
                 tabGroupUIElement = TryCast(parent, Infragistics.Win.UltraWinTabs.TabGroupUIElement)
 
                 If Not tabGroupUIElement Is Nothing Then

@@ -343,6 +343,9 @@ Public Class TelnoToRibbonToolbarMng
     ''' Holds the instance of the toolfactory class which provides instances of the Custom<i>xxx</i>Tool classes
     ''' </summary>
     Private Shared moToolFactory As ToolFactory
+    Shared Sub New()
+        moToolFactory = New ToolFactory()
+    End Sub
 
 
     ''' <summary>

@@ -141,6 +141,9 @@ Public Class TelnoToToolbarsManager
     End Sub
 
     Private Shared moToolFactory As ToolFactory
+    Shared Sub New()
+        moToolFactory = New ToolFactory()
+    End Sub
     ''' <summary>
     ''' Tool provider for the custom tool types. Each GUID registered in the constructor needs a
     ''' matching branch in CreateToolInstance, or that type is created as Nothing.
