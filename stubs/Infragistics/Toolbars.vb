@@ -421,12 +421,14 @@ Namespace Infragistics.Win.UltraWinToolbars
         Protected Overrides Sub InsertItem(index As Integer, item As RibbonGroup)
             MyBase.InsertItem(index, item)
             item.Tab = moTab
+            If moTab.Ribbon IsNot Nothing Then moTab.Ribbon.Manager.InvalidateControls()
         End Sub
 
         Protected Overrides Sub RemoveItem(index As Integer)
             Dim item As RibbonGroup = Me(index)
             MyBase.RemoveItem(index)
             If item.Tab Is moTab Then item.Tab = Nothing
+            If moTab.Ribbon IsNot Nothing Then moTab.Ribbon.Manager.InvalidateControls()
         End Sub
 
         Protected Overrides Sub ClearItems()
@@ -791,6 +793,7 @@ Namespace Infragistics.Win.UltraWinToolbars
         Private moManager As UltraToolbarsManager
         Private moTabs As TabControl
         Private mbShowing As Boolean
+        Private mbSelecting As Boolean
 
         Public Property InitialResizeAreaExtent As Integer
 
@@ -824,6 +827,7 @@ Namespace Infragistics.Win.UltraWinToolbars
             End Get
         End Property
 
+        ''' <summary>Shows a page for each ribbon tab, with a box for each of its groups.</summary>
         Friend Sub ShowRibbon()
             Dim ribbon As Ribbon = If(moManager Is Nothing, Nothing, moManager.Ribbon)
             If meDockedPosition <> DockedPosition.Top OrElse ribbon Is Nothing OrElse Not ribbon.Visible Then
@@ -836,10 +840,24 @@ Namespace Infragistics.Win.UltraWinToolbars
                 Controls.Add(moTabs)
             End If
             mbShowing = True
-            moTabs.TabPages.Clear()
-            For Each tab As RibbonTab In ribbon.Tabs
-                moTabs.TabPages.Add(New TabPage(tab.Caption) With {.Tag = tab})
-                If tab Is ribbon.SelectedTab Then moTabs.SelectedIndex = moTabs.TabPages.Count - 1
+            If Not moTabs.TabPages.Cast(Of TabPage)().Select(Function(page) page.Tag).SequenceEqual(ribbon.Tabs) Then
+                moTabs.TabPages.Clear()
+                For Each tab As RibbonTab In ribbon.Tabs
+                    moTabs.TabPages.Add(New TabPage() With {.Tag = tab})
+                Next
+            End If
+            For Each page As TabPage In moTabs.TabPages
+                Dim tab As RibbonTab = CType(page.Tag, RibbonTab)
+                page.Text = tab.Caption
+                For Each box As Control In page.Controls.Cast(Of Control)().ToList()
+                    box.Dispose()
+                Next
+                For Each group As RibbonGroup In tab.Groups
+                    Dim box As New GroupBox() With {.Text = group.Caption, .Dock = DockStyle.Left, .Width = 160}
+                    page.Controls.Add(box)
+                    box.BringToFront()
+                Next
+                If tab Is ribbon.SelectedTab AndAlso Not mbSelecting Then moTabs.SelectedTab = page
             Next
             mbShowing = False
             moTabs.Visible = True
@@ -849,7 +867,9 @@ Namespace Infragistics.Win.UltraWinToolbars
         Private Sub TabPageSelected(sender As Object, e As EventArgs)
             If mbShowing OrElse moTabs.SelectedTab Is Nothing Then Return
             Dim tab As RibbonTab = CType(moTabs.SelectedTab.Tag, RibbonTab)
+            mbSelecting = True
             moManager.Ribbon.SelectedTab = tab
+            mbSelecting = False
             If moManager.Ribbon.SelectedTab IsNot tab Then ShowRibbon()
         End Sub
     End Class
