@@ -141,6 +141,23 @@ Public Class ToolbarsTests
         End Using
     End Sub
 
+    ''' <summary>(D) Tabs the designer already has are kept; at run time no default tab is made.</summary>
+    <Fact>
+    Public Sub DefaultTabsOnlyForADesignerWithoutTabs()
+        Using c As New DesignContainer(), m As New TelnoToRibbonToolbarMng()
+            c.Add(m)
+            m.Ribbon.Tabs.Add(New RibbonTab("mine"))
+            m.TelnoToUseTelnoToStyle = PropertyListBAS.ENUM_TRUEFALSE.TRUE
+            Assert.Equal("mine", m.Ribbon.Tabs.Single().Key)
+            Assert.True(m.Ribbon.Visible)
+        End Using
+        Using m As New TelnoToRibbonToolbarMng()
+            m.TelnoToUseTelnoToStyle = PropertyListBAS.ENUM_TRUEFALSE.TRUE
+            Assert.Empty(m.Ribbon.Tabs)
+            Assert.False(m.Ribbon.Visible)
+        End Using
+    End Sub
+
     <Fact>
     Public Sub RibbonStyleAtEndInitWithoutTabsThrows()
         Using m As New TelnoToRibbonToolbarMng()
