@@ -113,11 +113,6 @@ Namespace Infragistics.Win.UltraWinToolbars
             Tools = New RootToolsCollection()
         End Sub
 
-        Public Sub New(container As IContainer)
-            Me.New()
-            container.Add(Me)
-        End Sub
-
         ''' <summary>Keeps the provider that makes the tools of a custom type; False when the id has one already.</summary>
         Public Shared Function RegisterCustomToolType(provider As IToolProvider, toolID As Guid, name As String, typeName As String) As Boolean
             SyncLock moProviders
@@ -307,10 +302,6 @@ Namespace Infragistics.Win.UltraWinToolbars
         ''' <summary>Opens the menu unless a BeforeApplicationMenuDropDown handler cancels it.</summary>
         Public Sub DropDown()
             If moRibbon.Manager.RaiseBeforeApplicationMenuDropDown() Then _IsDroppedDown = True
-        End Sub
-
-        Public Sub CloseUp()
-            _IsDroppedDown = False
         End Sub
     End Class
 
@@ -513,7 +504,7 @@ Namespace Infragistics.Win.UltraWinToolbars
 
     ''' <summary>An appearance of a tool for one image size.</summary>
     Public Class ToolAppearances
-        Public ReadOnly Property Appearance As New Appearance()
+        Public Property Appearance As New Appearance()
     End Class
 
     ''' <summary>Settings shared by a root tool and all its instances, with the extra slots of derived tool types.</summary>
@@ -527,8 +518,8 @@ Namespace Infragistics.Win.UltraWinToolbars
         Friend Function Copy() As SharedProps
             Dim result As New SharedProps()
             result.Caption = Caption
-            result.AppearancesLarge.Appearance.ForeColor = AppearancesLarge.Appearance.ForeColor
-            result.AppearancesSmall.Appearance.ForeColor = AppearancesSmall.Appearance.ForeColor
+            result.AppearancesLarge.Appearance = CType(AppearancesLarge.Appearance.Clone(), Appearance)
+            result.AppearancesSmall.Appearance = CType(AppearancesSmall.Appearance.Clone(), Appearance)
             If moExtra IsNot Nothing Then
                 result.moExtra = New Infragistics.Shared.SubObjectBase(moExtra.Length - 1) {}
                 For index As Integer = 0 To moExtra.Length - 1
@@ -584,13 +575,6 @@ Namespace Infragistics.Win.UltraWinToolbars
         Public ReadOnly Property IsRootTool As Boolean
             Get
                 Return Not TypeOf moParentCollection Is ToolsCollection
-            End Get
-        End Property
-
-        ''' <summary>The collection that holds the tool.</summary>
-        Public ReadOnly Property ParentCollection As ToolsCollectionBase
-            Get
-                Return moParentCollection
             End Get
         End Property
 
@@ -818,13 +802,6 @@ Namespace Infragistics.Win.UltraWinToolbars
                 If moManager IsNot Nothing Then moManager.AttachDockArea(Me, True)
                 ShowRibbon()
             End Set
-        End Property
-
-        ''' <summary>The pages that show the ribbon's tabs (Nothing until a visible ribbon is shown).</summary>
-        Public ReadOnly Property RibbonTabPages As TabControl
-            Get
-                Return moTabs
-            End Get
         End Property
 
         ''' <summary>Shows a page for each ribbon tab, with a box for each of its groups.</summary>
