@@ -65,6 +65,7 @@ Namespace Infragistics.Win.UltraWinEditors
         Implements ISupportInitialize
 
         Private meStyle As EditCheckStyle
+        Private meToldState As CheckState
 
         Public Shadows Property Appearance As Appearance = New Appearance()
         Public Property CheckedAppearance As Appearance = New Appearance()
@@ -82,6 +83,21 @@ Namespace Infragistics.Win.UltraWinEditors
                 MyBase.Appearance = If(value = EditCheckStyle.Button, System.Windows.Forms.Appearance.Button, System.Windows.Forms.Appearance.Normal)
             End Set
         End Property
+
+        ''' <summary>
+        ''' CheckStateChanged comes with every change of the check state, also when Checked is set
+        ''' (Mono's CheckBox then raises only CheckedChanged); each change is told once.
+        ''' </summary>
+        Protected Overrides Sub OnCheckedChanged(e As EventArgs)
+            MyBase.OnCheckedChanged(e)
+            If CheckState <> meToldState Then OnCheckStateChanged(EventArgs.Empty)
+        End Sub
+
+        Protected Overrides Sub OnCheckStateChanged(e As EventArgs)
+            If CheckState = meToldState Then Return
+            meToldState = CheckState
+            MyBase.OnCheckStateChanged(e)
+        End Sub
 
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
             OnBeginInit()
@@ -441,6 +457,22 @@ Namespace Infragistics.Win.UltraWinMaskedEdit
             Set(value As UIElementBorderStyle)
                 meBorderStyle = value
                 MyBase.BorderStyle = UltraWinEditors.EditorLook.ToBorderStyle(value)
+            End Set
+        End Property
+
+        ''' <summary>The literals and the typed characters of the mask; places not yet typed are left out.</summary>
+        Public Overrides Property Text As String
+            Get
+                Dim provider As MaskedTextProvider = MaskedTextProvider
+                If provider Is Nothing OrElse provider.MaskFull Then Return MyBase.Text
+                Dim held As New System.Text.StringBuilder()
+                For i As Integer = 0 To provider.Length - 1
+                    If Not provider.IsAvailablePosition(i) Then held.Append(provider(i))
+                Next
+                Return held.ToString()
+            End Get
+            Set(value As String)
+                MyBase.Text = value
             End Set
         End Property
 
