@@ -165,14 +165,14 @@ Namespace Infragistics.Win.UltraWinEditors
             For Each item As ValueListItem In moItems
                 Dim radio As New RadioButton() With {.Text = item.ToString(), .Tag = item, .AutoSize = True,
                     .Checked = (item.CheckState = CheckState.Checked)}
-                If y > 2 AndAlso y + radio.PreferredSize.Height > ClientSize.Height Then
+                Controls.Add(radio)
+                If y > 2 AndAlso y + radio.Height > ClientSize.Height Then
                     x += widest + 6 : y = 2 : widest = 0
                 End If
                 radio.Location = New Point(x, y)
-                y += radio.PreferredSize.Height
-                widest = Math.Max(widest, radio.PreferredSize.Width)
+                y += radio.Height
+                widest = Math.Max(widest, radio.Width)
                 AddHandler radio.CheckedChanged, AddressOf OptionCheckedChanged
-                Controls.Add(radio)
             Next
         End Sub
 
