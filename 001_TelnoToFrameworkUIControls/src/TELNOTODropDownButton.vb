@@ -6,11 +6,10 @@ Public Class TelnoToDropDownButton
     Implements iTelnoToControlProperty
 
     ''' <summary>
-    ''' The choice is made from the stored TelnoToUseFontStyle value, not from peFontStyle.
     ''' Only TRUE sets the house font at 10 points; other values leave the font as it is.
     ''' </summary>
     Public Sub TelnoToSetFontStyle(peFontStyle As PropertyListBAS.ENUM_TRUEFALSE) Implements iTelnoToControlProperty.TelnoToSetFontStyle
-        If meUseFontStyle = PropertyListBAS.ENUM_TRUEFALSE.TRUE Then
+        If peFontStyle = PropertyListBAS.ENUM_TRUEFALSE.TRUE Then
             Appearance.FontData.Name = "맑은 고딕"
             Appearance.FontData.SizeInPoints = 10
         End If

@@ -140,8 +140,8 @@ Public Class TelnoToButton
                 loSize.Height = BTN_HEIGHT_SIZE
             End Using
         End If
-        TelnoToSetButtonType()
         Me.Size = loSize
+        TelnoToSetButtonType()
     End Sub
 
     ''' <summary>
