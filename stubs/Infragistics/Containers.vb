@@ -3,6 +3,18 @@
 ' they inherit; settings are kept so they read back. The dock manager is in ContainersDock.vb.
 
 Namespace Infragistics.Win
+    Partial Public Class FontData
+        ''' <summary>Bold as its name ("True", "False" or "Default"), as the designers write it.</summary>
+        Public Property BoldAsString As String
+            Get
+                Return Bold.ToString()
+            End Get
+            Set(value As String)
+                Bold = CType([Enum].Parse(GetType(DefaultableBoolean), value, True), DefaultableBoolean)
+            End Set
+        End Property
+    End Class
+
     ''' <summary>How the stand-in controls show an element border style with a Windows Forms border.</summary>
     Friend Module ContainerBorders
         Function ToWinForms(style As UIElementBorderStyle, defaultStyle As BorderStyle) As BorderStyle

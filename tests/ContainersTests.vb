@@ -1,0 +1,255 @@
+Imports System.ComponentModel
+Imports Infragistics.Win
+Imports TelnoTo.Framework.UIControls
+
+''' <summary>Containers, managers, lists and schedule controls of the library.</summary>
+Public Class ContainersTests
+    Private Const HOUSE_FONT As String = "맑은 고딕"
+
+#Region "Design-time site"
+    ''' <summary>A container whose sites report DesignMode, as the form designer's do.</summary>
+    Private Class DesignContainer
+        Inherits Container
+        Protected Overrides Function CreateSite(component As IComponent, name As String) As ISite
+            Return New DesignSite(component, Me, name)
+        End Function
+    End Class
+
+    Private Class DesignSite
+        Implements ISite
+        Private ReadOnly moComponent As IComponent
+        Private ReadOnly moContainer As IContainer
+        Public Sub New(component As IComponent, container As IContainer, name As String)
+            moComponent = component
+            moContainer = container
+            Me.Name = name
+        End Sub
+        Public ReadOnly Property Component As IComponent Implements ISite.Component
+            Get
+                Return moComponent
+            End Get
+        End Property
+        Public ReadOnly Property Container As IContainer Implements ISite.Container
+            Get
+                Return moContainer
+            End Get
+        End Property
+        Public ReadOnly Property DesignMode As Boolean Implements ISite.DesignMode
+            Get
+                Return True
+            End Get
+        End Property
+        Public Property Name As String Implements ISite.Name
+        Public Function GetService(serviceType As Type) As Object Implements IServiceProvider.GetService
+            Return Nothing
+        End Function
+    End Class
+#End Region
+
+#Region "Schedule"
+    <Fact>
+    Public Sub CalendarInfoStyleTurnsOffAllDayEvents()
+        Using info As New TelnoToCalendarInfo()
+            info.TelnoToUseTelnoToStyle = PropertyListBAS.ENUM_TRUEFALSE.FALSE
+            Assert.True(info.AllowAllDayEvents)
+            info.TelnoToUseTelnoToStyle = PropertyListBAS.ENUM_TRUEFALSE.TRUE
+            Assert.False(info.AllowAllDayEvents)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub CalendarLookStyleAndDayHeaderFont()
+        Using look As New TelnoToCalendarLook()
+            look.TelnoToUseTelnoToStyle = PropertyListBAS.ENUM_TRUEFALSE.TRUE
+            Assert.Equal(Color.White, look.DayAppearance.BackColor)
+            Assert.Equal(Color.Silver, look.DayAppearance.BorderColor)
+            Assert.Equal(Color.Silver, look.TodayHeaderAppearance.BackColor)
+            Assert.Equal(Color.FromArgb(&HEB, &HEB, &HEB), look.DayOfWeekHeaderAppearance.BackColor)
+            Assert.Equal(Color.Red, look.DaysOfWeekLook(Infragistics.Win.UltraWinSchedule.DayOfWeekEnum.Sunday).Appearance.ForeColor)
+            Assert.Equal(Color.Empty, look.DaysOfWeekLook(Infragistics.Win.UltraWinSchedule.DayOfWeekEnum.Saturday).Appearance.ForeColor)
+
+            look.TelnoToUseFontStyle = PropertyListBAS.ENUM_TRUEFALSE.TRUE
+            Assert.Equal(HOUSE_FONT, look.DayHeaderAppearance.FontData.Name)
+            Assert.Equal(10.0F, look.DayHeaderAppearance.FontData.SizeInPoints)
+            Assert.Equal(DefaultableBoolean.True, look.DayHeaderAppearance.FontData.Bold)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub DayViewColoursAreSetOnlyInTheDesigner()
+        Using container As New DesignContainer(), designed As New TelnoToDayView(), running As New TelnoToDayView()
+            container.Add(designed)
+            designed.TelnoToUseTelnoToStyle = PropertyListBAS.ENUM_TRUEFALSE.TRUE
+            Assert.Equal(Color.FromArgb(212, 235, 243), designed.SelectedTimeSlotAppearance.BackColor)
+            Assert.Equal(Color.White, designed.WorkingHourTimeSlotAppearance.BackColor)
+            Assert.Equal(Color.FromArgb(224, 224, 224), designed.Appearance.BorderColor)
+
+            running.TelnoToUseTelnoToStyle = PropertyListBAS.ENUM_TRUEFALSE.TRUE
+            Assert.Equal(Color.Empty, running.SelectedTimeSlotAppearance.BackColor)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub MonthViewStyleAndFont()
+        Using view As New TelnoToMonthViewSingle()
+            view.TelnoToUseTelnoToStyle = PropertyListBAS.ENUM_TRUEFALSE.TRUE
+            view.TelnoToUseFontStyle = PropertyListBAS.ENUM_TRUEFALSE.TRUE
+            Assert.Equal(UIElementBorderStyle.Solid, view.BorderStyle)
+            Assert.Equal(Infragistics.Win.UltraWinSchedule.WeekendDisplayStyleEnum.Compressed, view.WeekendDisplayStyle)
+            Assert.Equal(Infragistics.Win.UltraWinSchedule.DayDisplayStyleEnum.SingleLetter, view.DayOfWeekHeaderDisplayStyle)
+            Assert.Equal(HOUSE_FONT, view.Appearance.FontData.Name)
+            Assert.Equal(DefaultableBoolean.True, view.Appearance.FontData.Bold)
+        End Using
+    End Sub
+#End Region
+
+#Region "Tabs, explorer bar, tree, tooltips"
+    <Fact>
+    Public Sub TabControlStyleAndFont()
+        Using tabs As New TelnoToTabControl()
+            tabs.TelnoToUseTelnoToStyle = PropertyListBAS.ENUM_TRUEFALSE.TRUE
+            tabs.TelnoToUseFontStyle = PropertyListBAS.ENUM_TRUEFALSE.TRUE
+            Assert.Equal(Infragistics.Win.UltraWinTabControl.UltraTabControlStyle.VisualStudio2012, tabs.Style)
+            Assert.Equal(2, tabs.InterTabSpacing)
+            Assert.Equal(HOUSE_FONT, tabs.Appearance.FontData.Name)
+            Assert.Equal(9.0F, tabs.Appearance.FontData.SizeInPoints)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub TabControlFalseRevertsToOffice2003AndNoneKeepsTheStyle()
+        Using tabs As New TelnoToTabControl()
+            tabs.TelnoToUseTelnoToStyle = PropertyListBAS.ENUM_TRUEFALSE.TRUE
+            tabs.TelnoToUseTelnoToStyle = PropertyListBAS.ENUM_TRUEFALSE.NONE
+            Assert.Equal(Infragistics.Win.UltraWinTabControl.UltraTabControlStyle.VisualStudio2012, tabs.Style)
+            tabs.TelnoToUseTelnoToStyle = PropertyListBAS.ENUM_TRUEFALSE.FALSE
+            Assert.Equal(Infragistics.Win.UltraWinTabControl.UltraTabControlStyle.Office2003, tabs.Style)
+            Assert.Equal(0, tabs.InterTabSpacing)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub TabbedMdiManagerStyleAndFont()
+        Using manager As New TelnoToTabbedMdiManager()
+            manager.TelnoToUseTelnoToStyle = PropertyListBAS.ENUM_TRUEFALSE.TRUE
+            Assert.Equal(Infragistics.Win.UltraWinTabs.TabStyle.VisualStudio2010, manager.TabGroupSettings.TabStyle)
+            Assert.Equal(2, manager.TabGroupSettings.InterTabSpacing)
+            Assert.Equal(DefaultableBoolean.True, manager.TabSettings.HotTrack)
+            Assert.Equal(Color.FromArgb(214, 214, 214), manager.TabSettings.TabAppearance.BackColor)
+            Assert.Equal(Color.White, manager.TabSettings.SelectedTabAppearance.BackColor2)
+            Assert.Equal(Color.White, manager.Appearance.BackColor)
+
+            manager.TelnoToUseFontStyle = PropertyListBAS.ENUM_TRUEFALSE.TRUE
+            Assert.Equal(HOUSE_FONT, manager.Appearance.FontData.Name)
+            Assert.Equal(DefaultableBoolean.True, manager.TabSettings.ActiveTabAppearance.FontData.Bold)
+            Assert.Equal(Color.FromArgb(50, 50, 50), manager.TabSettings.ActiveTabAppearance.ForeColor)
+            Assert.Equal(Color.FromArgb(122, 122, 122), manager.TabSettings.SelectedTabAppearance.ForeColor)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ExplorerBarStyleAndFont()
+        Using bar As New TelnoToExplorerBar()
+            bar.TelnoToUseTelnoToStyle = PropertyListBAS.ENUM_TRUEFALSE.TRUE
+            Assert.Equal(Color.White, bar.Appearance.BackColor)
+            Assert.Equal(PropertyListBAS.TELNOTO_BORDERCOLOR, bar.Appearance.BorderColor)
+            Assert.Equal(UIElementBorderStyle.Rounded1, bar.BorderStyle)
+            Assert.Equal(DefaultableBoolean.False, bar.UseOsThemes)
+
+            bar.TelnoToUseFontStyle = PropertyListBAS.ENUM_TRUEFALSE.TRUE
+            Assert.Equal(HOUSE_FONT, bar.Appearance.FontData.Name)
+            bar.TelnoToUseFontStyle = PropertyListBAS.ENUM_TRUEFALSE.FALSE
+            Assert.Null(bar.Appearance.FontData.Name)
+            Assert.Equal(0.0F, bar.Appearance.FontData.SizeInPoints)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub TreeBorderFollowsTheStyleAndFontIsTheHouseFont()
+        Using tree As New TelnoToTree()
+            tree.TelnoToUseTelnoToStyle = PropertyListBAS.ENUM_TRUEFALSE.TRUE
+            Assert.Equal(UIElementBorderStyle.None, tree.BorderStyle)
+            tree.TelnoToUseTelnoToStyle = PropertyListBAS.ENUM_TRUEFALSE.FALSE
+            Assert.Equal(UIElementBorderStyle.Default, tree.BorderStyle)
+
+            tree.TelnoToUseFontStyle = PropertyListBAS.ENUM_TRUEFALSE.TRUE
+            Assert.Equal(HOUSE_FONT, tree.Appearance.FontData.Name)
+            Assert.Equal(9.0F, tree.Appearance.FontData.SizeInPoints)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ToolTipManagerStyleAndFont()
+        Using manager As New TelnoToToolTipManager()
+            manager.TelnoToUseTelnoToStyle = PropertyListBAS.ENUM_TRUEFALSE.TRUE
+            manager.TelnoToUseFontStyle = PropertyListBAS.ENUM_TRUEFALSE.TRUE
+            Assert.Equal(Color.FromArgb(189, 226, 244), manager.Appearance.BackColor)
+            Assert.Equal(Color.FromArgb(179, 216, 234), manager.Appearance.BackColor2)
+            Assert.Equal(GradientStyle.Vertical, manager.Appearance.BackGradientStyle)
+            Assert.Equal(ToolTipDisplayStyle.Office2007, manager.DisplayStyle)
+            Assert.Equal(HOUSE_FONT, manager.Appearance.FontData.Name)
+        End Using
+    End Sub
+#End Region
+
+#Region "Progress bar"
+    <Fact>
+    Public Sub ProgressBarValueTextShowsOnlyForTrue()
+        Using bar As New TelnoToProgressBar()
+            Assert.True(bar.TextVisible)
+            bar.TelnoToTextValueVisible = PropertyListBAS.ENUM_TRUEFALSE.NONE
+            Assert.False(bar.TextVisible)
+            bar.TelnoToTextValueVisible = PropertyListBAS.ENUM_TRUEFALSE.TRUE
+            Assert.True(bar.TextVisible)
+            bar.TelnoToTextValueVisible = PropertyListBAS.ENUM_TRUEFALSE.FALSE
+            Assert.False(bar.TextVisible)
+        End Using
+    End Sub
+#End Region
+
+#Region "Lists"
+    <Fact>
+    Public Sub ListBarStyleAndFont()
+        Using bar As New TelnoToListBar()
+            bar.TelnoToUseTelnoToStyle = PropertyListBAS.ENUM_TRUEFALSE.TRUE
+            Assert.Equal(Color.FromArgb(93, 126, 145), bar.HeaderAppearance.BackColor)
+            Assert.Equal(GradientStyle.Horizontal, bar.HeaderAppearance.BackGradientStyle)
+            Assert.Equal(DefaultableBoolean.True, bar.HeaderAppearance.FontData.Bold)
+            Assert.Equal(UIElementBorderStyle.Solid, bar.BorderStyle)
+            Assert.Equal(DefaultableBoolean.True, bar.UseFlatMode)
+
+            bar.TelnoToUseFontStyle = PropertyListBAS.ENUM_TRUEFALSE.TRUE
+            Assert.Equal(HOUSE_FONT, bar.Appearance.FontData.Name)
+            bar.Appearance.StyleLibraryName = "lib"
+            bar.TelnoToUseFontStyle = PropertyListBAS.ENUM_TRUEFALSE.FALSE
+            Assert.Null(bar.Appearance.FontData.Name)
+            Assert.Null(bar.Appearance.StyleLibraryName)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ListBoxFontIsTheHouseFontAtNinePoints()
+        Using box As New TelnoToListBox()
+            box.TelnoToUseFontStyle = PropertyListBAS.ENUM_TRUEFALSE.TRUE
+            Assert.Equal(9.0F, box.Font.SizeInPoints)
+            Using expected As New Font(HOUSE_FONT, 9)
+                Assert.Equal(expected.Name, box.Font.Name)
+            End Using
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ListViewStyleAndFont()
+        Using view As New TelnoToListView()
+            view.TelnoToUseTelnoToStyle = PropertyListBAS.ENUM_TRUEFALSE.FALSE
+            Assert.Equal(UIElementBorderStyle.Default, view.BorderStyle)
+            view.TelnoToUseTelnoToStyle = PropertyListBAS.ENUM_TRUEFALSE.TRUE
+            Assert.Equal(UIElementBorderStyle.Solid, view.BorderStyle)
+            Assert.Equal(PropertyListBAS.TELNOTO_BORDERCOLOR, view.Appearance.BorderColor)
+
+            view.TelnoToUseFontStyle = PropertyListBAS.ENUM_TRUEFALSE.TRUE
+            Assert.Equal(HOUSE_FONT, view.Appearance.FontData.Name)
+        End Using
+    End Sub
+#End Region
+End Class
