@@ -366,6 +366,9 @@ Namespace Infragistics.Win.UltraWinTabs
     Partial Public Class TabGroupUIElement
         Inherits Infragistics.Win.UIElement
 
+        Public Sub New()
+        End Sub
+
         Public Sub New(parent As UIElement, rect As Rectangle)
             MyBase.New(parent, rect)
         End Sub
