@@ -141,6 +141,28 @@ Public Class ToolbarsTests
         End Using
     End Sub
 
+    ''' <summary>(D) The designer loads a ribbon manager with the house style: it gets the four default tabs.</summary>
+    <Fact>
+    Public Sub DesignerGetsTheDefaultTabsAndTheCommonGroup()
+        Using c As New DesignContainer(), m As New TelnoToRibbonToolbarMng()
+            c.Add(m)
+            m.BeginInit()
+            m.TelnoToUseTelnoToStyle = PropertyListBAS.ENUM_TRUEFALSE.TRUE
+            m.EndInit()
+            Assert.True(m.Ribbon.Visible)
+            Assert.True(m.LockToolbars)
+            Assert.False(m.ShowQuickCustomizeButton)
+            Assert.Equal({"기본", "조회", "출력", "설정"}, m.Ribbon.Tabs.Select(Function(t) t.Caption))
+            Assert.All(m.Ribbon.Tabs, Sub(t) Assert.NotNull(t.Settings.Appearance.Image))
+            Dim common As RibbonGroup = m.Ribbon.Tabs(0).Groups.Single()
+            Assert.Equal("공통", common.Caption)
+            Assert.Equal({"telnotoButton0", "telnotoButton1", "telnotoButton2"}, common.Tools.Select(Function(t) t.SharedProps.Caption))
+            Assert.All(common.Tools, Sub(t) Assert.Equal(RibbonToolSize.Large, t.InstanceProps.MinimumSizeOnRibbon))
+            Assert.Empty(m.Ribbon.Tabs(1).Groups)
+            Assert.Equal(Color.FromArgb(11, 116, 161), m.Ribbon.TabSettings.Appearance.BackColor)
+        End Using
+    End Sub
+
     ''' <summary>(D) Tabs the designer already has are kept; at run time no default tab is made.</summary>
     <Fact>
     Public Sub DefaultTabsOnlyForADesignerWithoutTabs()
@@ -155,6 +177,22 @@ Public Class ToolbarsTests
             m.TelnoToUseTelnoToStyle = PropertyListBAS.ENUM_TRUEFALSE.TRUE
             Assert.Empty(m.Ribbon.Tabs)
             Assert.False(m.Ribbon.Visible)
+        End Using
+    End Sub
+
+    ''' <summary>(D) In the designer, selecting a tab leaves the common group where it is.</summary>
+    <Fact>
+    Public Sub CommonGroupStaysInTheDesigner()
+        Using c As New DesignContainer(), m As New TelnoToRibbonToolbarMng()
+            c.Add(m)
+            m.BeginInit()
+            m.TelnoToUseCommonTabFix = PropertyListBAS.ENUM_TRUEFALSE.TRUE
+            m.TelnoToUseTelnoToStyle = PropertyListBAS.ENUM_TRUEFALSE.TRUE
+            m.EndInit()
+            Dim common As RibbonGroup = m.Ribbon.Tabs(0).Groups(0)
+            m.Ribbon.SelectedTab = m.Ribbon.Tabs(2)
+            Assert.Same(common, m.Ribbon.Tabs(0).Groups(0))
+            Assert.Empty(m.Ribbon.Tabs(2).Groups)
         End Using
     End Sub
 
