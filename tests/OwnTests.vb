@@ -89,6 +89,16 @@ Public Class OwnTests
     End Sub
 
     <Fact>
+    Public Sub SpreadGridLineGridDrawsFlatLines()
+        Using spread As New TelnoToSpread()
+            spread.Sheets.Add(New FarPoint.Win.Spread.SheetView())
+            spread.TelnoToGridLine.TelnoToVerticalGridLine = PropertyListBAS.ENUM_SPDGRIDLINE.GRID
+            Assert.Equal(FarPoint.Win.Spread.GridLineType.Flat, spread.Sheets(0).VerticalGridLine.Type)
+            Assert.Equal("V : GRID, H : DEFAULT", spread.TelnoToGridLine.ToString())
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub LibraryResourcesReadBackAsImages()
         Dim rm As New ResourceManager("TelnoTo.Framework.UIControls.Resources", GetType(TelnoToTransparentControl).Assembly)
         For Each name As String In "basis checkbox_off checkbox_on CLOSE Help MAX MIN print progress_bar progress_bg Restore search search_textbox setting SpdSearch switch_off switch_on".Split(" "c)
