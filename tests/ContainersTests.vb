@@ -192,7 +192,230 @@ Public Class ContainersTests
     End Sub
 #End Region
 
+#Region "Status bar"
+    <Fact>
+    Public Sub StatusBarGetsItsFourPanelsAndLookInTheDesigner()
+        Using container As New DesignContainer(), bar As New TelnoToStatusBar()
+            container.Add(bar)
+            bar.TelnoToUseTelnoToStyle = PropertyListBAS.ENUM_TRUEFALSE.TRUE
+            Assert.Equal({"TelnoToUser", "TelnoToWorkDate", "TelnoToProgress", "TelnoToMessage"}, bar.Panels.Select(Function(p) p.Key).ToArray())
+            Dim progress = bar.Panels("TelnoToProgress")
+            Assert.Equal(Infragistics.Win.UltraWinStatusBar.PanelStyle.Progress, progress.Style)
+            Assert.Equal(100, progress.ProgressBarInfo.Maximum)
+            Assert.False(progress.ProgressBarInfo.ShowLabel)
+            Assert.NotNull(progress.ProgressBarInfo.FillAppearance.ImageBackground)
+            Assert.Equal(Infragistics.Win.UltraWinStatusBar.PanelSizingMode.Automatic, bar.Panels("TelnoToMessage").SizingMode)
+            Assert.Equal(Color.FromArgb(225, 225, 225), bar.Appearance.BackColor)
+            Assert.Equal(Color.FromArgb(194, 194, 194), bar.Appearance.BackColor2)
+            Assert.Equal(UIElementBorderStyle.Etched, bar.BorderStylePanel)
+            Assert.Equal(28, bar.Height)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub StatusBarAddsNoPanelsAtRunTime()
+        Using bar As New TelnoToStatusBar()
+            bar.TelnoToUseTelnoToStyle = PropertyListBAS.ENUM_TRUEFALSE.TRUE
+            Assert.Empty(bar.Panels)
+            Assert.Equal(Color.Empty, bar.Appearance.BackColor)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub StatusBarFontIsTheHouseFont()
+        Using bar As New TelnoToStatusBar()
+            bar.TelnoToUseFontStyle = PropertyListBAS.ENUM_TRUEFALSE.TRUE
+            Assert.Equal(HOUSE_FONT, bar.Appearance.FontData.Name)
+            Assert.Equal(9.0F, bar.Appearance.FontData.SizeInPoints)
+        End Using
+    End Sub
+#End Region
+
+#Region "Dock manager"
+    <Fact>
+    Public Sub DockManagerStyleIsAppliedForTrueAndUndoneForFalse()
+        Using manager As New TelnoToDockManager()
+            manager.TelnoToUseTelnoToStyle = PropertyListBAS.ENUM_TRUEFALSE.TRUE
+            Assert.IsType(Of CreatingUIElementCLS)(manager.CreationFilter)
+            Assert.Equal(1, manager.DefaultPaneSettings.PaddingTop)
+            Assert.Equal(CType(1, Infragistics.Win.UltraWinDock.Location), manager.DefaultGroupSettings.TabLocation)
+            Assert.Equal(HOUSE_FONT, manager.DefaultPaneSettings.Appearance.FontData.Name)
+            Assert.Equal(New Size(25, 25), manager.ImageSizeCaption)
+            Assert.Equal(Color.White, manager.SplitterBarAppearance.BackColor)
+
+            manager.TelnoToUseTelnoToStyle = PropertyListBAS.ENUM_TRUEFALSE.FALSE
+            Assert.Equal(0, manager.DefaultPaneSettings.PaddingTop)
+            Assert.Equal(Infragistics.Win.UltraWinDock.Location.Default, manager.DefaultGroupSettings.TabLocation)
+            Assert.Null(manager.DefaultPaneSettings.Appearance.FontData.Name)
+            Assert.Equal(Size.Empty, manager.ImageSizeCaption)
+            Assert.Equal(Color.White, manager.DefaultPaneSettings.CaptionAppearance.BorderColor)
+            Assert.IsType(Of CreatingUIElementCLS)(manager.CreationFilter)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub DockLayoutStyleReachesTheBaseAsZeroOrOne()
+        Using manager As New TelnoToDockManager()
+            manager.TelnoToDockLayoutStyle = CType(3, Infragistics.Win.UltraWinDock.DockAreaLayoutStyle)
+            Assert.Equal(CType(1, Infragistics.Win.UltraWinDock.DockAreaLayoutStyle), manager.LayoutStyle)
+            Assert.Equal(CType(3, Infragistics.Win.UltraWinDock.DockAreaLayoutStyle), manager.TelnoToDockLayoutStyle)
+            manager.TelnoToDockLayoutStyle = CType(0, Infragistics.Win.UltraWinDock.DockAreaLayoutStyle)
+            Assert.Equal(CType(0, Infragistics.Win.UltraWinDock.DockAreaLayoutStyle), manager.LayoutStyle)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub DockCaptionsHideOnlyForFalse()
+        Using form As New Form(), manager As New TelnoToDockManager(), list As New ListBox() With {.Name = "list"}
+            manager.HostControl = form
+            manager.TelnoToShowCaption = PropertyListBAS.ENUM_TRUEFALSE.FALSE
+            Assert.Equal(DefaultableBoolean.False, manager.DefaultPaneSettings.ShowCaption)
+            manager.DockControls({list}, Infragistics.Win.UltraWinDock.DockedLocation.DockedLeft, Infragistics.Win.UltraWinDock.ChildPaneStyle.HorizontalSplit)
+            Dim caption As Label = list.Parent.Controls.OfType(Of Label)().Single()
+            Assert.False(caption.Visible)
+
+            manager.TelnoToShowCaption = PropertyListBAS.ENUM_TRUEFALSE.NONE
+            Assert.Equal(DefaultableBoolean.False, manager.DefaultPaneSettings.ShowCaption)
+            manager.TelnoToShowCaption = PropertyListBAS.ENUM_TRUEFALSE.TRUE
+            Assert.Equal(DefaultableBoolean.Default, manager.DefaultPaneSettings.ShowCaption)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub DockStyleMovesThePanesTabGroupDownByThree()
+        Using form As New Form(), styled As New TelnoToDockManager(), plain As New TelnoToDockManager()
+            Dim tops As New List(Of Integer)
+            For Each manager As TelnoToDockManager In {plain, styled}
+                Dim a As New ListBox() With {.Name = "a"}, b As New ListBox() With {.Name = "b"}
+                manager.HostControl = form
+                If manager Is styled Then manager.TelnoToUseTelnoToStyle = PropertyListBAS.ENUM_TRUEFALSE.TRUE
+                manager.DockControls({a, b}, Infragistics.Win.UltraWinDock.DockedLocation.DockedRight, Infragistics.Win.UltraWinDock.ChildPaneStyle.TabGroup)
+                Dim tabs As TabControl = CType(a.Parent.Parent, TabControl)
+                Assert.Same(tabs, b.Parent.Parent)
+                tops.Add(tabs.Top)
+            Next
+            Assert.Equal(tops(0) + 3, tops(1))
+        End Using
+    End Sub
+#End Region
+
+#Region "Form manager"
+    ''' <summary>A form whose manager is set up as the designer does; it takes a key as its KeyDown would.</summary>
+    Private Class ManagedForm
+        Inherits Form
+        Public ReadOnly Components As New Container()
+        Public ReadOnly Manager As TelnoToFormManager
+        Public Sub New(useEffect As PropertyListBAS.ENUM_USEEFFECT, Optional escClose As PropertyListBAS.ENUM_TRUEFALSE = PropertyListBAS.ENUM_TRUEFALSE.TRUE, Optional container As IContainer = Nothing)
+            Manager = New TelnoToFormManager(If(container, Components))
+            CType(Manager, ISupportInitialize).BeginInit()
+            Manager.Form = Me
+            Manager.TelnoToUseEffectForm = useEffect
+            Manager.TelnoToUseESCCloseForm = escClose
+            Manager.TelnoToUseTelnoToStyle = PropertyListBAS.ENUM_TRUEFALSE.TRUE
+            CType(Manager, ISupportInitialize).EndInit()
+            ShowInTaskbar = False
+        End Sub
+        Public Sub Press(key As Keys)
+            OnKeyDown(New KeyEventArgs(key))
+        End Sub
+        Protected Overrides Sub Dispose(disposing As Boolean)
+            If disposing Then Components.Dispose()
+            MyBase.Dispose(disposing)
+        End Sub
+    End Class
+
+    Private Shared Function EffectForms() As Integer
+        Return Application.OpenForms.OfType(Of TelnoTo.UI.Common.EffectFormCLS)().Count()
+    End Function
+
+    <Fact>
+    Public Sub FormManagerCaptionStyle()
+        Using manager As New TelnoToFormManager(New Container())
+            manager.TelnoToUseTelnoToStyle = PropertyListBAS.ENUM_TRUEFALSE.TRUE
+            Dim settings = manager.FormStyleSettings
+            Assert.Equal(Color.FromArgb(240, 240, 240), settings.CaptionAreaActiveAppearance.BackColor)
+            Assert.Equal(Color.FromArgb(5, 74, 101), settings.CaptionAreaActiveAppearance.ForeColor)
+            Assert.Equal(DefaultableBoolean.True, settings.CaptionAreaActiveAppearance.FontData.Bold)
+            Assert.Equal(Infragistics.Win.UltraWinForm.UltraFormStyle.Office2010, settings.Style)
+            Assert.NotNull(settings.CaptionButtonsAppearances.CloseButtonAppearances.Appearance.Image)
+
+            manager.TelnoToUseTelnoToStyle = PropertyListBAS.ENUM_TRUEFALSE.FALSE
+            Assert.Equal(Color.Empty, settings.CaptionAreaActiveAppearance.BackColor)
+            Assert.Equal(DefaultableBoolean.Default, settings.CaptionAreaActiveAppearance.FontData.Bold)
+            Assert.Equal(Infragistics.Win.UltraWinForm.UltraFormStyle.Default, settings.Style)
+            Assert.Null(settings.CaptionButtonsAppearances.CloseButtonAppearances.Appearance.Image)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub EscapeClosesTheFormUnlessFormClosingCancels()
+        Using form As New ManagedForm(PropertyListBAS.ENUM_USEEFFECT.FALSE)
+            Assert.True(form.KeyPreview)
+            form.Show()
+            form.Press(Keys.Enter)
+            Assert.True(form.Visible)
+            Dim cancel As Boolean = True
+            AddHandler form.FormClosing, Sub(s, e) e.Cancel = cancel
+            form.Press(Keys.Escape)
+            Assert.True(form.Visible)
+            cancel = False
+            form.Press(Keys.Escape)
+            Assert.True(form.IsDisposed OrElse Not form.Visible)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub EscapeDoesNotCloseWhenTurnedOffOrInTheDesigner()
+        Using off As New ManagedForm(PropertyListBAS.ENUM_USEEFFECT.FALSE, PropertyListBAS.ENUM_TRUEFALSE.FALSE),
+              designContainer As New DesignContainer(),
+              designed As New ManagedForm(PropertyListBAS.ENUM_USEEFFECT.FALSE, container:=designContainer)
+            Assert.False(designed.KeyPreview)
+            For Each form As ManagedForm In {off, designed}
+                form.Show()
+                form.Press(Keys.Escape)
+                Assert.True(form.Visible)
+                form.Close()
+            Next
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub EffectFormForDefaultOnlyWhenModalNeverForFalse()
+        For Each useEffect As PropertyListBAS.ENUM_USEEFFECT In {PropertyListBAS.ENUM_USEEFFECT.DEFAULT, PropertyListBAS.ENUM_USEEFFECT.FALSE}
+            Using form As New ManagedForm(useEffect)
+                form.Show()
+                Assert.Equal(0, EffectForms())
+                form.Close()
+            End Using
+        Next
+        Using form As New ManagedForm(PropertyListBAS.ENUM_USEEFFECT.DEFAULT)
+            Dim seen As Integer = -1
+            AddHandler form.Shown, Sub()
+                                       seen = EffectForms()
+                                       form.Close()
+                                   End Sub
+            form.ShowDialog()
+            Assert.Equal(1, seen)
+        End Using
+    End Sub
+#End Region
+
 #Region "Progress bar"
+    <Fact>
+    Public Sub ProgressBarSkinForTrueClearedForFalse()
+        Using bar As New TelnoToProgressBar()
+            bar.TelnoToUseTelnoToStyle = PropertyListBAS.ENUM_TRUEFALSE.TRUE
+            Assert.NotNull(bar.Appearance.ImageBackground)
+            Assert.NotNull(bar.FillAppearance.ImageBackground)
+            Assert.Equal(Color.Transparent, bar.FillAppearance.BackColor)
+            Assert.Equal(UIElementBorderStyle.None, bar.BorderStyle)
+            bar.TelnoToUseTelnoToStyle = PropertyListBAS.ENUM_TRUEFALSE.FALSE
+            Assert.Null(bar.Appearance.ImageBackground)
+            Assert.Equal(Color.Empty, bar.FillAppearance.BackColor)
+            Assert.Equal(UIElementBorderStyle.Default, bar.BorderStyle)
+        End Using
+    End Sub
+
     <Fact>
     Public Sub ProgressBarValueTextShowsOnlyForTrue()
         Using bar As New TelnoToProgressBar()
@@ -235,6 +458,20 @@ Public Class ContainersTests
             Using expected As New Font(HOUSE_FONT, 9)
                 Assert.Equal(expected.Name, box.Font.Name)
             End Using
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub CheckedListBoxBorderAndFont()
+        Using box As New TelnoToCheckedListBox()
+            Dim before As BorderStyle = box.BorderStyle
+            box.TelnoToUseTelnoToStyle = PropertyListBAS.ENUM_TRUEFALSE.FALSE
+            Assert.Equal(before, box.BorderStyle)
+            box.TelnoToUseTelnoToStyle = PropertyListBAS.ENUM_TRUEFALSE.TRUE
+            Assert.Equal(BorderStyle.FixedSingle, box.BorderStyle)
+
+            box.TelnoToUseFontStyle = PropertyListBAS.ENUM_TRUEFALSE.TRUE
+            Assert.Equal(9.0F, box.Font.SizeInPoints)
         End Using
     End Sub
 
