@@ -79,7 +79,6 @@ Namespace Infragistics.Win
 
     Public Enum ToolTipDisplayStyle
         [Default] = 0
-        Standard
         BalloonTip
         Office2007
     End Enum
