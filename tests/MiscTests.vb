@@ -299,6 +299,18 @@ Public Class MiscTests
     End Sub
 
     <Fact>
+    Public Sub ScrollingStopsWhileHoveredAndGoesOnAfter()
+        Using l As New HoverLabel() With {.Text = "Moving text"}
+            l.TelnoToLabelStyle = PropertyListBAS.ENUM_LABELSTYLE.MOVELABEL
+            Dim filter As IUIElementDrawFilter = l.DrawFilter
+            l.Hover()
+            Assert.Null(l.DrawFilter)
+            l.Unhover()
+            Assert.Same(filter, l.DrawFilter)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub LabelAutoSizeModes()
         Using l As New TelnoToLabel() With {.Text = "Fitted text here"}
             l.TelnoToUseAutoSize = PropertyListBAS.ENUM_LABELAUTOSIZE.AUTOSIZE
@@ -343,6 +355,16 @@ Public Class MiscTests
             Return sb.ToString()
         End Using
     End Function
+
+    Private Class HoverLabel
+        Inherits TelnoToLabel
+        Public Sub Hover()
+            OnMouseHover(EventArgs.Empty)
+        End Sub
+        Public Sub Unhover()
+            OnMouseLeave(EventArgs.Empty)
+        End Sub
+    End Class
 
     ''' <summary>Sites a component as the form designer does, reporting DesignMode.</summary>
     Private Class DesignSite
