@@ -264,13 +264,21 @@ Public Class ContainersTests
         End Using
     End Sub
 
+    Private Shared Sub Dock(manager As TelnoToDockManager, location As Infragistics.Win.UltraWinDock.DockedLocation, style As Infragistics.Win.UltraWinDock.ChildPaneStyle, ParamArray controls() As Control)
+        Dim area As New Infragistics.Win.UltraWinDock.DockAreaPane(location) With {.ChildPaneStyle = style}
+        For Each c As Control In controls
+            area.Panes.Add(New Infragistics.Win.UltraWinDock.DockableControlPane(c))
+        Next
+        manager.DockAreas.Add(area)
+    End Sub
+
     <Fact>
     Public Sub DockCaptionsHideOnlyForFalse()
         Using form As New Form(), manager As New TelnoToDockManager(), list As New ListBox() With {.Name = "list"}
             manager.HostControl = form
             manager.TelnoToShowCaption = PropertyListBAS.ENUM_TRUEFALSE.FALSE
             Assert.Equal(DefaultableBoolean.False, manager.DefaultPaneSettings.ShowCaption)
-            manager.DockControls({list}, Infragistics.Win.UltraWinDock.DockedLocation.DockedLeft, Infragistics.Win.UltraWinDock.ChildPaneStyle.HorizontalSplit)
+            Dock(manager, Infragistics.Win.UltraWinDock.DockedLocation.DockedLeft, Infragistics.Win.UltraWinDock.ChildPaneStyle.HorizontalSplit, list)
             Dim caption As Label = list.Parent.Controls.OfType(Of Label)().Single()
             Assert.False(caption.Visible)
 
@@ -289,7 +297,7 @@ Public Class ContainersTests
                 Dim a As New ListBox() With {.Name = "a"}, b As New ListBox() With {.Name = "b"}
                 manager.HostControl = form
                 If manager Is styled Then manager.TelnoToUseTelnoToStyle = PropertyListBAS.ENUM_TRUEFALSE.TRUE
-                manager.DockControls({a, b}, Infragistics.Win.UltraWinDock.DockedLocation.DockedRight, Infragistics.Win.UltraWinDock.ChildPaneStyle.TabGroup)
+                Dock(manager, Infragistics.Win.UltraWinDock.DockedLocation.DockedRight, Infragistics.Win.UltraWinDock.ChildPaneStyle.TabGroup, a, b)
                 Dim tabs As TabControl = CType(a.Parent.Parent, TabControl)
                 Assert.Same(tabs, b.Parent.Parent)
                 tops.Add(tabs.Top)

@@ -204,53 +204,6 @@ Namespace Infragistics.Win.UltraWinDock
         End Sub
     End Class
 
-    ''' <summary>All the control panes of a manager, in the order of its dock areas.</summary>
-    Public Class ControlPanesCollection
-        Implements IEnumerable(Of DockableControlPane)
-
-        Private ReadOnly moManager As UltraDockManager
-
-        Friend Sub New(manager As UltraDockManager)
-            moManager = manager
-        End Sub
-
-        Private Function All() As List(Of DockableControlPane)
-            Return moManager.DockAreas.SelectMany(Function(a) a.Panes).ToList()
-        End Function
-
-        Public ReadOnly Property Count As Integer
-            Get
-                Return All().Count
-            End Get
-        End Property
-
-        Default Public ReadOnly Property Item(index As Integer) As DockableControlPane
-            Get
-                Return All()(index)
-            End Get
-        End Property
-
-        Default Public ReadOnly Property Item(key As String) As DockableControlPane
-            Get
-                Return All().FirstOrDefault(Function(p) p.Key = key)
-            End Get
-        End Property
-
-        Default Public ReadOnly Property Item(control As Control) As DockableControlPane
-            Get
-                Return All().FirstOrDefault(Function(p) p.Control Is control)
-            End Get
-        End Property
-
-        Public Function GetEnumerator() As IEnumerator(Of DockableControlPane) Implements IEnumerable(Of DockableControlPane).GetEnumerator
-            Return All().GetEnumerator()
-        End Function
-
-        Private Function GetEnumerator1() As System.Collections.IEnumerator Implements System.Collections.IEnumerable.GetEnumerator
-            Return GetEnumerator()
-        End Function
-    End Class
-
     ''' <summary>Hosts controls in panes of dock areas on the sides of its HostControl.</summary>
     <Serializable()>
     Partial Public Class UltraDockManager
@@ -259,7 +212,6 @@ Namespace Infragistics.Win.UltraWinDock
 
         Public Sub New()
             DockAreas = New DockAreasCollection(Me)
-            ControlPanes = New ControlPanesCollection(Me)
         End Sub
 
         Public Sub New(container As IContainer)
@@ -281,7 +233,6 @@ Namespace Infragistics.Win.UltraWinDock
         End Sub
 
         Public ReadOnly Property DockAreas As DockAreasCollection
-        Public ReadOnly Property ControlPanes As ControlPanesCollection
         Public ReadOnly Property DefaultPaneSettings As New PaneSettings()
         Public ReadOnly Property DefaultGroupSettings As New GroupSettings()
         Public Property LayoutStyle As DockAreaLayoutStyle
@@ -312,20 +263,6 @@ Namespace Infragistics.Win.UltraWinDock
                 Next
             End Set
         End Property
-
-        ''' <summary>Docks the controls, each in a pane of its own, in a new dock area at the location.</summary>
-        Public Function DockControls(controls As Control(), location As DockedLocation, childPaneStyle As ChildPaneStyle) As DockAreaPane
-            Dim area As New DockAreaPane(location) With {.ChildPaneStyle = childPaneStyle}
-            For Each control As Control In controls
-                area.Panes.Add(New DockableControlPane(control))
-            Next
-            DockAreas.Add(area)
-            Return area
-        End Function
-
-        Public Function PaneFromControl(control As Control) As DockableControlPane
-            Return ControlPanes(control)
-        End Function
 
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
             OnBeginInit()
