@@ -288,10 +288,6 @@ Namespace Infragistics.Win.UltraWinStatusBar
             End Get
         End Property
 
-        Public Function Exists(key As String) As Boolean
-            Return Item(key) IsNot Nothing
-        End Function
-
         Protected Overrides Sub InsertItem(index As Integer, panel As UltraStatusPanel)
             MyBase.InsertItem(index, panel)
             panel.Bar = moBar
@@ -536,12 +532,7 @@ End Namespace
 Namespace Infragistics.Win.UltraWinSchedule
     Public Enum DayOfWeekEnum
         Sunday = 0
-        Monday
-        Tuesday
-        Wednesday
-        Thursday
-        Friday
-        Saturday
+        Saturday = 6
     End Enum
 
     Public Enum DayDisplayStyleEnum
@@ -654,7 +645,6 @@ Namespace Infragistics.Win.UltraWinSchedule
 
         Public Property Appearance As New Appearance()
         Public Property BorderStyle As UIElementBorderStyle
-        Public Property CalendarInfo As UltraCalendarInfo
         Public Property CalendarLook As UltraCalendarLook
         Public Property DayOfWeekHeaderDisplayStyle As DayDisplayStyleEnum
         Public Property WeekendDisplayStyle As WeekendDisplayStyleEnum

@@ -14,7 +14,6 @@ Namespace Infragistics.Win.UltraWinDock
     Public Enum Location
         [Default] = 0
         Top = 1
-        Bottom = 2
     End Enum
 
     Public Enum WindowStyle
@@ -28,8 +27,6 @@ Namespace Infragistics.Win.UltraWinDock
     Public Enum DockedLocation
         DockedLeft
         DockedRight
-        DockedTop
-        DockedBottom
     End Enum
 
     ''' <summary>How a dock area lays out its panes: stacked, side by side, or as tabs.</summary>
@@ -93,16 +90,6 @@ Namespace Infragistics.Win.UltraWinDock
                 Return Me.FirstOrDefault(Function(p) p.Key = key)
             End Get
         End Property
-
-        Public Function Exists(key As String) As Boolean
-            Return Item(key) IsNot Nothing
-        End Function
-
-        Public Sub AddRange(panes As DockableControlPane())
-            For Each pane As DockableControlPane In panes
-                Add(pane)
-            Next
-        End Sub
 
         Protected Overrides Sub InsertItem(index As Integer, pane As DockableControlPane)
             MyBase.InsertItem(index, pane)

@@ -418,7 +418,6 @@ End Namespace
 Namespace Infragistics.Win.UltraWinMaskedEdit
     ''' <summary>How a masked editor takes its value.</summary>
     Public Enum EditAsType
-        [Default] = 0
         [String] = 1
     End Enum
 

@@ -43,9 +43,7 @@ Namespace Infragistics.Win.UltraWinToolbars
 
     Public Enum RibbonToolSize
         [Default] = 0
-        ImageOnly
-        Normal
-        Large
+        Large = 3
     End Enum
 
     Public Enum DockedPosition

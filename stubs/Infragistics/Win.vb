@@ -12,10 +12,8 @@ Namespace Infragistics.Win
 
     Public Enum UIElementButtonStyle
         [Default] = 0
-        Button
-        Button3D
+        Button3D = 2
         Flat
-        Office2007RibbonButton
     End Enum
 
     Public Enum UIElementBorderStyle
@@ -23,8 +21,7 @@ Namespace Infragistics.Win
         None
         Solid
         Dotted
-        Dashed
-        Etched
+        Etched = 5
         Inset
         Raised
         Rounded1
@@ -40,9 +37,7 @@ Namespace Infragistics.Win
 
     Public Enum VAlign
         [Default] = 0
-        Top
-        Middle
-        Bottom
+        Middle = 2
     End Enum
 
     Public Enum GradientStyle
@@ -61,7 +56,6 @@ Namespace Infragistics.Win
     Public Enum EmbeddableElementDisplayStyle
         [Default] = 0
         Standard
-        Office2007
     End Enum
 
     Public Enum DropDownStyle
@@ -72,22 +66,18 @@ Namespace Infragistics.Win
 
     <Flags()> Public Enum DrawPhase
         None = 0
-        BeforeDrawBackColor = 1
         BeforeDrawForeground = 2
         AfterDrawForeground = 4
     End Enum
 
     Public Enum ToolTipDisplayStyle
         [Default] = 0
-        BalloonTip
-        Office2007
+        Office2007 = 2
     End Enum
 
     ''' <summary>Font settings of an Appearance.</summary>
     Partial Public Class FontData
         Public Property Bold As DefaultableBoolean
-        Public Property Italic As DefaultableBoolean
-        Public Property Underline As DefaultableBoolean
         Public Property Name As String
         Public Property SizeInPoints As Single
     End Class
