@@ -252,11 +252,11 @@ Public Class TelnoToSpread
     End Sub
 
     ''' <summary>
-    ''' Acts only when TelnoToUseFontStyle is TRUE: sets the control font and a bold variant for
+    ''' Acts only when given TRUE: sets the control font and a bold variant for
     ''' the column headers of every sheet.
     ''' </summary>
     Public Sub TelnoToSetFontStyle(ByVal peFontStyle As PropertyListBAS.ENUM_TRUEFALSE) Implements iTelnoToControlProperty.TelnoToSetFontStyle
-        If meUseFontStyle = PropertyListBAS.ENUM_TRUEFALSE.TRUE Then
+        If peFontStyle = PropertyListBAS.ENUM_TRUEFALSE.TRUE Then
             Me.Font = New Drawing.Font("맑은 고딕", 9, FontStyle.Regular)
 
             For Each loSheet As SheetView In Me.Sheets
@@ -683,7 +683,11 @@ Public Class TelnoToSpread
         'Enter,ESC,F3 가 Seach중에 이동으로 동작하는 것 막기위해
         If pbSearchMode Then
             moOrgInputMapFocused = Me.GetInputMap(InputMapMode.WhenFocused)
-            moOrgInputMapAncestor = Me.GetInputMap(InputMapMode.WhenAncestorOfFocused)
+            ' Keep a copy of the actions as they are now: the live map gets None below.
+            moOrgInputMapAncestor = New FarPoint.Win.Spread.InputMap
+            For Each loKey As FarPoint.Win.Spread.Keystroke In Me.GetInputMap(InputMapMode.WhenAncestorOfFocused).Keys
+                moOrgInputMapAncestor.Put(loKey, Me.GetInputMap(InputMapMode.WhenAncestorOfFocused).Get(loKey))
+            Next
 
             Dim loInputMap As FarPoint.Win.Spread.InputMap
             loInputMap = Me.GetInputMap(InputMapMode.WhenAncestorOfFocused)

@@ -438,7 +438,7 @@ Namespace FarPoint.Win.Spread
             Dim sheet As SheetView = ActiveSheet
             If sheet Is Nothing OrElse Not sheet.ColumnHeader.Visible Then Return Rectangle.Empty
             Dim left As Integer = If(sheet.RowHeader.Visible, RowHeaderWidth, 0)
-            Dim right As Integer = If(VerticalScrollBar.Visible, VerticalScrollBar.Left, ClientSize.Width)
+            Dim right As Integer = If(mbVerticalShown, VerticalScrollBar.Left, ClientSize.Width)
             Return New Rectangle(left, 0, Math.Max(0, right - left), sheet.ColumnHeader.Rows.TotalHeight)
         End Function
 
@@ -460,23 +460,39 @@ Namespace FarPoint.Win.Spread
         Private Function VisibleRowCount() As Integer
             Dim sheet As SheetView = ActiveSheet
             Dim header As Integer = If(sheet IsNot Nothing AndAlso sheet.ColumnHeader.Visible, sheet.ColumnHeader.Rows.TotalHeight, 0)
-            Dim height As Integer = ClientSize.Height - header - If(HorizontalScrollBar.Visible, HorizontalScrollBar.Height, 0)
+            Dim height As Integer = ClientSize.Height - header - If(mbHorizontalShown, HorizontalScrollBar.Height, 0)
             Return height \ DefaultRowHeight
         End Function
 
-        ''' <summary>Shows the scroll bars that the policy and the active sheet's size call for, at the right and bottom edges.</summary>
         Protected Overrides Sub OnLayout(levent As LayoutEventArgs)
             MyBase.OnLayout(levent)
+            LayoutScrollBars()
+        End Sub
+
+        ''' <summary>Also on a resize while layout is suspended (as the form's scaling does).</summary>
+        Protected Overrides Sub OnResize(e As EventArgs)
+            MyBase.OnResize(e)
+            LayoutScrollBars()
+        End Sub
+
+        ' Kept here: a child's Visible reads False while the form is not shown yet.
+        Private mbVerticalShown As Boolean
+        Private mbHorizontalShown As Boolean
+
+        ''' <summary>Shows the scroll bars that the policy and the active sheet's size call for, at the right and bottom edges.</summary>
+        Private Sub LayoutScrollBars()
             Dim sheet As SheetView = ActiveSheet
             Dim rows As Integer = If(sheet Is Nothing, 0, sheet.RowCount)
             Dim columns As Integer = If(sheet Is Nothing, 0, sheet.ColumnCount)
             Dim contentWidth As Integer = columns * DefaultColumnWidth + If(sheet IsNot Nothing AndAlso sheet.RowHeader.Visible, RowHeaderWidth, 0)
-            HorizontalScrollBar.Visible = contentWidth > ClientSize.Width
-            HorizontalScrollBar.Bounds = If(HorizontalScrollBar.Visible, New Rectangle(0, ClientSize.Height - SystemInformation.HorizontalScrollBarHeight, ClientSize.Width, SystemInformation.HorizontalScrollBarHeight), Rectangle.Empty)
+            mbHorizontalShown = contentWidth > ClientSize.Width
+            HorizontalScrollBar.Visible = mbHorizontalShown
+            HorizontalScrollBar.Bounds = If(mbHorizontalShown, New Rectangle(0, ClientSize.Height - SystemInformation.HorizontalScrollBarHeight, ClientSize.Width, SystemInformation.HorizontalScrollBarHeight), Rectangle.Empty)
             Dim visibleRows As Integer = VisibleRowCount()
-            VerticalScrollBar.Visible = meVerticalPolicy = ScrollBarPolicy.Always OrElse (meVerticalPolicy = ScrollBarPolicy.AsNeeded AndAlso rows > visibleRows)
-            VerticalScrollBar.Bounds = If(VerticalScrollBar.Visible, New Rectangle(ClientSize.Width - SystemInformation.VerticalScrollBarWidth, 0, SystemInformation.VerticalScrollBarWidth, ClientSize.Height - HorizontalScrollBar.Height), Rectangle.Empty)
-            If HorizontalScrollBar.Visible AndAlso VerticalScrollBar.Visible Then HorizontalScrollBar.Width = VerticalScrollBar.Left
+            mbVerticalShown = meVerticalPolicy = ScrollBarPolicy.Always OrElse (meVerticalPolicy = ScrollBarPolicy.AsNeeded AndAlso rows > visibleRows)
+            VerticalScrollBar.Visible = mbVerticalShown
+            VerticalScrollBar.Bounds = If(mbVerticalShown, New Rectangle(ClientSize.Width - SystemInformation.VerticalScrollBarWidth, 0, SystemInformation.VerticalScrollBarWidth, ClientSize.Height - HorizontalScrollBar.Height), Rectangle.Empty)
+            If mbHorizontalShown AndAlso mbVerticalShown Then HorizontalScrollBar.Width = VerticalScrollBar.Left
             VerticalScrollBar.Maximum = Math.Max(0, rows - 1)
             VerticalScrollBar.LargeChange = Math.Max(1, visibleRows)
             HorizontalScrollBar.Maximum = Math.Max(0, columns - 1)
