@@ -1,6 +1,6 @@
 ' Stand-in for the commercial spreadsheet grid (namespaces FarPoint.Win and FarPoint.Win.Spread): only the
-' types and members that the TelnoTo library and testForm use. The grid inherits Control and draws as it;
-' sheets keep their cell values and settings so they read back, and the grid acts on keys through its input maps.
+' types and members that the TelnoTo library and testForm use. The grid inherits Control and draws its
+' active sheet plainly (headers, values, grid lines, the active cell); sheets keep their cell values and settings so they read back, and the grid acts on keys through its input maps.
 
 Namespace FarPoint.Win
     ''' <summary>The grid's vertical scroll bar: a Windows Forms scroll bar that keeps the grid's bar settings.</summary>
@@ -286,8 +286,27 @@ Namespace FarPoint.Win.Spread
         Public Property GrayAreaBackColor As Color
         Public Property SelectionStyle As SelectionStyles
         Public Property SelectionBackColor As Color
+        Private miActiveRow As Integer
         Public Property ActiveRowIndex As Integer
+            Get
+                Return miActiveRow
+            End Get
+            Set(value As Integer)
+                miActiveRow = value
+                If Owner IsNot Nothing Then Owner.Invalidate()
+            End Set
+        End Property
+
+        Private miActiveColumn As Integer
         Public Property ActiveColumnIndex As Integer
+            Get
+                Return miActiveColumn
+            End Get
+            Set(value As Integer)
+                miActiveColumn = value
+                If Owner IsNot Nothing Then Owner.Invalidate()
+            End Set
+        End Property
 
         Public Property RowCount As Integer
             Get
@@ -393,6 +412,42 @@ Namespace FarPoint.Win.Spread
             HorizontalScrollBar.Visible = False
             Controls.Add(VerticalScrollBar)
             Controls.Add(HorizontalScrollBar)
+            SetStyle(ControlStyles.OptimizedDoubleBuffer Or ControlStyles.ResizeRedraw, True)
+            AddHandler VerticalScrollBar.ValueChanged, Sub() Invalidate()
+        End Sub
+
+        ''' <summary>Draws the active sheet plainly: headers, the cells' values from the scroll bar's top row, grid lines and the active cell.</summary>
+        Protected Overrides Sub OnPaint(e As PaintEventArgs)
+            MyBase.OnPaint(e)
+            Dim sheet As SheetView = ActiveSheet
+            If sheet Is Nothing Then Return
+            Dim top As Integer = If(sheet.ColumnHeader.Visible, sheet.ColumnHeader.Rows.TotalHeight, 0)
+            Dim left As Integer = If(sheet.RowHeader.Visible, RowHeaderWidth, 0)
+            Dim x As Integer = left
+            For c As Integer = 0 To sheet.ColumnCount - 1
+                If Not sheet.Columns(c).Visible Then Continue For
+                If top > 0 Then
+                    e.Graphics.FillRectangle(SystemBrushes.Control, x, 0, DefaultColumnWidth, top)
+                    TextRenderer.DrawText(e.Graphics, ChrW(AscW("A"c) + c Mod 26), Font, New Rectangle(x, 0, DefaultColumnWidth, top), ForeColor)
+                End If
+                For r As Integer = VerticalScrollBar.Value To sheet.RowCount - 1
+                    Dim cell As New Rectangle(x, top + (r - VerticalScrollBar.Value) * DefaultRowHeight, DefaultColumnWidth, DefaultRowHeight)
+                    If cell.Top > ClientSize.Height Then Exit For
+                    If r = sheet.ActiveRowIndex AndAlso c = sheet.ActiveColumnIndex Then e.Graphics.FillRectangle(SystemBrushes.Highlight, cell)
+                    TextRenderer.DrawText(e.Graphics, Convert.ToString(sheet.GetValue(r, c)), Font, cell, ForeColor, TextFormatFlags.VerticalCenter)
+                    If sheet.HorizontalGridLine.Type <> GridLineType.None Then e.Graphics.DrawLine(SystemPens.ControlDark, cell.Left, cell.Bottom - 1, cell.Right, cell.Bottom - 1)
+                    If sheet.VerticalGridLine.Type <> GridLineType.None Then e.Graphics.DrawLine(SystemPens.ControlDark, cell.Right - 1, cell.Top, cell.Right - 1, cell.Bottom)
+                Next
+                x += DefaultColumnWidth
+            Next
+            If left > 0 Then
+                For r As Integer = VerticalScrollBar.Value To sheet.RowCount - 1
+                    Dim cell As New Rectangle(0, top + (r - VerticalScrollBar.Value) * DefaultRowHeight, left, DefaultRowHeight)
+                    If cell.Top > ClientSize.Height Then Exit For
+                    e.Graphics.FillRectangle(SystemBrushes.Control, cell)
+                    TextRenderer.DrawText(e.Graphics, CStr(r + 1), Font, cell, ForeColor)
+                Next
+            End If
         End Sub
 
         Public ReadOnly Property Sheets As SheetViewCollection
