@@ -1,4 +1,6 @@
 Imports System.Windows.Forms
+Imports Infragistics.Win.Misc
+Imports Infragistics.Win.UltraWinEditors
 Imports testForm
 
 ''' <summary>The forms of testForm, opened as the program opens them.</summary>
@@ -46,5 +48,51 @@ Public Class FormTests
             Assert.True(f.TelnoToPanel1.Visible)
             Assert.Same(f.Form5_Fill_Panel.ClientArea, f.TelnoToLabel1.Parent)
         End Using
+    End Sub
+
+    <Fact>
+    Public Sub Form3EnterAndDownGoToTheNextRowUpToThePreviousAndEscapeCloses()
+        Dim f As Form3 = Open(Of Form3)()
+        Dim g As TelnoTo.Framework.UIControls.TelnoToSpread = f.TelnoToSpread2
+        g.Focus()
+        SpreadTests.Press(g, Keys.Down)
+        SpreadTests.Press(g, Keys.Enter)
+        Assert.Equal(2, g.ActiveSheet.ActiveRowIndex)
+        SpreadTests.Press(g, Keys.Up)
+        Assert.Equal(1, g.ActiveSheet.ActiveRowIndex)
+        SpreadTests.Press(g, Keys.Escape)
+        Assert.True(f.IsDisposed)
+    End Sub
+
+    <Fact>
+    Public Sub Form3EscapeInSearchModeEndsTheSearchAndKeepsTheForm()
+        Dim f As Form3 = Open(Of Form3)()
+        Dim g As TelnoTo.Framework.UIControls.TelnoToSpread = f.TelnoToSpread2
+        ' A user hovers the column header and clicks the search button.
+        GetType(Control).GetMethod("OnMouseMove", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(g, {New MouseEventArgs(MouseButtons.None, 0, 100, 5, 0)})
+        g.Controls.OfType(Of UltraButton)().Single().PerformClick()
+        Application.DoEvents()
+        Dim box As UltraTextEditor = g.Controls.OfType(Of UltraPanel)().Single().ClientArea.Controls.OfType(Of UltraTextEditor)().Single()
+        Assert.True(g.TelnoToGetSearchMode())
+        SpreadTests.Press(box, Keys.Escape)
+        Assert.False(f.IsDisposed)
+        Assert.False(g.TelnoToGetSearchMode())
+        g.Focus()
+        SpreadTests.Press(g, Keys.Enter)
+        Assert.Equal(1, g.ActiveSheet.ActiveRowIndex)
+        SpreadTests.Press(g, Keys.Escape)
+        Assert.True(f.IsDisposed)
+    End Sub
+
+    <Fact>
+    Public Sub Form3FocusButtonFocusesTheTextBoxAndCloseButtonCloses()
+        Dim f As Form3 = Open(Of Form3)()
+        f.TelnoToButton2.PerformClick()
+        Application.DoEvents()
+        Assert.True(f.TelnoToTextBox1.Focused)
+        ' Leaving the text box shows a message box (left to a run by hand), so the test lets go of that handler first.
+        GetType(Control).GetEvent("Leave").RemoveEventHandler(f.TelnoToTextBox1, [Delegate].CreateDelegate(GetType(EventHandler), f, "TelnoToTextBox1_Leave"))
+        f.TelnoToButton1.PerformClick()
+        Assert.True(f.IsDisposed)
     End Sub
 End Class

@@ -25,7 +25,7 @@ Public Class SpreadTests
 
     ''' <summary>A key press as the message loop handles one: command keys first (the grid's input maps), then the
     ''' key messages, posted to Mono's queue (which hands posted messages straight to the window).</summary>
-    Private Shared Sub Press(target As Control, key As Keys)
+    Friend Shared Sub Press(target As Control, key As Keys)
         Dim xplat As Type = GetType(Control).Assembly.GetType("System.Windows.Forms.XplatUI")
         Dim msgType As Type = GetType(Control).Assembly.GetType("System.Windows.Forms.Msg")
         Dim post = xplat.GetMethod("PostMessage", Reflection.BindingFlags.Static Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public, Nothing, {GetType(IntPtr), msgType, GetType(IntPtr), GetType(IntPtr)}, Nothing)
