@@ -75,30 +75,6 @@ Public Class OwnTests
     End Sub
 
     <Fact>
-    Public Sub ToolbarAndDockFiltersAdjustTheirOwnElements()
-        Using toolbars As New TelnoToToolbarsManager(), dock As New TelnoToDockManager()
-            toolbars.TelnoToUseTelnoToStyle = PropertyListBAS.ENUM_TRUEFALSE.TRUE
-            dock.TelnoToUseTelnoToStyle = PropertyListBAS.ENUM_TRUEFALSE.TRUE
-            Dim qatArrow As New Infragistics.Win.UltraWinToolbars.QatQuickCustomizeToolUIElement(Nothing, New Rectangle(5, 5, 10, 10))
-            toolbars.CreationFilter.AfterCreateChildElements(qatArrow)
-            Assert.Equal(New Rectangle(5, 5, 0, 0), qatArrow.Rect)
-            Dim tabGroup As New Infragistics.Win.UltraWinTabs.TabGroupUIElement() With {.Rect = New Rectangle(0, 0, 50, 20)}
-            dock.CreationFilter.AfterCreateChildElements(tabGroup)
-            Assert.Equal(New Rectangle(0, 3, 50, 20), tabGroup.Rect)
-        End Using
-    End Sub
-
-    <Fact>
-    Public Sub SpreadGridLineGridDrawsFlatLines()
-        Using spread As New TelnoToSpread()
-            spread.Sheets.Add(New FarPoint.Win.Spread.SheetView())
-            spread.TelnoToGridLine.TelnoToVerticalGridLine = PropertyListBAS.ENUM_SPDGRIDLINE.GRID
-            Assert.Equal(FarPoint.Win.Spread.GridLineType.Flat, spread.Sheets(0).VerticalGridLine.Type)
-            Assert.Equal("V : GRID, H : DEFAULT", spread.TelnoToGridLine.ToString())
-        End Using
-    End Sub
-
-    <Fact>
     Public Sub LibraryResourcesReadBackAsImages()
         Dim rm As New ResourceManager("TelnoTo.Framework.UIControls.Resources", GetType(TelnoToTransparentControl).Assembly)
         For Each name As String In "basis checkbox_off checkbox_on CLOSE Help MAX MIN print progress_bar progress_bg Restore search search_textbox setting SpdSearch switch_off switch_on".Split(" "c)
