@@ -5,43 +5,6 @@ Imports TelnoTo.Framework.UIControls.PropertyListBAS
 
 Public Class EditorsTests
 
-    ''' <summary>A container whose sites report DesignMode, as the form designer's do.</summary>
-    Private Class DesignContainer
-        Inherits Container
-        Protected Overrides Function CreateSite(component As IComponent, name As String) As ISite
-            Return New DesignSite(component, Me)
-        End Function
-    End Class
-
-    Private Class DesignSite
-        Implements ISite
-        Private ReadOnly moComponent As IComponent
-        Private ReadOnly moContainer As IContainer
-        Public Sub New(component As IComponent, container As IContainer)
-            moComponent = component
-            moContainer = container
-        End Sub
-        Public ReadOnly Property Component As IComponent Implements ISite.Component
-            Get
-                Return moComponent
-            End Get
-        End Property
-        Public ReadOnly Property Container As IContainer Implements ISite.Container
-            Get
-                Return moContainer
-            End Get
-        End Property
-        Public ReadOnly Property DesignMode As Boolean Implements ISite.DesignMode
-            Get
-                Return True
-            End Get
-        End Property
-        Public Property Name As String Implements ISite.Name
-        Public Function GetService(serviceType As Type) As Object Implements IServiceProvider.GetService
-            Return Nothing
-        End Function
-    End Class
-
     ''' <summary>Sites a component in a container that reports DesignMode.</summary>
     Private Shared Function InDesigner(Of T As IComponent)(component As T) As T
         Dim container As New DesignContainer()

@@ -206,7 +206,7 @@ Public Class MiscTests
     <Fact>
     Public Sub ButtonGetsNoRoundedRegionAtDesignTime()
         Using b As New TelnoToButton()
-            b.Site = New DesignSite(b)
+            b.Site = New DesignSite(b, Nothing)
             b.TelnoToButtonType = PropertyListBAS.ENUM_BUTTONTYPE.SAVE
             Assert.Null(b.Region)
             Assert.Equal(GradientStyle.Vertical, b.Appearance.BackGradientStyle)
@@ -232,7 +232,7 @@ Public Class MiscTests
     <Fact>
     Public Sub DropDownButtonGetsNoRoundedRegionAtDesignTime()
         Using b As New TelnoToDropDownButton()
-            b.Site = New DesignSite(b)
+            b.Site = New DesignSite(b, Nothing)
             b.TelnoToUseTelnoToStyle = PropertyListBAS.ENUM_TRUEFALSE.TRUE
             Assert.Null(b.Region)
             Assert.Equal(Color.White, b.Appearance.BackColor)
@@ -366,32 +366,5 @@ Public Class MiscTests
         End Sub
     End Class
 
-    ''' <summary>Sites a component as the form designer does, reporting DesignMode.</summary>
-    Private Class DesignSite
-        Implements ISite
-        Private ReadOnly moComponent As IComponent
-        Public Sub New(component As IComponent)
-            moComponent = component
-        End Sub
-        Public ReadOnly Property Component As IComponent Implements ISite.Component
-            Get
-                Return moComponent
-            End Get
-        End Property
-        Public ReadOnly Property Container As IContainer Implements ISite.Container
-            Get
-                Return Nothing
-            End Get
-        End Property
-        Public ReadOnly Property DesignMode As Boolean Implements ISite.DesignMode
-            Get
-                Return True
-            End Get
-        End Property
-        Public Property Name As String Implements ISite.Name
-        Public Function GetService(serviceType As Type) As Object Implements IServiceProvider.GetService
-            Return Nothing
-        End Function
-    End Class
 
 End Class

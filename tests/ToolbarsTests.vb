@@ -8,29 +8,6 @@ Imports TelnoTo.Framework.UIControls.ToolProvider
 
 Public Class ToolbarsTests
 
-    ''' <summary>A container whose sites report DesignMode, as the form designer's do.</summary>
-    Private Class DesignContainer
-        Inherits Container
-        Protected Overrides Function CreateSite(component As IComponent, name As String) As ISite
-            Return New DesignSite(component, Me)
-        End Function
-    End Class
-
-    Private Class DesignSite
-        Implements ISite
-        Public Sub New(component As IComponent, container As IContainer)
-            Me.Component = component
-            Me.Container = container
-        End Sub
-        Public ReadOnly Property Component As IComponent Implements ISite.Component
-        Public ReadOnly Property Container As IContainer Implements ISite.Container
-        Public ReadOnly Property DesignMode As Boolean = True Implements ISite.DesignMode
-        Public Property Name As String Implements ISite.Name
-        Public Function GetService(serviceType As Type) As Object Implements IServiceProvider.GetService
-            Return Nothing
-        End Function
-    End Class
-
     ' ---- TelnoToToolbarsManager ----
 
     <Fact>
