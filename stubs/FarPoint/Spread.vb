@@ -1,6 +1,6 @@
 ' Stand-in for the commercial spreadsheet grid (namespaces FarPoint.Win and FarPoint.Win.Spread): only the
-' types and members that the TelnoTo library and testForm use. The grid inherits Control and draws as it;
-' sheets keep their cell values and settings so they read back, and the grid acts on keys through its input maps.
+' types and members that the TelnoTo library and testForm use. The grid inherits Control and draws its
+' active sheet plainly (headers, values, grid lines, the active cell); sheets keep their cell values and settings so they read back, and the grid acts on keys through its input maps.
 
 Namespace FarPoint.Win
     ''' <summary>The grid's vertical scroll bar: a Windows Forms scroll bar that keeps the grid's bar settings.</summary>
@@ -286,8 +286,27 @@ Namespace FarPoint.Win.Spread
         Public Property GrayAreaBackColor As Color
         Public Property SelectionStyle As SelectionStyles
         Public Property SelectionBackColor As Color
+        Private miActiveRow As Integer
         Public Property ActiveRowIndex As Integer
+            Get
+                Return miActiveRow
+            End Get
+            Set(value As Integer)
+                miActiveRow = value
+                If Owner IsNot Nothing Then Owner.Invalidate()
+            End Set
+        End Property
+
+        Private miActiveColumn As Integer
         Public Property ActiveColumnIndex As Integer
+            Get
+                Return miActiveColumn
+            End Get
+            Set(value As Integer)
+                miActiveColumn = value
+                If Owner IsNot Nothing Then Owner.Invalidate()
+            End Set
+        End Property
 
         Public Property RowCount As Integer
             Get
@@ -393,6 +412,42 @@ Namespace FarPoint.Win.Spread
             HorizontalScrollBar.Visible = False
             Controls.Add(VerticalScrollBar)
             Controls.Add(HorizontalScrollBar)
+            SetStyle(ControlStyles.OptimizedDoubleBuffer Or ControlStyles.ResizeRedraw, True)
+            AddHandler VerticalScrollBar.ValueChanged, Sub() Invalidate()
+        End Sub
+
+        ''' <summary>Draws the active sheet plainly: headers, the cells' values from the scroll bar's top row, grid lines and the active cell.</summary>
+        Protected Overrides Sub OnPaint(e As PaintEventArgs)
+            MyBase.OnPaint(e)
+            Dim sheet As SheetView = ActiveSheet
+            If sheet Is Nothing Then Return
+            Dim top As Integer = If(sheet.ColumnHeader.Visible, sheet.ColumnHeader.Rows.TotalHeight, 0)
+            Dim left As Integer = If(sheet.RowHeader.Visible, RowHeaderWidth, 0)
+            Dim x As Integer = left
+            For c As Integer = 0 To sheet.ColumnCount - 1
+                If Not sheet.Columns(c).Visible Then Continue For
+                If top > 0 Then
+                    e.Graphics.FillRectangle(SystemBrushes.Control, x, 0, DefaultColumnWidth, top)
+                    TextRenderer.DrawText(e.Graphics, ChrW(AscW("A"c) + c Mod 26), Font, New Rectangle(x, 0, DefaultColumnWidth, top), ForeColor)
+                End If
+                For r As Integer = VerticalScrollBar.Value To sheet.RowCount - 1
+                    Dim cell As New Rectangle(x, top + (r - VerticalScrollBar.Value) * DefaultRowHeight, DefaultColumnWidth, DefaultRowHeight)
+                    If cell.Top > ClientSize.Height Then Exit For
+                    If r = sheet.ActiveRowIndex AndAlso c = sheet.ActiveColumnIndex Then e.Graphics.FillRectangle(SystemBrushes.Highlight, cell)
+                    TextRenderer.DrawText(e.Graphics, Convert.ToString(sheet.GetValue(r, c)), Font, cell, ForeColor, TextFormatFlags.VerticalCenter)
+                    If sheet.HorizontalGridLine.Type <> GridLineType.None Then e.Graphics.DrawLine(SystemPens.ControlDark, cell.Left, cell.Bottom - 1, cell.Right, cell.Bottom - 1)
+                    If sheet.VerticalGridLine.Type <> GridLineType.None Then e.Graphics.DrawLine(SystemPens.ControlDark, cell.Right - 1, cell.Top, cell.Right - 1, cell.Bottom)
+                Next
+                x += DefaultColumnWidth
+            Next
+            If left > 0 Then
+                For r As Integer = VerticalScrollBar.Value To sheet.RowCount - 1
+                    Dim cell As New Rectangle(0, top + (r - VerticalScrollBar.Value) * DefaultRowHeight, left, DefaultRowHeight)
+                    If cell.Top > ClientSize.Height Then Exit For
+                    e.Graphics.FillRectangle(SystemBrushes.Control, cell)
+                    TextRenderer.DrawText(e.Graphics, CStr(r + 1), Font, cell, ForeColor)
+                Next
+            End If
         End Sub
 
         Public ReadOnly Property Sheets As SheetViewCollection
@@ -438,7 +493,7 @@ Namespace FarPoint.Win.Spread
             Dim sheet As SheetView = ActiveSheet
             If sheet Is Nothing OrElse Not sheet.ColumnHeader.Visible Then Return Rectangle.Empty
             Dim left As Integer = If(sheet.RowHeader.Visible, RowHeaderWidth, 0)
-            Dim right As Integer = If(VerticalScrollBar.Visible, VerticalScrollBar.Left, ClientSize.Width)
+            Dim right As Integer = If(mbVerticalShown, VerticalScrollBar.Left, ClientSize.Width)
             Return New Rectangle(left, 0, Math.Max(0, right - left), sheet.ColumnHeader.Rows.TotalHeight)
         End Function
 
@@ -460,23 +515,39 @@ Namespace FarPoint.Win.Spread
         Private Function VisibleRowCount() As Integer
             Dim sheet As SheetView = ActiveSheet
             Dim header As Integer = If(sheet IsNot Nothing AndAlso sheet.ColumnHeader.Visible, sheet.ColumnHeader.Rows.TotalHeight, 0)
-            Dim height As Integer = ClientSize.Height - header - If(HorizontalScrollBar.Visible, HorizontalScrollBar.Height, 0)
+            Dim height As Integer = ClientSize.Height - header - If(mbHorizontalShown, HorizontalScrollBar.Height, 0)
             Return height \ DefaultRowHeight
         End Function
 
-        ''' <summary>Shows the scroll bars that the policy and the active sheet's size call for, at the right and bottom edges.</summary>
         Protected Overrides Sub OnLayout(levent As LayoutEventArgs)
             MyBase.OnLayout(levent)
+            LayoutScrollBars()
+        End Sub
+
+        ''' <summary>Also on a resize while layout is suspended (as the form's scaling does).</summary>
+        Protected Overrides Sub OnResize(e As EventArgs)
+            MyBase.OnResize(e)
+            LayoutScrollBars()
+        End Sub
+
+        ' Kept here: a child's Visible reads False while the form is not shown yet.
+        Private mbVerticalShown As Boolean
+        Private mbHorizontalShown As Boolean
+
+        ''' <summary>Shows the scroll bars that the policy and the active sheet's size call for, at the right and bottom edges.</summary>
+        Private Sub LayoutScrollBars()
             Dim sheet As SheetView = ActiveSheet
             Dim rows As Integer = If(sheet Is Nothing, 0, sheet.RowCount)
             Dim columns As Integer = If(sheet Is Nothing, 0, sheet.ColumnCount)
             Dim contentWidth As Integer = columns * DefaultColumnWidth + If(sheet IsNot Nothing AndAlso sheet.RowHeader.Visible, RowHeaderWidth, 0)
-            HorizontalScrollBar.Visible = contentWidth > ClientSize.Width
-            HorizontalScrollBar.Bounds = If(HorizontalScrollBar.Visible, New Rectangle(0, ClientSize.Height - SystemInformation.HorizontalScrollBarHeight, ClientSize.Width, SystemInformation.HorizontalScrollBarHeight), Rectangle.Empty)
+            mbHorizontalShown = contentWidth > ClientSize.Width
+            HorizontalScrollBar.Visible = mbHorizontalShown
+            HorizontalScrollBar.Bounds = If(mbHorizontalShown, New Rectangle(0, ClientSize.Height - SystemInformation.HorizontalScrollBarHeight, ClientSize.Width, SystemInformation.HorizontalScrollBarHeight), Rectangle.Empty)
             Dim visibleRows As Integer = VisibleRowCount()
-            VerticalScrollBar.Visible = meVerticalPolicy = ScrollBarPolicy.Always OrElse (meVerticalPolicy = ScrollBarPolicy.AsNeeded AndAlso rows > visibleRows)
-            VerticalScrollBar.Bounds = If(VerticalScrollBar.Visible, New Rectangle(ClientSize.Width - SystemInformation.VerticalScrollBarWidth, 0, SystemInformation.VerticalScrollBarWidth, ClientSize.Height - HorizontalScrollBar.Height), Rectangle.Empty)
-            If HorizontalScrollBar.Visible AndAlso VerticalScrollBar.Visible Then HorizontalScrollBar.Width = VerticalScrollBar.Left
+            mbVerticalShown = meVerticalPolicy = ScrollBarPolicy.Always OrElse (meVerticalPolicy = ScrollBarPolicy.AsNeeded AndAlso rows > visibleRows)
+            VerticalScrollBar.Visible = mbVerticalShown
+            VerticalScrollBar.Bounds = If(mbVerticalShown, New Rectangle(ClientSize.Width - SystemInformation.VerticalScrollBarWidth, 0, SystemInformation.VerticalScrollBarWidth, ClientSize.Height - HorizontalScrollBar.Height), Rectangle.Empty)
+            If mbHorizontalShown AndAlso mbVerticalShown Then HorizontalScrollBar.Width = VerticalScrollBar.Left
             VerticalScrollBar.Maximum = Math.Max(0, rows - 1)
             VerticalScrollBar.LargeChange = Math.Max(1, visibleRows)
             HorizontalScrollBar.Maximum = Math.Max(0, columns - 1)
