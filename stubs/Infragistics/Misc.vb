@@ -152,27 +152,8 @@ Namespace Infragistics.Win.Misc
     Partial Public Class UltraGroupBox
         Inherits GroupBox
         Implements ISupportInitialize
-        Private moAppearance As New Infragistics.Win.Appearance()
-        Private moHeaderAppearance As New Infragistics.Win.Appearance()
-
-        Public Property Appearance As Infragistics.Win.Appearance
-            Get
-                Return moAppearance
-            End Get
-            Set(value As Infragistics.Win.Appearance)
-                moAppearance = If(value, New Infragistics.Win.Appearance())
-                Invalidate()
-            End Set
-        End Property
-        Public Property HeaderAppearance As Infragistics.Win.Appearance
-            Get
-                Return moHeaderAppearance
-            End Get
-            Set(value As Infragistics.Win.Appearance)
-                moHeaderAppearance = If(value, New Infragistics.Win.Appearance())
-                Invalidate()
-            End Set
-        End Property
+        Public Property Appearance As New Infragistics.Win.Appearance()
+        Public Property HeaderAppearance As New Infragistics.Win.Appearance()
 
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
             OnBeginInit()
@@ -188,27 +169,8 @@ Namespace Infragistics.Win.Misc
 
     Partial Public Class UltraExpandableGroupBox
         Inherits GroupBox
-        Private moAppearance As New Infragistics.Win.Appearance()
-        Private moHeaderAppearance As New Infragistics.Win.Appearance()
-
-        Public Property Appearance As Infragistics.Win.Appearance
-            Get
-                Return moAppearance
-            End Get
-            Set(value As Infragistics.Win.Appearance)
-                moAppearance = If(value, New Infragistics.Win.Appearance())
-                Invalidate()
-            End Set
-        End Property
-        Public Property HeaderAppearance As Infragistics.Win.Appearance
-            Get
-                Return moHeaderAppearance
-            End Get
-            Set(value As Infragistics.Win.Appearance)
-                moHeaderAppearance = If(value, New Infragistics.Win.Appearance())
-                Invalidate()
-            End Set
-        End Property
+        Public Property Appearance As New Infragistics.Win.Appearance()
+        Public Property HeaderAppearance As New Infragistics.Win.Appearance()
     End Class
 
     Partial Public Class UltraDropDownButton
