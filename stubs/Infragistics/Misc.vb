@@ -13,8 +13,6 @@ Namespace Infragistics.Win.Misc
     Partial Public Class UltraButton
         Inherits Button
         Private moAppearance As New Infragistics.Win.Appearance()
-        Private moPressedAppearance As New Infragistics.Win.Appearance()
-        Private moHotTrackAppearance As New Infragistics.Win.Appearance()
 
         Public Property Appearance As Infragistics.Win.Appearance
             Get
@@ -25,22 +23,8 @@ Namespace Infragistics.Win.Misc
                 Invalidate()
             End Set
         End Property
-        Public Property PressedAppearance As Infragistics.Win.Appearance
-            Get
-                Return moPressedAppearance
-            End Get
-            Set(value As Infragistics.Win.Appearance)
-                moPressedAppearance = If(value, New Infragistics.Win.Appearance())
-            End Set
-        End Property
-        Public Property HotTrackAppearance As Infragistics.Win.Appearance
-            Get
-                Return moHotTrackAppearance
-            End Get
-            Set(value As Infragistics.Win.Appearance)
-                moHotTrackAppearance = If(value, New Infragistics.Win.Appearance())
-            End Set
-        End Property
+        Public Property PressedAppearance As New Infragistics.Win.Appearance()
+        Public Property HotTrackAppearance As New Infragistics.Win.Appearance()
         Public Property ButtonStyle As UIElementButtonStyle
         Public Property StyleLibraryName As String
         Public Property UseOsThemes As DefaultableBoolean
@@ -55,7 +39,6 @@ Namespace Infragistics.Win.Misc
     Partial Public Class UltraLabel
         Inherits Label
         Private moAppearance As New Infragistics.Win.Appearance()
-        Private moHotTrackAppearance As New Infragistics.Win.Appearance()
         Private moDrawFilter As IUIElementDrawFilter
 
         Public Property Appearance As Infragistics.Win.Appearance
@@ -67,14 +50,7 @@ Namespace Infragistics.Win.Misc
                 Invalidate()
             End Set
         End Property
-        Public Property HotTrackAppearance As Infragistics.Win.Appearance
-            Get
-                Return moHotTrackAppearance
-            End Get
-            Set(value As Infragistics.Win.Appearance)
-                moHotTrackAppearance = If(value, New Infragistics.Win.Appearance())
-            End Set
-        End Property
+        Public Property HotTrackAppearance As New Infragistics.Win.Appearance()
         Public Property BorderStyleOuter As UIElementBorderStyle
         Public Property UseHotTracking As DefaultableBoolean
 
