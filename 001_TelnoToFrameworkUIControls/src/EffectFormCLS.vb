@@ -36,6 +36,7 @@ Namespace Global.TelnoTo.UI.Common
                 Bounds = Screen.FromControl(moSubForm).Bounds
             End If
             AddHandler moSubForm.FormClosed, AddressOf EVENT_SUBFORMCLOSED
+            AddHandler moSubForm.Shown, Sub() moSubForm.BringToFront()
             Show(moSubForm.Owner)
             moFadeTimer.Start()
         End Sub
