@@ -157,6 +157,10 @@ Public Class ContainersTests
     Public Sub StatusBarGetsItsFourPanelsAndLookInTheDesigner()
         Using container As New DesignContainer(), bar As New TelnoToStatusBar()
             container.Add(bar)
+            bar.BeginInit()
+            bar.TelnoToUseTelnoToStyle = PropertyListBAS.ENUM_TRUEFALSE.TRUE
+            Assert.Empty(bar.Panels)
+            bar.EndInit()
             bar.TelnoToUseTelnoToStyle = PropertyListBAS.ENUM_TRUEFALSE.TRUE
             Assert.Equal({"TelnoToUser", "TelnoToWorkDate", "TelnoToProgress", "TelnoToMessage"}, bar.Panels.Select(Function(p) p.Key).ToArray())
             Dim progress = bar.Panels("TelnoToProgress")
@@ -364,6 +368,11 @@ Public Class ContainersTests
                                    End Sub
             form.ShowDialog()
             Assert.Equal(1, seen)
+        End Using
+        Using form As New ManagedForm(PropertyListBAS.ENUM_USEEFFECT.TRUE, PropertyListBAS.ENUM_TRUEFALSE.FALSE)
+            form.Show()
+            Assert.Equal(1, EffectForms())
+            form.Close()
         End Using
     End Sub
 #End Region

@@ -125,14 +125,14 @@ Public Class EditorsTests
     End Sub
 
     <Fact>
-    Public Sub MaskedWithoutNullTypeIsBlack()
+    Public Sub MaskedWithoutNullTypeIsBlackButReadTypesStayGrey()
         Using edit As New TelnoToMaskedEdit()
             edit.TelnoToMaskFormat = ENUM_MASKFORMAT.TIME
             edit.TelnoToUseNullType = ENUM_TRUEFALSE.FALSE
             Assert.Equal(Color.Black, edit.Appearance.ForeColor)
             edit.TelnoToTextBoxType = ENUM_TEXTBOXTYPE.READ_LEFT
             edit.Text = "0930"
-            Assert.Equal(Color.Black, edit.Appearance.ForeColor)
+            Assert.Equal(Color.FromArgb(100, 100, 100), edit.Appearance.ForeColor)
         End Using
     End Sub
 
@@ -288,7 +288,7 @@ Public Class EditorsTests
             Assert.Equal(GradientStyle.Default, check.Appearance.BackGradientStyle)
             Assert.Equal(Color.Empty, check.CheckedAppearance.BackColor)
             Assert.Equal(DefaultableBoolean.Default, check.Appearance.FontData.Bold)
-            Assert.Equal(Color.FromArgb(50, 50, 50), check.Appearance.ForeColor)
+            Assert.Equal(Color.Empty, check.Appearance.ForeColor)
         End Using
     End Sub
 

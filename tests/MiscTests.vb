@@ -322,6 +322,13 @@ Public Class MiscTests
             Assert.True(l.Font.Size < start)
             l.Size = New Size(400, 120)
             Assert.True(l.Font.Size > start)
+            Using g As Graphics = l.CreateGraphics()
+                Dim fitted As SizeF = g.MeasureString(l.Text, l.Font)
+                Assert.True(fitted.Width <= 390 AndAlso fitted.Height <= 110)
+            End Using
+            l.Text = ""
+            l.Size = New Size(100, 40)
+            Assert.Equal(100, l.Width)
         End Using
     End Sub
 

@@ -310,15 +310,19 @@ Public Class ToolbarsTests
         Assert.Equal(PropertyListBAS.ENUM_BUTTONTYPE.SAVE, SaveAndLoad(tool).TelnoToButtonTypeProp)
         Dim placed As INABiCustomProperty = CType(GroupOf(tool).Tools.AddTool("tool1"), INABiCustomProperty)
         Assert.Equal(PropertyListBAS.ENUM_BUTTONTYPE.SAVE, placed.TelnoToButtonTypeProp)
+        Dim typeOnly As New CustomButtonTool("tool2") With {.TelnoToButtonTypeProp = PropertyListBAS.ENUM_BUTTONTYPE.SAVE}
+        Assert.Equal(PropertyListBAS.ENUM_BUTTONTYPE.SAVE, SaveAndLoad(typeOnly).TelnoToButtonTypeProp)
     End Sub
 
-    ''' <summary>On TAB1 a changed group key alone is not saved, except by CustomTextboxTool (key OR tab).</summary>
+    ''' <summary>A tool saves its settings once any one of them differs from its default, on TAB1 too.</summary>
     <Theory, MemberData(NameOf(CustomToolTypes))>
-    Public Sub ToolOnTab1SavesItsSettingsOnlyWhenTextbox(toolType As Type)
+    Public Sub ToolWithOneSettingChangedSavesIt(toolType As Type)
         Dim loaded As INABiCustomProperty = SaveAndLoad(NewTool(toolType, PropertyListBAS.ENUM_TAB_LIST.TAB1))
-        Dim saved As Boolean = toolType Is GetType(CustomTextboxTool)
-        Assert.Equal(If(saved, "G1", "KeyValue"), loaded.TelnoToGroupKeyProp)
-        Assert.Equal(If(saved, "Group one", "NameValue"), loaded.TelnoToGroupNameProp)
+        Assert.Equal("G1", loaded.TelnoToGroupKeyProp)
+        Assert.Equal("Group one", loaded.TelnoToGroupNameProp)
+        Dim tool As INABiCustomProperty = CType(Activator.CreateInstance(toolType, "tool1"), INABiCustomProperty)
+        tool.TelnoToGroupNameProp = "Group one"
+        Assert.Equal("Group one", SaveAndLoad(tool).TelnoToGroupNameProp)
     End Sub
 
     <Fact>

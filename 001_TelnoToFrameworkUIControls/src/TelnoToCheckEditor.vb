@@ -250,9 +250,9 @@ Public Class TelnoToCheckEditor
            Me.CheckedAppearance.BackColor2 = Nothing
            Me.CheckedAppearance.BackGradientStyle = GradientStyle.Default
            Me.CheckedAppearance.BorderColor = Nothing
-           ' This tests the type already stored by the setter. Fore colours are cleared only when
-           ' the new type is BUTTON, and that branch then sets its own fore colour.
-           If meCheckBoxType = PropertyListBAS.ENUM_CHECKTYPE.BUTTON Then
+           ' This tests the type already stored by the setter. Fore colours, which only BUTTON sets,
+           ' are cleared when the new type is not BUTTON; the BUTTON branch sets its own.
+           If meCheckBoxType <> PropertyListBAS.ENUM_CHECKTYPE.BUTTON Then
                Me.Appearance.ForeColor = Nothing
                Me.CheckedAppearance.ForeColor = Nothing
            End If

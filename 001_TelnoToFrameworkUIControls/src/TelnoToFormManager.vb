@@ -115,11 +115,10 @@ Public Class TelnoToFormManager
 
         ' KeyPreview lets the form's KeyDown see Escape even when a child control has focus.
         moMainForm.KeyPreview = True
+        ' The Load handler that shows the effect is attached whether or not Escape closes.
+        AddHandler moMainForm.Load, AddressOf EVENT_LOADFORM
         If moUseESCCloseForm = PropertyListBAS.ENUM_TRUEFALSE.TRUE Then
             AddHandler moMainForm.KeyDown, AddressOf EVENT_KEYDOWN
-            ' The Load handler that shows the effect is attached only when Escape closing is
-            ' on.
-            AddHandler moMainForm.Load, AddressOf EVENT_LOADFORM
         Else
             ' Removing a handler that was never added does nothing.
             RemoveHandler moMainForm.KeyDown, AddressOf EVENT_KEYDOWN

@@ -335,15 +335,15 @@ Public Class TelnoToLabel
                 Else
                     Dim ssf As SizeF = g.MeasureString(s, f)
                     ' Text that fits strictly grows one point per step, and the loop takes the
-                    ' first size whose measurement exceeds the margin. Text exactly as wide or
-                    ' tall as the margin neither grows nor shrinks.
-                    If ssf.Width < (Me.Width - 10) And ssf.Height < (Me.Height - 10) Then
+                    ' last size before the one whose measurement exceeds the margin. Text exactly
+                    ' as wide or tall as the margin neither grows nor shrinks, nor does empty text.
+                    If ssf.Width < (Me.Width - 10) And ssf.Height < (Me.Height - 10) And s <> "" Then
                         While 1 = 1
                             j = j + 1
                             Using nf As New Font(Me.Font.FontFamily, j)
                                 Dim sscl As SizeF = g.MeasureString(s, nf)
                                 If sscl.Width > (Me.Width - 10) Or sscl.Height > (Me.Height - 10) Then
-                                    i = nf.Size
+                                    i = nf.Size - 1
                                     Exit While
                                 End If
                             End Using

@@ -41,6 +41,8 @@ Public Class TelnoToLabelDrawFilter
         AddHandler oTelnotoLabel.TextChanged, AddressOf TelnotoLabel_TextChanged
         AddHandler oTelnotoLabel.MouseHover, AddressOf TelnotoLabel_MouseOver
         AddHandler oTelnotoLabel.MouseLeave, AddressOf TelnotoLabel_MouseLeave
+        ' The timer goes with the label, so no tick outlives it.
+        AddHandler oTelnotoLabel.Disposed, Sub() Me.oTimer.Dispose()
 
     End Sub
 
@@ -63,6 +65,7 @@ Public Class TelnoToLabelDrawFilter
         ' Draws the current rotation, then advances it so the next paint is shifted by one
         ' character.
         drawParams.Graphics.DrawString(Me.oTelnotoText.ToString(), drawParams.Font, drawParams.TextBrush, rectrdraw, instrrev)
+        instrrev.Dispose()
         Me.TelnoToUpdateText()
 
         ' Returning True stops the label from also painting its own unrotated text.

@@ -235,7 +235,7 @@ Public Class TelnoToMaskedEdit
     ''' <summary>
     ''' Runs on every value change. With the empty-value style on, text is silver when it becomes
     ''' empty after removing hyphens or after removing colons. Example: "------" gives "" and turns
-    ''' silver. Otherwise the text is black.
+    ''' silver. Otherwise the text is black, unless a read type keeps it grey.
     ''' </summary>
     Private Sub TelnoToMaskedEdit_ValueChanged(sender As Object, e As EventArgs) Handles Me.ValueChanged
 
@@ -249,9 +249,9 @@ Public Class TelnoToMaskedEdit
 
             End If
 
-        Else
-            ' Without the empty-value style this always sets black, which replaces the grey set
-            ' for read types.
+        ElseIf Not Me.ReadOnly Then
+            ' Without the empty-value style this sets black, except on read types, which keep
+            ' their grey.
             Me.Appearance.ForeColor = Color.Black
         End If
 

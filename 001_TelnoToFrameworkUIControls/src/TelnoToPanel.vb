@@ -110,9 +110,10 @@ Public Class TelnoToPanel
 
     Private Sub TelnoToSetPanelType()
 
-        ' Each time TITLE is set, a new label is built and added to ClientArea. It is docked
-        ' to the top, 25 pixels high and as wide as the panel.
+        ' Each time TITLE is set, the old label is removed and a new one is built and added to
+        ' ClientArea. It is docked to the top, 25 pixels high and as wide as the panel.
         If mePanelType = PropertyListBAS.ENUM_PANEL.TITLE Then
+            Me.ClientArea.Controls.Remove(moTitleLabel)
             moTitleLabel = New UltraLabel
             moTitleLabel.Text = msTitleText
 

@@ -115,6 +115,7 @@ Public Class TelnoToProgressBar : Inherits UltraProgressBar : Implements iTelnoT
             Me.FillAppearance.ImageBackground = Nothing
 
             Me.BorderStyle = UIElementBorderStyle.Default
+            Me.UseOsThemes = DefaultableBoolean.Default
 
         End If
 

@@ -367,12 +367,12 @@ Public Class TelnoToSpread
                 ' only 3 rows it starts again at row 0, column 0.
                 liSearchColumIndex = liResultColumIndex + 1
 
-                ' Bounds come from Sheets(0), the sheet TelnoToSearchText scans.
-                If liSearchColumIndex > .Sheets(0).ColumnCount - 1 Then
+                ' Bounds come from the active sheet, the sheet TelnoToSearchText scans.
+                If liSearchColumIndex > .ActiveSheet.ColumnCount - 1 Then
                     liSearchColumIndex = 0
                     liSearchRowIndex = liResultRowIndex + 1
 
-                    If liSearchRowIndex > .Sheets(0).RowCount - 1 Then
+                    If liSearchRowIndex > .ActiveSheet.RowCount - 1 Then
                         liSearchRowIndex = 0
                     End If
                 Else
@@ -392,7 +392,7 @@ Public Class TelnoToSpread
     End Sub
 
     ''' <summary>
-    ''' Searches Sheets(0) of the given grid. The ByRef start positions are read but not changed
+    ''' Searches the active sheet of the given grid. The ByRef start positions are read but not changed
     ''' here; the caller advances them.
     ''' </summary>
     Private Sub TelnoToSearchText(ByVal oPrmSpd As FarPoint.Win.Spread.FpSpread, ByVal sPrmSearchStr As String, ByRef iPrmStrXPos As Integer, ByRef iPrmStrYPos As Integer, ByRef iPrmResultXPos As Integer, ByRef iPrmResultYPos As Integer, ByRef bPrmFound As Boolean)
@@ -402,8 +402,8 @@ Public Class TelnoToSpread
 
         sPrmSearchStr = sPrmSearchStr.ToUpper
 
-        ' An empty first sheet reports not found without scanning.
-        If oPrmSpd.Sheets(0).RowCount <= 0 Then
+        ' An empty active sheet reports not found without scanning.
+        If oPrmSpd.ActiveSheet.RowCount <= 0 Then
             bPrmFound = False
             Exit Sub
         End If
@@ -413,7 +413,7 @@ Public Class TelnoToSpread
         If iPrmStrXPos = 0 AndAlso iPrmStrYPos = 0 Then lbNextLoop = False Else lbNextLoop = True
 
 
-        With oPrmSpd.Sheets(0)
+        With oPrmSpd.ActiveSheet
 
             x = iPrmStrXPos
             ' First pass scans from the start cell to the end of the sheet, row by row; x is reset

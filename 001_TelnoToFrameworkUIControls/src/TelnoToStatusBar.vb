@@ -98,7 +98,7 @@ Public Class TelnoToStatusBar : Inherits Infragistics.Win.UltraWinStatusBar.Ultr
     ''' The flag is cleared first, and then the style deferred during initialization is applied
     ''' once.
     ''' </summary>
-    Private Overloads Sub EndInit()
+    Public Overloads Sub EndInit()
         mbIsInitializing = False
         If meUseTelnoToStyle = PropertyListBAS.ENUM_TRUEFALSE.TRUE Then
             TelnoToSetStatusStyle()
@@ -111,8 +111,8 @@ Public Class TelnoToStatusBar : Inherits Infragistics.Win.UltraWinStatusBar.Ultr
 #Region " Status Bar Set Style "
     Private Sub TelnoToSetStatusStyle()
         ' Panels are only added in design mode, so that they become part of the form's
-        ' designer code. At run time this method adds nothing and applies no design.
-        If meUseTelnoToStyle = PropertyListBAS.ENUM_TRUEFALSE.TRUE AndAlso Me.DesignMode Then
+        ' designer code, and only once. At run time this method adds nothing and applies no design.
+        If meUseTelnoToStyle = PropertyListBAS.ENUM_TRUEFALSE.TRUE AndAlso Me.DesignMode AndAlso Not Me.Panels.Exists("TelnoToUser") Then
             Dim loSpPanel As Infragistics.Win.UltraWinStatusBar.UltraStatusPanel = Me.Panels.Add("TelnoToUser", Infragistics.Win.UltraWinStatusBar.PanelStyle.Text)
             loSpPanel.Text = "TelnoToUser"
             ' Spring panels share the leftover width among themselves. Width is only their

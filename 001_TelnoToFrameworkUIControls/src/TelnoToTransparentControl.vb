@@ -114,9 +114,11 @@ Public Class TelnoToTransparentControl
     Protected Overrides Sub OnPaintBackground(ByVal e As System.Windows.Forms.PaintEventArgs)
     End Sub
     Protected Overrides Sub OnFontChanged(ByVal e As System.EventArgs)
+        MyBase.OnFontChanged(e)
         RaiseEvent Event_PropertyChanged(True)
     End Sub
     Protected Overrides Sub OnForeColorChanged(ByVal e As System.EventArgs)
+        MyBase.OnForeColorChanged(e)
         RaiseEvent Event_PropertyChanged(True)
     End Sub
     Protected Overrides Sub OnPaint(ByVal e As System.Windows.Forms.PaintEventArgs)
@@ -133,14 +135,17 @@ Public Class TelnoToTransparentControl
     End Sub
     Protected Sub TelnoToDrawControlText(ByRef g As Graphics, pClientRect As Rectangle)
         If Not IsNothing(moImage) Then
-            ' When an image is set, the text area loses 16 px on the right whatever the image
-            ' size. The image is drawn at the left edge.
+            ' When an image is set, the text area loses 16 px on the left, where the image is
+            ' drawn, whatever the image size.
+            pClientRect.X = pClientRect.X + 16
             pClientRect.Width = pClientRect.Width - 16
         End If
 
         Dim textRect As Rectangle = TelnoToGetTextRectangle(Me.Text, Me.Font, g, pClientRect, Me.TelnoToTextAlign)
 
-        g.DrawString(Me.Text, Me.Font, New SolidBrush(Me.ForeColor), textRect)
+        Using loBrush As New SolidBrush(Me.ForeColor)
+            g.DrawString(Me.Text, Me.Font, loBrush, textRect)
+        End Using
     End Sub
     Protected Sub TelnoToDrawControlImage(ByRef g As Graphics, _ClientRect As Rectangle)
         If Not IsNothing(moImage) Then

@@ -35,7 +35,9 @@ Public Class Form3
     Private Sub Form3_Load(sender As Object, e As EventArgs) Handles Me.Load
         '        This sets the active style Library.
 
-        Infragistics.Win.AppStyling.StyleManager.Load("E:\TelnoTo3.0_Project\TelnoTo3.0\Exe\style\TelnoTo.isl")
+        ' Loaded only where this machine has the file, so the form opens without it.
+        Dim lsStyleFile As String = "E:\TelnoTo3.0_Project\TelnoTo3.0\Exe\style\TelnoTo.isl"
+        If IO.File.Exists(lsStyleFile) Then Infragistics.Win.AppStyling.StyleManager.Load(lsStyleFile)
 
         '      Enter Key NextRow
         Dim im As InputMap = Me.TelnoToSpread2.GetInputMap(InputMapMode.WhenAncestorOfFocused)

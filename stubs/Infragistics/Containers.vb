@@ -288,6 +288,10 @@ Namespace Infragistics.Win.UltraWinStatusBar
             End Get
         End Property
 
+        Public Function Exists(key As String) As Boolean
+            Return Item(key) IsNot Nothing
+        End Function
+
         Protected Overrides Sub InsertItem(index As Integer, panel As UltraStatusPanel)
             MyBase.InsertItem(index, panel)
             panel.Bar = moBar

@@ -147,12 +147,13 @@ Namespace ToolProvider
 #Region " ShouldSerialize/Reset Methods "
 
         ''' <summary>
-        ''' Only a root tool writes its values. The group key must differ from "KeyValue" and the
-        ''' tab index must differ from TAB1. Group name and button type are not checked. Example:
-        ''' key "G1" on TAB2 is written, but key "G1" on TAB1 is not.
+        ''' Only a root tool writes its values, and only when the group key, group name, tab index
+        ''' or button type differs from its default. Example: key "G1" is written on TAB1 as on
+        ''' TAB2.
         ''' </summary>
         Protected Friend Overridable Function ShouldSerializeCustomProp() As Boolean
-            Return Me.IsRootTool AndAlso (Me.TelnoToGroupKeyProp <> DEFAULTVALUE_NABIGROUPKEYPROP AndAlso Me.TelnoToTabIndexProp <> DEFAULTVALUE_NABITABINDEXPROP)
+            Return Me.IsRootTool AndAlso (Me.TelnoToGroupKeyProp <> DEFAULTVALUE_NABIGROUPKEYPROP OrElse Me.TelnoToGroupNameProp <> DEFAULTVALUE_NABIGROUPNAMEPROP OrElse _
+                Me.TelnoToTabIndexProp <> DEFAULTVALUE_NABITABINDEXPROP OrElse Me.TelnoToButtonTypeProp <> DEFAULTVALUE_NABIBUTTONTYPEPROP)
         End Function ' ShouldSerializeCustomProp
 
 #End Region
@@ -252,7 +253,7 @@ Namespace ToolProvider
                 Set(ByVal Value As String)
                     If Value <> Me.m_GroupKey Then
                         Me.owningTool.VerifyBaseToolCanBeModified()
-                        Me.GroupKey = Value
+                        Me.m_GroupKey = Value
                     End If
                 End Set
             End Property ' GroupKey
@@ -263,7 +264,7 @@ Namespace ToolProvider
                 Set(ByVal Value As String)
                     If Value <> Me.m_GroupName Then
                         Me.owningTool.VerifyBaseToolCanBeModified()
-                        Me.GroupName = Value
+                        Me.m_GroupName = Value
                     End If
                 End Set
             End Property ' GroupName
@@ -274,7 +275,7 @@ Namespace ToolProvider
                 Set(ByVal Value As PropertyListBAS.ENUM_TAB_LIST)
                     If CType(Value, Integer) <> Me.m_TabIndex Then
                         Me.owningTool.VerifyBaseToolCanBeModified()
-                        Me.TelnoToTabIndexProp = Value
+                        Me.m_TabIndex = CType(Value, Integer)
                     End If
                 End Set
             End Property 'TelnoToTabIndexProp
@@ -285,7 +286,7 @@ Namespace ToolProvider
                 Set(ByVal Value As PropertyListBAS.ENUM_BUTTONTYPE)
                     If CType(Value, Integer) <> Me.m_ButtonType Then
                         Me.owningTool.VerifyBaseToolCanBeModified()
-                        Me.TelnoToButtonTypeProp = Value
+                        Me.m_ButtonType = CType(Value, Integer)
                     End If
                 End Set
             End Property 'TelnoToButtonTypeProp

@@ -168,8 +168,7 @@ Namespace ToolProvider
         Protected Friend Overridable Function ShouldSerializeCustomProp() As Boolean
             ' Select Case True takes the first case that is true, so the order matters. Tools that
             ' are not root tools never save these values. Otherwise all three values are written
-            ' only when the group key is not "KeyValue" and the tab index is not 0. A changed
-            ' group name on its own is not saved.
+            ' unless the group key, group name and tab index all keep their defaults.
             Dim flagCustomProp As Boolean
 
             Select Case True
@@ -178,11 +177,8 @@ Namespace ToolProvider
                     'Auto generated child object
                     flagCustomProp = False
 
-                Case (Me.TelnoToGroupKeyProp = DEFAULTVALUE_NABIGROUPKEYPROP)
-                    'Default or have not been changed
-                    flagCustomProp = False
-
-                Case (Me.TelnoToTabIndexProp = DEFAULTVALUE_NABITABINDEXPROP)
+                Case (Me.TelnoToGroupKeyProp = DEFAULTVALUE_NABIGROUPKEYPROP AndAlso Me.TelnoToGroupNameProp = DEFAULTVALUE_NABIGROUPNAMEPROP AndAlso _
+                      Me.TelnoToTabIndexProp = DEFAULTVALUE_NABITABINDEXPROP)
                     'Default or have not been changed
                     flagCustomProp = False
 

@@ -246,14 +246,15 @@ Namespace ToolProvider
         Private _TelnoToButtonTypeProp As PropertyListBAS.ENUM_BUTTONTYPE
 
         ''' <summary>
-        ''' Only root tools write these entries, and only when the group key or tab index differs
-        ''' from its default.
+        ''' Only root tools write these entries, and only when the group key, group name or tab
+        ''' index differs from its default.
         ''' </summary>
         Protected Friend Overridable Function ShouldSerializeCustomProp() As Boolean
 
             Return _
                 Me.IsRootTool AndAlso _
                 (TelnoToGroupKeyProp <> CustomTextboxTool.DEFAULTVALUE_NABIGROUPKEYPROP OrElse _
+                 TelnoToGroupNameProp <> CustomTextboxTool.DEFAULTVALUE_NABIGROUPNAMEPROP OrElse _
                  TelnoToTabIndexProp <> CustomTextboxTool.DEFAULTVALUE_NABITABINDEXPROP)
 
         End Function

@@ -177,17 +177,17 @@ Namespace ToolProvider
 #Region "Serializing"
 
         ''' <summary>
-        ''' Custom values are written only for the root tool, and only when both the group key and
-        ''' the tab index differ from their defaults. The group name is not consulted. A tool that
-        ''' changed only one of the two saves none of the three values, and they come back as
-        ''' defaults on load.
+        ''' Custom values are written only for the root tool, and only when the group key, the group
+        ''' name or the tab index differs from its default. A tool that changed none of them saves
+        ''' none of the three values, and they come back as defaults on load.
         ''' </summary>
         Protected Friend Overridable Function ShouldSerializeCustomProp() As Boolean
             ' Each comparison is against the shared default values, so a value that happens to
             ' equal the default counts as unchanged.
             If Me.IsRootTool AndAlso _
-                Me.TelnoToGroupKeyProp <> CustomControlContainerTool.DEFAULTVALUE_NABIGROUPKEYPROP AndAlso _
-                Me.TelnoToTabIndexProp <> CustomControlContainerTool.DEFAULTVALUE_NABITABINDEXPROP Then
+                (Me.TelnoToGroupKeyProp <> CustomControlContainerTool.DEFAULTVALUE_NABIGROUPKEYPROP OrElse _
+                Me.TelnoToGroupNameProp <> CustomControlContainerTool.DEFAULTVALUE_NABIGROUPNAMEPROP OrElse _
+                Me.TelnoToTabIndexProp <> CustomControlContainerTool.DEFAULTVALUE_NABITABINDEXPROP) Then
 
                 Return True
             End If
@@ -506,13 +506,14 @@ Namespace ToolProvider
 #Region "Serializing"
 
         ''' <summary>
-        ''' Values are saved only for the root tool, and only when both the group key and the tab
-        ''' index differ from the defaults. The group name is never checked.
+        ''' Values are saved only for the root tool, and only when the group key, the group name or
+        ''' the tab index differs from its default.
         ''' </summary>
         Protected Friend Overridable Function ShouldSerializeCustomProp() As Boolean
             If Me.IsRootTool AndAlso _
-                Me.TelnoToGroupKeyProp <> CustomComboBoxTool.DEFAULTVALUE_NABIGROUPKEYPROP AndAlso _
-                Me.TelnoToTabIndexProp <> CustomComboBoxTool.DEFAULTVALUE_NABITABINDEXPROP Then
+                (Me.TelnoToGroupKeyProp <> CustomComboBoxTool.DEFAULTVALUE_NABIGROUPKEYPROP OrElse _
+                Me.TelnoToGroupNameProp <> CustomComboBoxTool.DEFAULTVALUE_NABIGROUPNAMEPROP OrElse _
+                Me.TelnoToTabIndexProp <> CustomComboBoxTool.DEFAULTVALUE_NABITABINDEXPROP) Then
 
                 Return True
 
@@ -814,13 +815,14 @@ Namespace ToolProvider
 #Region "Serializing"
 
         ''' <summary>
-        ''' Values are saved only for the root tool, and only when both the group key and the tab
-        ''' index differ from the defaults.
+        ''' Values are saved only for the root tool, and only when the group key, the group name or
+        ''' the tab index differs from its default.
         ''' </summary>
         Protected Friend Overridable Function ShouldSerializeCustomProp() As Boolean
             If Me.IsRootTool AndAlso _
-                Me.TelnoToGroupKeyProp <> CustomFontListTool.DEFAULTVALUE_NABIGROUPKEYPROP AndAlso _
-                Me.TelnoToTabIndexProp <> CustomFontListTool.DEFAULTVALUE_NABITABINDEXPROP Then
+                (Me.TelnoToGroupKeyProp <> CustomFontListTool.DEFAULTVALUE_NABIGROUPKEYPROP OrElse _
+                Me.TelnoToGroupNameProp <> CustomFontListTool.DEFAULTVALUE_NABIGROUPNAMEPROP OrElse _
+                Me.TelnoToTabIndexProp <> CustomFontListTool.DEFAULTVALUE_NABITABINDEXPROP) Then
 
                 Return True
 

@@ -128,11 +128,12 @@ Namespace ToolProvider
         Public Property TelnoToButtonTypeProp() As PropertyListBAS.ENUM_BUTTONTYPE Implements INABiCustomProperty.TelnoToButtonTypeProp
 
         ''' <summary>
-        ''' Only a root tool writes the three values, and only when both the group key and the tab
-        ''' index differ from their defaults. The group name is not checked.
+        ''' Only a root tool writes the three values, and only when the group key, the group name or
+        ''' the tab index differs from its default.
         ''' </summary>
         Protected Friend Overridable Function ShouldSerializeCustomProp() As Boolean
-            Return Me.IsRootTool AndAlso (Me.TelnoToGroupKeyProp <> CustomPopupControlContainerTool.DEFAULTVALUE_NABIGROUPKEYPROP AndAlso Me.TelnoToTabIndexProp <> CustomPopupControlContainerTool.DEFAULTVALUE_NABITABINDEXPROP)
+            Return Me.IsRootTool AndAlso (Me.TelnoToGroupKeyProp <> CustomPopupControlContainerTool.DEFAULTVALUE_NABIGROUPKEYPROP OrElse Me.TelnoToGroupNameProp <> CustomPopupControlContainerTool.DEFAULTVALUE_NABIGROUPNAMEPROP OrElse _
+                Me.TelnoToTabIndexProp <> CustomPopupControlContainerTool.DEFAULTVALUE_NABITABINDEXPROP)
         End Function
 
         ''' <summary>
@@ -353,9 +354,10 @@ Namespace ToolProvider
         Public Property TelnoToButtonTypeProp() As PropertyListBAS.ENUM_BUTTONTYPE Implements INABiCustomProperty.TelnoToButtonTypeProp
 
         Protected Friend Overridable Function ShouldSerializeCustomProp() As Boolean
-            ' Written only for a root tool whose group key and tab index both differ from their
-            ' defaults.
-            Return Me.IsRootTool AndAlso (Me.TelnoToGroupKeyProp <> CustomPopupMenuTool.DEFAULTVALUE_NABIGROUPKEYPROP AndAlso Me.TelnoToTabIndexProp <> CustomPopupMenuTool.DEFAULTVALUE_NABITABINDEXPROP)
+            ' Written only for a root tool whose group key, group name or tab index differs from its
+            ' default.
+            Return Me.IsRootTool AndAlso (Me.TelnoToGroupKeyProp <> CustomPopupMenuTool.DEFAULTVALUE_NABIGROUPKEYPROP OrElse Me.TelnoToGroupNameProp <> CustomPopupMenuTool.DEFAULTVALUE_NABIGROUPNAMEPROP OrElse _
+                Me.TelnoToTabIndexProp <> CustomPopupMenuTool.DEFAULTVALUE_NABITABINDEXPROP)
         End Function
 
         Private ReadOnly Property SerializedProps() As CustomPopupMenuToolExtraSharedProps
@@ -561,9 +563,10 @@ Namespace ToolProvider
         Public Property TelnoToButtonTypeProp() As PropertyListBAS.ENUM_BUTTONTYPE Implements INABiCustomProperty.TelnoToButtonTypeProp
 
         Protected Friend Overridable Function ShouldSerializeCustomProp() As Boolean
-            ' Written only for a root tool whose group key and tab index both differ from their
-            ' defaults.
-            Return Me.IsRootTool AndAlso (Me.TelnoToGroupKeyProp <> CustomStateButtonTool.DEFAULTVALUE_NABIGROUPKEYPROP AndAlso Me.TelnoToTabIndexProp <> CustomStateButtonTool.DEFAULTVALUE_NABITABINDEXPROP)
+            ' Written only for a root tool whose group key, group name or tab index differs from its
+            ' default.
+            Return Me.IsRootTool AndAlso (Me.TelnoToGroupKeyProp <> CustomStateButtonTool.DEFAULTVALUE_NABIGROUPKEYPROP OrElse Me.TelnoToGroupNameProp <> CustomStateButtonTool.DEFAULTVALUE_NABIGROUPNAMEPROP OrElse _
+                Me.TelnoToTabIndexProp <> CustomStateButtonTool.DEFAULTVALUE_NABITABINDEXPROP)
         End Function
 
         Private ReadOnly Property SerializedProps() As CustomStateButtonToolExtraSharedProps
