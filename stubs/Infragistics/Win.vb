@@ -223,12 +223,10 @@ Namespace Infragistics.Win
 End Namespace
 
 Namespace Infragistics.Win.AppStyling
-    ''' <summary>Loads an application style library: here it checks that the file is there, keeps the name and loads nothing.</summary>
+    ''' <summary>Loads an application style library: here it checks that the file is there and loads nothing.</summary>
     Public NotInheritable Class StyleManager
-        Public Shared Property LoadedFileName As String
         Public Shared Sub Load(fileName As String)
             If Not IO.File.Exists(fileName) Then Throw New IO.FileNotFoundException("Style library not found.", fileName)
-            LoadedFileName = fileName
         End Sub
     End Class
 End Namespace
