@@ -111,8 +111,8 @@ Public Class TelnoToButton
     Public Sub New()
         ' The design-time flag is passed to the shared common instance, which supplies the scheme
         ' colours used below.
-        Dim mbDesinMode As Boolean = CBool(IIf(System.ComponentModel.LicenseManager.UsageMode = LicenseUsageMode.Designtime, True, False))
-        moUIControlsCommonCLS = UI.Common.UIControlCommonCLS.TelnoToGetInstance(mbDesinMode)
+        Dim lbDesignMode As Boolean = (System.ComponentModel.LicenseManager.UsageMode = LicenseUsageMode.Designtime)
+        moUIControlsCommonCLS = UI.Common.UIControlCommonCLS.TelnoToGetInstance(lbDesignMode)
     End Sub
 
     ''' <summary>

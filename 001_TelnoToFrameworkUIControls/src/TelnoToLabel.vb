@@ -125,10 +125,10 @@ Public Class TelnoToLabel
     Public Property TelnoToBindMaster As PropertyListBAS.ENUM_BINDMASTER
 
     Public Sub New()
-        Dim IsDesignTime As Boolean
+        Dim lbDesignMode As Boolean
         ' UsageMode is Designtime while the form designer constructs the control.
-        IsDesignTime = IIf(System.ComponentModel.LicenseManager.UsageMode = System.ComponentModel.LicenseUsageMode.Designtime, True, False)
-        Me.moUIControlsCommon = UIControlCommonCLS.TelnoToGetInstance(IsDesignTime)
+        lbDesignMode = (System.ComponentModel.LicenseManager.UsageMode = System.ComponentModel.LicenseUsageMode.Designtime)
+        Me.moUIControlsCommon = UIControlCommonCLS.TelnoToGetInstance(lbDesignMode)
     End Sub
 
     Private Property meUseAutoFontSizeChange As PropertyListBAS.ENUM_TRUEFALSE
@@ -296,9 +296,9 @@ Public Class TelnoToLabel
         Dim g As Graphics
         Dim f As Font
         Dim s As String
-        Dim ss As SizeF
-        Dim i As Single
-        Dim j As Single
+        Dim textSize As SizeF
+        Dim fitSize As Single
+        Dim trialSize As Single
         If meAutoFontSize = PropertyListBAS.ENUM_LABELAUTOSIZE.FONTAUTOSIZE Then
             s = Me.Text
             g = Me.CreateGraphics
@@ -307,43 +307,43 @@ Public Class TelnoToLabel
             ' With FALSE, TelnoToSetFontStyle changes nothing, so the fitted size stands.
             Me.TelnoToUseFontStyle = PropertyListBAS.ENUM_TRUEFALSE.FALSE
             Try
-                ss = g.MeasureString(s, Me.Font)
-                j = Me.Font.Size
-                i = 0
+                textSize = g.MeasureString(s, Me.Font)
+                trialSize = Me.Font.Size
+                fitSize = 0
                 ' Text must fit with a 10-pixel margin on each axis; a 100×30 label leaves 90×20
                 ' for the text.
-                If ss.Width > (Me.Width - 10) Or ss.Height > (Me.Height - 10) Then
+                If textSize.Width > (Me.Width - 10) Or textSize.Height > (Me.Height - 10) Then
                     While 1 = 1
                         ' Stops once the size is below 5 points and keeps that size even if the
                         ' text still overflows. From 9 points it tries 8, 7, 6, 5, 4 and settles
                         ' at 4.
-                        If j < 5 Then
-                            i = j
+                        If trialSize < 5 Then
+                            fitSize = trialSize
                             Exit While
                         End If
                         ' Shrinks one point per step and takes the first size that fits strictly
                         ' inside the margin. If 9 points overflows but 7 fits, the result is 7.
-                        j = j - 1
-                        Using nf As New Font(Me.Font.FontFamily, j)
-                            Dim sscl As SizeF = g.MeasureString(s, nf)
-                            If sscl.Width < (Width - 10) AndAlso sscl.Height < (Height - 10) Then
-                                i = nf.Size
+                        trialSize = trialSize - 1
+                        Using nf As New Font(Me.Font.FontFamily, trialSize)
+                            Dim trialTextSize As SizeF = g.MeasureString(s, nf)
+                            If trialTextSize.Width < (Width - 10) AndAlso trialTextSize.Height < (Height - 10) Then
+                                fitSize = nf.Size
                                 Exit While
                             End If
                         End Using
                     End While
                 Else
-                    Dim ssf As SizeF = g.MeasureString(s, f)
+                    Dim copyTextSize As SizeF = g.MeasureString(s, f)
                     ' Text that fits strictly grows one point per step, and the loop takes the
                     ' last size before the one whose measurement exceeds the margin. Text exactly
                     ' as wide or tall as the margin neither grows nor shrinks, nor does empty text.
-                    If ssf.Width < (Me.Width - 10) And ssf.Height < (Me.Height - 10) And s <> "" Then
+                    If copyTextSize.Width < (Me.Width - 10) And copyTextSize.Height < (Me.Height - 10) And s <> "" Then
                         While 1 = 1
-                            j = j + 1
-                            Using nf As New Font(Me.Font.FontFamily, j)
-                                Dim sscl As SizeF = g.MeasureString(s, nf)
-                                If sscl.Width > (Me.Width - 10) Or sscl.Height > (Me.Height - 10) Then
-                                    i = nf.Size - 1
+                            trialSize = trialSize + 1
+                            Using nf As New Font(Me.Font.FontFamily, trialSize)
+                                Dim trialTextSize As SizeF = g.MeasureString(s, nf)
+                                If trialTextSize.Width > (Me.Width - 10) Or trialTextSize.Height > (Me.Height - 10) Then
+                                    fitSize = nf.Size - 1
                                     Exit While
                                 End If
                             End Using
@@ -351,9 +351,9 @@ Public Class TelnoToLabel
                     End If
                 End If
 
-                ' i stays 0 when no size was chosen, and the label then gets the same-size copy.
-                If Not i = 0 Then
-                    Me.Font = New Font(Me.Font.FontFamily, i)
+                ' fitSize stays 0 when no size was chosen, and the label then gets the same-size copy.
+                If Not fitSize = 0 Then
+                    Me.Font = New Font(Me.Font.FontFamily, fitSize)
                     f.Dispose()
                 Else
                     Me.Font = f

@@ -49,23 +49,23 @@ Public Class TelnoToLabelDrawFilter
     Public Function DrawElement(ByVal drawPhase As Infragistics.Win.DrawPhase, ByRef drawParams As Infragistics.Win.UIElementDrawParams) As Boolean _
                 Implements Infragistics.Win.IUIElementDrawFilter.DrawElement
         ' HAlign values other than Left, Center and Right leave the StringFormat default, Near.
-        Dim numask As Infragistics.Win.HAlign = drawParams.AppearanceData.TextHAlign
-        Dim instrrev As New Drawing.StringFormat
-        If numask = HAlign.Left Then
-            instrrev.Alignment = Drawing.StringAlignment.Near
-        ElseIf numask = HAlign.Center Then
-            instrrev.Alignment = Drawing.StringAlignment.Center
-        ElseIf numask = HAlign.Right Then
-            instrrev.Alignment = Drawing.StringAlignment.Far
+        Dim leTextHAlign As Infragistics.Win.HAlign = drawParams.AppearanceData.TextHAlign
+        Dim loStringFormat As New Drawing.StringFormat
+        If leTextHAlign = HAlign.Left Then
+            loStringFormat.Alignment = Drawing.StringAlignment.Near
+        ElseIf leTextHAlign = HAlign.Center Then
+            loStringFormat.Alignment = Drawing.StringAlignment.Center
+        ElseIf leTextHAlign = HAlign.Right Then
+            loStringFormat.Alignment = Drawing.StringAlignment.Far
         End If
-        Dim rectrdraw As Drawing.RectangleF = New Drawing.RectangleF(drawParams.Element.RectInsideBorders.Left _
+        Dim loTextRect As Drawing.RectangleF = New Drawing.RectangleF(drawParams.Element.RectInsideBorders.Left _
                                                                      , drawParams.Element.RectInsideBorders.Top _
                                                                      , drawParams.Element.RectInsideBorders.Width _
                                                                      , drawParams.Element.RectInsideBorders.Height)
         ' Draws the current rotation, then advances it so the next paint is shifted by one
         ' character.
-        drawParams.Graphics.DrawString(Me.oTelnotoText.ToString(), drawParams.Font, drawParams.TextBrush, rectrdraw, instrrev)
-        instrrev.Dispose()
+        drawParams.Graphics.DrawString(Me.oTelnotoText.ToString(), drawParams.Font, drawParams.TextBrush, loTextRect, loStringFormat)
+        loStringFormat.Dispose()
         Me.TelnoToUpdateText()
 
         ' Returning True stops the label from also painting its own unrotated text.
@@ -88,14 +88,14 @@ Public Class TelnoToLabelDrawFilter
     End Sub
 
     Private Sub TelnoToUpdateText()
-        Dim nachar As Char
+        Dim lcFirstChar As Char
         If Me.oTelnotoText.Length = 0 Then
             Return
         End If
         ' Moves the first character to the end: "abc" becomes "bca".
-        nachar = Me.oTelnotoText(0)
+        lcFirstChar = Me.oTelnotoText(0)
         Me.oTelnotoText.Remove(0, 1)
-        Me.oTelnotoText.Append(nachar)
+        Me.oTelnotoText.Append(lcFirstChar)
     End Sub
 
     Private Sub timer_Tick(ByVal sender As Object, ByVal e As System.EventArgs)

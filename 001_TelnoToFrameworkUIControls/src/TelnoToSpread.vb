@@ -10,7 +10,7 @@ Public Class TelnoToSpread
     Dim moGridLine As TelnoToSpreadGridLineCLS
     Dim meUseSearch As PropertyListBAS.ENUM_TRUEFALSE
 
-    Dim mbIsShowSearchPanle As Boolean
+    Dim mbIsShowSearchPanel As Boolean
 
     Dim moSearchButton As Infragistics.Win.Misc.UltraButton
     Dim moSearchPanel As Infragistics.Win.Misc.UltraPanel
@@ -128,7 +128,7 @@ Public Class TelnoToSpread
     Public ReadOnly Property TelnoToGetSearchMode() As Boolean
         Get
             ' True only while the panel is open and the search text box actually has focus.
-            Return mbIsShowSearchPanle And (Not moSearchText Is Nothing AndAlso moSearchText.Focused)
+            Return mbIsShowSearchPanel And (Not moSearchText Is Nothing AndAlso moSearchText.Focused)
         End Get
     End Property
 #End Region
@@ -144,7 +144,7 @@ Public Class TelnoToSpread
         moGridLine = New TelnoToSpreadGridLineCLS(Me)
 
         meUseSearch = PropertyListBAS.ENUM_TRUEFALSE.NONE
-        mbIsShowSearchPanle = False
+        mbIsShowSearchPanel = False
 
         ' -1 means no fixed columns; the value is only stored here.
         miFixedColumnIndex = -1
@@ -512,7 +512,7 @@ Public Class TelnoToSpread
                 End If
 
                 ' A second Ctrl+F while the panel is open only returns focus to the search box.
-                If Not mbIsShowSearchPanle Then
+                If Not mbIsShowSearchPanel Then
                     TelnoToShowSearchPanel()
                 Else
                     moSearchText.Focus()
@@ -530,19 +530,19 @@ Public Class TelnoToSpread
                 ' MouseLeave also fires when the pointer moves onto the search button, a child
                 ' control; the containment check keeps the button visible in that case. The button
                 ' is never hidden here while the panel is open.
-                If Not mbIsShowSearchPanle AndAlso Not Me.ClientRectangle.Contains(Me.PointToClient(System.Windows.Forms.Control.MousePosition)) Then
+                If Not mbIsShowSearchPanel AndAlso Not Me.ClientRectangle.Contains(Me.PointToClient(System.Windows.Forms.Control.MousePosition)) Then
                     moSearchButton.Visible = False
                 End If
             End If
 
         Catch ex As Exception
             ' Any failure resets the search UI to fully hidden with the flag cleared, so control
-            ' visibility and mbIsShowSearchPanle stay in agreement.
+            ' visibility and mbIsShowSearchPanel stay in agreement.
             moSearchButton.Visible = False
             moSearchPanel.Visible = False
             moSearchText.Visible = False
 
-            mbIsShowSearchPanle = False
+            mbIsShowSearchPanel = False
         End Try
 
     End Sub
@@ -570,7 +570,7 @@ Public Class TelnoToSpread
                         moSearchButton.Visible = True
                     End If
                 Else
-                    If Not mbIsShowSearchPanle Then
+                    If Not mbIsShowSearchPanel Then
                         moSearchButton.Visible = False
                     End If
                 End If
@@ -580,7 +580,7 @@ Public Class TelnoToSpread
             moSearchPanel.Visible = False
             moSearchText.Visible = False
 
-            mbIsShowSearchPanle = False
+            mbIsShowSearchPanel = False
         End Try
     End Sub
 
@@ -588,7 +588,7 @@ Public Class TelnoToSpread
         Try
 
 
-            If mbIsShowSearchPanle Then
+            If mbIsShowSearchPanel Then
                 TelnoToHideSearchPanel()
             Else
                 TelnoToShowSearchPanel()
@@ -598,14 +598,14 @@ Public Class TelnoToSpread
             moSearchPanel.Visible = False
             moSearchText.Visible = False
 
-            mbIsShowSearchPanle = False
+            mbIsShowSearchPanel = False
         End Try
     End Sub
 
     Private Sub TelnoToShowSearchPanel()
         If Me.meUseSearch = PropertyListBAS.ENUM_TRUEFALSE.TRUE Then
 
-            If Not mbIsShowSearchPanle Then
+            If Not mbIsShowSearchPanel Then
                 ' The panel opens directly to the left of the button, top-aligned with it, so the
                 ' button must be positioned first.
                 moSearchPanel.Location = New Point(moSearchButton.Location.X - moSearchPanel.Size.Width, moSearchButton.Location.Y)
@@ -614,7 +614,7 @@ Public Class TelnoToSpread
                 moSearchText.Focus()
 
                 moSearchPanel.BringToFront()
-                mbIsShowSearchPanle = True
+                mbIsShowSearchPanel = True
 
                 TelnoToSetInputMap(True)
             End If
@@ -628,7 +628,7 @@ Public Class TelnoToSpread
             moSearchPanel.Visible = False
             moSearchText.Visible = False
 
-            mbIsShowSearchPanle = False
+            mbIsShowSearchPanel = False
 
             TelnoToSetInputMap(False)
         End If
@@ -652,7 +652,7 @@ Public Class TelnoToSpread
     Private Sub EVENT_MOUSELEAVE_SEARCHBUTTON(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Try
             If Me.meUseSearch = PropertyListBAS.ENUM_TRUEFALSE.TRUE Then
-                If Not mbIsShowSearchPanle Then
+                If Not mbIsShowSearchPanel Then
                     moSearchButton.Visible = False
                 End If
             End If
@@ -662,14 +662,14 @@ Public Class TelnoToSpread
             moSearchPanel.Visible = False
             moSearchText.Visible = False
 
-            mbIsShowSearchPanle = False
+            mbIsShowSearchPanel = False
         End Try
 
     End Sub
 
     Private Sub EVENT_SEARCHTEXTBOX_LEAVE(ByVal sender As System.Object, ByVal e As System.EventArgs)
         If Me.meUseSearch = PropertyListBAS.ENUM_TRUEFALSE.TRUE Then
-            If mbIsShowSearchPanle Then
+            If mbIsShowSearchPanel Then
                 moSearchButton.Visible = False
                 TelnoToHideSearchPanel()
             End If
@@ -705,40 +705,40 @@ Public Class TelnoToSpread
             ' keystroke. Other keys are left untouched.
             If moOrgInputMapAncestor IsNot Nothing Then
 
-                Dim ab As FarPoint.Win.Spread.Keystroke()
-                ab = moOrgInputMapAncestor.Keys
+                Dim loKeystrokes As FarPoint.Win.Spread.Keystroke()
+                loKeystrokes = moOrgInputMapAncestor.Keys
 
-                For liList = 0 To ab.Length - 1
-                    Dim ll As FarPoint.Win.Spread.Keystroke
-                    ll = ab(liList)
-                    Dim sss As Keys
-                    sss = ll.KeyCode
+                For liList = 0 To loKeystrokes.Length - 1
+                    Dim loKeystroke As FarPoint.Win.Spread.Keystroke
+                    loKeystroke = loKeystrokes(liList)
+                    Dim leKeyCode As Keys
+                    leKeyCode = loKeystroke.KeyCode
 
-                    If sss = Keys.Return Then
-                        Dim lv = moOrgInputMapAncestor.Get(ll)
+                    If leKeyCode = Keys.Return Then
+                        Dim loAction = moOrgInputMapAncestor.Get(loKeystroke)
 
                         Dim loInputMap As FarPoint.Win.Spread.InputMap
                         loInputMap = Me.GetInputMap(InputMapMode.WhenAncestorOfFocused)
                         loInputMap.Remove(New FarPoint.Win.Spread.Keystroke(Keys.Return, Keys.None))
 
-                        loInputMap.Put(New FarPoint.Win.Spread.Keystroke(ll.KeyCode, ll.Modifiers), lv.ToString)
+                        loInputMap.Put(New FarPoint.Win.Spread.Keystroke(loKeystroke.KeyCode, loKeystroke.Modifiers), loAction.ToString)
 
-                    ElseIf sss = Keys.Escape Then
-                        Dim lv = moOrgInputMapAncestor.Get(ll)
+                    ElseIf leKeyCode = Keys.Escape Then
+                        Dim loAction = moOrgInputMapAncestor.Get(loKeystroke)
 
                         Dim loInputMap As FarPoint.Win.Spread.InputMap
                         loInputMap = Me.GetInputMap(InputMapMode.WhenAncestorOfFocused)
                         loInputMap.Remove(New FarPoint.Win.Spread.Keystroke(Keys.Escape, Keys.None))
 
-                        loInputMap.Put(New FarPoint.Win.Spread.Keystroke(ll.KeyCode, ll.Modifiers), lv.ToString)
-                    ElseIf sss = Keys.F3 Then
-                        Dim lv = moOrgInputMapAncestor.Get(ll)
+                        loInputMap.Put(New FarPoint.Win.Spread.Keystroke(loKeystroke.KeyCode, loKeystroke.Modifiers), loAction.ToString)
+                    ElseIf leKeyCode = Keys.F3 Then
+                        Dim loAction = moOrgInputMapAncestor.Get(loKeystroke)
 
                         Dim loInputMap As FarPoint.Win.Spread.InputMap
                         loInputMap = Me.GetInputMap(InputMapMode.WhenAncestorOfFocused)
                         loInputMap.Remove(New FarPoint.Win.Spread.Keystroke(Keys.F3, Keys.None))
 
-                        loInputMap.Put(New FarPoint.Win.Spread.Keystroke(ll.KeyCode, ll.Modifiers), lv.ToString)
+                        loInputMap.Put(New FarPoint.Win.Spread.Keystroke(loKeystroke.KeyCode, loKeystroke.Modifiers), loAction.ToString)
                     End If
 
                 Next

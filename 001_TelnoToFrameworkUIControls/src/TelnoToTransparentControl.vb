@@ -147,10 +147,10 @@ Public Class TelnoToTransparentControl
             g.DrawString(Me.Text, Me.Font, loBrush, textRect)
         End Using
     End Sub
-    Protected Sub TelnoToDrawControlImage(ByRef g As Graphics, _ClientRect As Rectangle)
+    Protected Sub TelnoToDrawControlImage(ByRef g As Graphics, pClientRect As Rectangle)
         If Not IsNothing(moImage) Then
-            Dim _ImageLocation As New Point(_ClientRect.Left, _ClientRect.Top)
-            g.DrawImage(moImage, _ImageLocation)
+            Dim loImageLocation As New Point(pClientRect.Left, pClientRect.Top)
+            g.DrawImage(moImage, loImageLocation)
         End If
     End Sub
 
