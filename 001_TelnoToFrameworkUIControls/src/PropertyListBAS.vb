@@ -14,24 +14,24 @@ Public Module PropertyListBAS
         ''' These values count up from 0 and are not powers of two. Compare them for equality and do
         ''' not test or combine bits.
         ''' </summary>
-        [DEFAULT] = CInt(0)
-        NONE = CInt(1)
-        GRID = CInt(2)
+        [DEFAULT] = 0
+        NONE = 1
+        GRID = 2
     End Enum
     ''' <summary>
     ''' 날짜형식 속성
     ''' </summary>
     ''' <remarks></remarks>
     <FlagsAttribute()> Public Enum ENUM_DATETYPE
-        NONE = CInt(0)
-        MONTH = CInt(1)
-        [DATE] = CInt(2)
-        DATETIME = CInt(3)
-        DATETIMESEC = CInt(4)
-        DATEWEEKDAY = CInt(5)
-        LogCreateDay = CInt(6)
-        LogCreateTime = CInt(7)
-        LogEndDay = CInt(8)
+        NONE = 0
+        MONTH = 1
+        [DATE] = 2
+        DATETIME = 3
+        DATETIMESEC = 4
+        DATEWEEKDAY = 5
+        LogCreateDay = 6
+        LogCreateTime = 7
+        LogEndDay = 8
     End Enum
     ''' <summary>
     ''' 사용자 버튼형식
@@ -42,69 +42,69 @@ Public Module PropertyListBAS
         ''' CustomButtonTool saves this value as an Integer with the toolbar, so renumbering a
         ''' member changes the meaning of toolbars that are already saved.
         ''' </summary>
-        NONE = CInt(0)
+        NONE = 0
         ''' <summary>
         ''' 0 (NONE) is also the value a CustomButtonTool starts with when no button type is set.
         ''' </summary>
-        DEFALUT = CInt(1)
-        SEARCH = CInt(2)
-        SAVE = CInt(3)
-        UPDATE = CInt(4)
-        REMOVE = CInt(5)
-        PRINT = CInt(6)
-        EXCEL = CInt(7)
-        SETTING = CInt(8)
-        CLEAR = CInt(9)
-        CONFIRM = CInt(10)
-        CANCEL = CInt(11)
-        CLOSE = CInt(12)
-        POPUP_BTN = CInt(13)
-        SIMPLE = CInt(14)
+        DEFALUT = 1
+        SEARCH = 2
+        SAVE = 3
+        UPDATE = 4
+        REMOVE = 5
+        PRINT = 6
+        EXCEL = 7
+        SETTING = 8
+        CLEAR = 9
+        CONFIRM = 10
+        CANCEL = 11
+        CLOSE = 12
+        POPUP_BTN = 13
+        SIMPLE = 14
     End Enum
     ''' <summary>
     ''' MaskEdit Format 속성
     ''' </summary>
     ''' <remarks></remarks>
     <FlagsAttribute()> Public Enum ENUM_MASKFORMAT
-        NONE = CInt(0)
-        REGISTERNUMBER = CInt(1)
-        [DATE] = CInt(2)
-        DATETIME = CInt(3)
-        DATETIMESEC = CInt(4)
-        TIME = CInt(5)
-        TIMESEC = CInt(6)
-        LogCreateDay = CInt(7)
-        LogCreateTime = CInt(8)
-        LogEndDay = CInt(9)
-        LogStartTime = CInt(10)
-        LogEndTime = CInt(11)
+        NONE = 0
+        REGISTERNUMBER = 1
+        [DATE] = 2
+        DATETIME = 3
+        DATETIMESEC = 4
+        TIME = 5
+        TIMESEC = 6
+        LogCreateDay = 7
+        LogCreateTime = 8
+        LogEndDay = 9
+        LogStartTime = 10
+        LogEndTime = 11
     End Enum
     ''' <summary>
     ''' 색상형식 속성
     ''' </summary>
     ''' <remarks></remarks>
     <FlagsAttribute()> Public Enum ENUM_COMMONCOLOR
-        NONE = CInt(0)
-        RESERVATION = CInt(1)
-        OUTPATIENT = CInt(2)
-        INPATIENT = CInt(3)
-        DEREGISTER = CInt(4)
-        SECOND_INSURANCE = CInt(5)
-        THIRD_INSURANCE = CInt(6)
-        DISCHARGE_ORDER = CInt(7)
-        DISCHARGE_SIMSA_REQ = CInt(8)
-        DISCHARGE_SIMSA_END = CInt(9)
-        DISCHARGE = CInt(10)
-        FAKE_DISCHARGE = CInt(11)
-        FAKE_DISCHARGE_SIMSA_END = CInt(12)
-        GROUP = CInt(13)
-        EXPIRATION = CInt(14)
-        INSURANCE_HUNDRED = CInt(15)
-        NOGUB = CInt(16)
-        HUNDRED_HUNDRED = CInt(17)
-        ICD = CInt(18)
-        GUB = CInt(19)
-        LightSkyBlue = CInt(20)
+        NONE = 0
+        RESERVATION = 1
+        OUTPATIENT = 2
+        INPATIENT = 3
+        DEREGISTER = 4
+        SECOND_INSURANCE = 5
+        THIRD_INSURANCE = 6
+        DISCHARGE_ORDER = 7
+        DISCHARGE_SIMSA_REQ = 8
+        DISCHARGE_SIMSA_END = 9
+        DISCHARGE = 10
+        FAKE_DISCHARGE = 11
+        FAKE_DISCHARGE_SIMSA_END = 12
+        GROUP = 13
+        EXPIRATION = 14
+        INSURANCE_HUNDRED = 15
+        NOGUB = 16
+        HUNDRED_HUNDRED = 17
+        ICD = 18
+        GUB = 19
+        LightSkyBlue = 20
     End Enum
     ''' <summary>
     ''' Enum사용 형식 속성
@@ -114,9 +114,9 @@ Public Module PropertyListBAS
         ''' <summary>
         ''' NONE is 0, so a property of this type that was never set reads as NONE, not FALSE.
         ''' </summary>
-        NONE = CInt(0)
-        [TRUE] = CInt(1)
-        [FALSE] = CInt(2)
+        NONE = 0
+        [TRUE] = 1
+        [FALSE] = 2
     End Enum
     ''' <summary>
     ''' 효과 사용 형식 속성
@@ -126,24 +126,24 @@ Public Module PropertyListBAS
         ''' <summary>
         ''' DEFAULT is 0, so an unset property of this type reads as DEFAULT.
         ''' </summary>
-        [DEFAULT] = CInt(0)
-        [TRUE] = CInt(1)
-        [FALSE] = CInt(2)
+        [DEFAULT] = 0
+        [TRUE] = 1
+        [FALSE] = 2
     End Enum
     ''' <summary>
     ''' 직접입력 텍스트 속성 Enum사용
     ''' </summary>
     ''' <remarks></remarks>
     <FlagsAttribute()> Public Enum ENUM_TEXTBOXTYPE
-        NONE = CInt(0)
-        WRITE_LEFT = CInt(1)
-        READ_LEFT = CInt(2)
-        WRITE_RIGHT = CInt(3)
-        READ_RIGHT = CInt(4)
-        WRITE_MIDDLE = CInt(5)
-        READ_MIDDLE = CInt(6)
-        MODIFY = CInt(7)
-        TEXTBOX_TEXT = CInt(8)
+        NONE = 0
+        WRITE_LEFT = 1
+        READ_LEFT = 2
+        WRITE_RIGHT = 3
+        READ_RIGHT = 4
+        WRITE_MIDDLE = 5
+        READ_MIDDLE = 6
+        MODIFY = 7
+        TEXTBOX_TEXT = 8
     End Enum
     ''' <summary>
     ''' Label사용 형식 속성
@@ -153,60 +153,60 @@ Public Module PropertyListBAS
         ''' <summary>
         ''' LABEL is 0 and is the value an unset property takes.
         ''' </summary>
-        [LABEL] = CInt(0)
-        [MOVELABEL] = CInt(1)
+        [LABEL] = 0
+        [MOVELABEL] = 1
     End Enum
     ''' <summary>
     ''' Label자동 Resize형식 속성
     ''' </summary>
     ''' <remarks></remarks>
     <FlagsAttribute()> Public Enum ENUM_LABELAUTOSIZE
-        [NONE] = CInt(0)
-        [AUTOSIZE] = CInt(1)
-        [FONTAUTOSIZE] = CInt(2)
+        [NONE] = 0
+        [AUTOSIZE] = 1
+        [FONTAUTOSIZE] = 2
     End Enum
     ''' <summary>
     ''' Label 속성
     ''' </summary>
     ''' <remarks></remarks>
     <FlagsAttribute()> Public Enum ENUM_LABELTYPE
-        NONE = CInt(0)
-        TITLE_LEFT = CInt(1)
-        VALUE_LEFT = CInt(2)
-        TITLE_RIGHT = CInt(3)
-        VALUE_RIGHT = CInt(4)
-        TITLE_MIDDLE = CInt(5)
-        VALUE_MIDDLE = CInt(6)
+        NONE = 0
+        TITLE_LEFT = 1
+        VALUE_LEFT = 2
+        TITLE_RIGHT = 3
+        VALUE_RIGHT = 4
+        TITLE_MIDDLE = 5
+        VALUE_MIDDLE = 6
     End Enum
     ''' <summary>
     ''' 패널 속성
     ''' </summary>
     ''' <remarks></remarks>
     <FlagsAttribute()> Public Enum ENUM_PANEL
-        NONE = CInt(0)
-        TITLE = CInt(1)
-        BOTTOM = CInt(2)
-        TOP = CInt(3)
-        PANEL = CInt(4)
+        NONE = 0
+        TITLE = 1
+        BOTTOM = 2
+        TOP = 3
+        PANEL = 4
     End Enum
     ''' <summary>
     ''' CheckBox사용 타입 속성 
     ''' </summary>
     ''' <remarks></remarks>
     <FlagsAttribute()> Public Enum ENUM_CHECKTYPE
-        NONE = CInt(0)
-        CHECKBOX = CInt(1)
-        BUTTON = CInt(2)
-        RadioBox = CInt(3)
+        NONE = 0
+        CHECKBOX = 1
+        BUTTON = 2
+        RadioBox = 3
     End Enum
     ''' <summary>
     ''' 사용 이미지 속성
     ''' </summary>
     ''' <remarks></remarks>
     <FlagsAttribute()> Public Enum ENUM_IMAGETYPE
-        NONE = CInt(0)
-        HELP = CInt(1)
-        SEARCH = CInt(2)
+        NONE = 0
+        HELP = 1
+        SEARCH = 2
     End Enum
     ''' <summary>
     ''' 데이터 보호 형식 속성
@@ -216,16 +216,16 @@ Public Module PropertyListBAS
         ''' <summary>
         ''' An unset property of this type reads as NONE (0).
         ''' </summary>
-        NONE = CInt(0)
-        CHART_NUMBER = CInt(1)
-        SOCIAL_SECURITY_NUMBER = CInt(2)
-        NAME = CInt(3)
-        AMOUNT = CInt(4)
-        [DATE] = CInt(5)
-        ZIPCODE = CInt(6)
-        DEPCODE = CInt(7)
-        DOCTOR = CInt(8)
-        NUMBER = CInt(9)
+        NONE = 0
+        CHART_NUMBER = 1
+        SOCIAL_SECURITY_NUMBER = 2
+        NAME = 3
+        AMOUNT = 4
+        [DATE] = 5
+        ZIPCODE = 6
+        DEPCODE = 7
+        DOCTOR = 8
+        NUMBER = 9
     End Enum
     ''' <summary>
     ''' 상세 바인딩 속성
@@ -235,9 +235,9 @@ Public Module PropertyListBAS
         ''' <summary>
         ''' NONE is 0, so a control whose binding was never set has no detail binding.
         ''' </summary>
-        NONE = CInt(0)
-        PHRTBL = CInt(1)
-        DRGTYP = CInt(2)
+        NONE = 0
+        PHRTBL = 1
+        DRGTYP = 2
     End Enum
     ''' <summary>
     ''' 마스터 바인딩 속성
@@ -247,12 +247,12 @@ Public Module PropertyListBAS
         ''' <summary>
         ''' NONE is 0, so a control whose binding was never set has no master binding.
         ''' </summary>
-        NONE = CInt(0)
-        DEPARTMENT = CInt(1)
-        DOCTOR = CInt(2)
-        WARD = CInt(3)
-        ROOM = CInt(4)
-        BED = CInt(5)
+        NONE = 0
+        DEPARTMENT = 1
+        DOCTOR = 2
+        WARD = 3
+        ROOM = 4
+        BED = 5
     End Enum
     ''' <summary>
     ''' 탭 목록 속성
@@ -264,16 +264,16 @@ Public Module PropertyListBAS
         ''' treats TAB1 as its default and does not save its custom values while the button is on
         ''' TAB1.
         ''' </summary>
-        TAB1 = CInt(0)
-        TAB2 = CInt(1)
-        TAB3 = CInt(2)
-        TAB4 = CInt(3)
-        TAB5 = CInt(4)
-        TAB6 = CInt(5)
-        TAB7 = CInt(6)
-        TAB8 = CInt(7)
-        TAB9 = CInt(8)
-        TAB10 = CInt(9)
+        TAB1 = 0
+        TAB2 = 1
+        TAB3 = 2
+        TAB4 = 3
+        TAB5 = 4
+        TAB6 = 5
+        TAB7 = 6
+        TAB8 = 7
+        TAB9 = 8
+        TAB10 = 9
     End Enum
 #End Region
 #End Region

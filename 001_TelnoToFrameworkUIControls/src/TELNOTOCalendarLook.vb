@@ -62,9 +62,7 @@ Public Class TelnoToCalendarLook
     ''' font as it is.
     ''' </summary>
     Public Sub TelnoToSetFontStyle(peFontStyle As PropertyListBAS.ENUM_TRUEFALSE) Implements iTelnoToControlProperty.TelnoToSetFontStyle
-        Dim leFontStyle As PropertyListBAS.ENUM_TRUEFALSE
-        leFontStyle = peFontStyle
-        If leFontStyle = PropertyListBAS.ENUM_TRUEFALSE.TRUE Then
+        If peFontStyle = PropertyListBAS.ENUM_TRUEFALSE.TRUE Then
             Me.DayHeaderAppearance.FontData.Name = "맑은 고딕"
             Me.DayHeaderAppearance.FontData.SizeInPoints = 10
             Me.DayHeaderAppearance.FontData.Bold = DefaultableBoolean.True
@@ -75,8 +73,6 @@ Public Class TelnoToCalendarLook
     ''' The guard repeats the setter's check, so the method does nothing while the style is off.
     ''' </summary>
     Private Sub TelnoToSetTelnoToStyle()
-        Dim loColor As Color
-
         If meUseTelnoToStyle = PropertyListBAS.ENUM_TRUEFALSE.TRUE Then
             '일자 색 변경
             Me.DayAppearance.BackColor = Color.White

@@ -89,8 +89,6 @@ Public Class TelnoToExplorerBar
         Me.Appearance.BackColor2 = System.Drawing.Color.White
         Me.Appearance.BorderColor = PropertyListBAS.TELNOTO_BORDERCOLOR
         Me.BorderStyle = UIElementBorderStyle.Rounded1
-
-        Dim lColor As System.Drawing.Color
     End Sub
 #End Region
 

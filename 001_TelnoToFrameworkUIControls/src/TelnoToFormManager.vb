@@ -149,14 +149,12 @@ Public Class TelnoToFormManager
 
         ElseIf meUseTelnoToStyle = PropertyListBAS.ENUM_TRUEFALSE.FALSE Then
 
-            ' A Color left unassigned is Color.Empty, which leaves each caption color unset
-            ' rather than black.
-            Dim lColor As System.Drawing.Color
-            Me.FormStyleSettings.CaptionAreaActiveAppearance.BackColor = lColor
-            Me.FormStyleSettings.CaptionAreaActiveAppearance.BackColor2 = lColor
-            Me.FormStyleSettings.CaptionAreaActiveAppearance.ForeColor = lColor
-            Me.FormStyleSettings.CaptionAreaActiveAppearance.BorderColor = lColor
-            Me.FormStyleSettings.CaptionAreaActiveAppearance.BorderColor2 = lColor
+            ' Color.Empty leaves each caption color unset rather than black.
+            Me.FormStyleSettings.CaptionAreaActiveAppearance.BackColor = Color.Empty
+            Me.FormStyleSettings.CaptionAreaActiveAppearance.BackColor2 = Color.Empty
+            Me.FormStyleSettings.CaptionAreaActiveAppearance.ForeColor = Color.Empty
+            Me.FormStyleSettings.CaptionAreaActiveAppearance.BorderColor = Color.Empty
+            Me.FormStyleSettings.CaptionAreaActiveAppearance.BorderColor2 = Color.Empty
             Me.FormStyleSettings.CaptionAreaActiveAppearance.FontData.Bold = DefaultableBoolean.Default
             Me.FormStyleSettings.CaptionAreaActiveAppearance.FontData.SizeInPoints = 10
             Me.FormStyleSettings.Style = UltraFormStyle.Default

@@ -140,10 +140,6 @@ Public Class TelnoToMaskedEdit
 
     Private Sub TelnoToSetNullType(peUseNullType As PropertyListBAS.ENUM_TRUEFALSE)
 
-
-        Dim oText As String = ""
-
-
         ' NONE leaves ForeColor as it is.
         If peUseNullType = PropertyListBAS.ENUM_TRUEFALSE.TRUE Then
             Me.Appearance.ForeColor = Color.Silver
@@ -161,7 +157,6 @@ Public Class TelnoToMaskedEdit
     ''' library name apply.
     ''' </summary>
     Private Sub TelnoToSetTextBoxType()
-        Dim oForeColor As Color
         Select Case meTextBoxType
             Case PropertyListBAS.ENUM_TEXTBOXTYPE.READ_LEFT,
                     PropertyListBAS.ENUM_TEXTBOXTYPE.READ_MIDDLE,
@@ -184,9 +179,9 @@ Public Class TelnoToMaskedEdit
                 If meUseNullType = PropertyListBAS.ENUM_TRUEFALSE.TRUE Then
                     Me.Appearance.ForeColor = Color.Silver
                 Else
-                    Me.Appearance.ForeColor = oForeColor
+                    Me.Appearance.ForeColor = Color.Empty
                 End If
-                Me.Appearance.BackColor = oForeColor '스타일 변경
+                Me.Appearance.BackColor = Color.Empty '스타일 변경
                 Me.StyleLibraryName = ""
         End Select
 

@@ -126,7 +126,7 @@ Public Class TelnoToRibbonToolbarMng
                 For i As Integer = 0 To telnotoBtnName.Count - 1
                     telnotoBtnName(i) = "telnotoButton" & i.ToString
                     telnotoBtn(i) = New Infragistics.Win.UltraWinToolbars.ButtonTool(telnotoBtnName(i))
-                    CType(telnotoBtn(i), Infragistics.Win.UltraWinToolbars.ButtonTool).SharedPropsInternal.Caption = telnotoBtnName(i)
+                    telnotoBtn(i).SharedPropsInternal.Caption = telnotoBtnName(i)
                     telnotoBtn(i).InstanceProps.MinimumSizeOnRibbon = Infragistics.Win.UltraWinToolbars.RibbonToolSize.Large
                     telnotoBtn(i).SharedProps.AppearancesLarge.Appearance.ForeColor = Color.White
                     telnotoBtn(i).SharedProps.AppearancesSmall.Appearance.ForeColor = Color.White

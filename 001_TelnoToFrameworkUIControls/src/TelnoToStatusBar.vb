@@ -163,10 +163,10 @@ Public Class TelnoToStatusBar : Inherits Infragistics.Win.UltraWinStatusBar.Ultr
         Me.UseOsThemes = Infragistics.Win.DefaultableBoolean.False
         ' This gives a vertical gradient from grey 225 at the top to grey 194 at the bottom.
         ' The border uses the darker grey.
-        Me.Appearance.BackColor = System.Drawing.Color.FromArgb(CType(CType(225, Byte), Integer), CType(CType(225, Byte), Integer), CType(CType(225, Byte), Integer))
-        Me.Appearance.BackColor2 = System.Drawing.Color.FromArgb(CType(CType(194, Byte), Integer), CType(CType(194, Byte), Integer), CType(CType(194, Byte), Integer))
+        Me.Appearance.BackColor = System.Drawing.Color.FromArgb(225, 225, 225)
+        Me.Appearance.BackColor2 = System.Drawing.Color.FromArgb(194, 194, 194)
         Me.Appearance.BackGradientStyle = Infragistics.Win.GradientStyle.Vertical
-        Me.Appearance.BorderColor = System.Drawing.Color.FromArgb(CType(CType(194, Byte), Integer), CType(CType(194, Byte), Integer), CType(CType(194, Byte), Integer))
+        Me.Appearance.BorderColor = System.Drawing.Color.FromArgb(194, 194, 194)
 
         Me.BorderStyle = Infragistics.Win.UIElementBorderStyle.Solid
         Me.BorderStylePanel = Infragistics.Win.UIElementBorderStyle.Etched

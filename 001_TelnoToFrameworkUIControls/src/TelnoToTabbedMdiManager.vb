@@ -84,11 +84,11 @@ Public Class TelnoToTabbedMdiManager : Inherits Infragistics.Win.UltraWinTabbedM
             ' states stay distinguishable.
             With MyBase.TabSettings.ActiveTabAppearance
                 .FontData.Bold = Infragistics.Win.DefaultableBoolean.True
-                .ForeColor = System.Drawing.Color.FromArgb(CType(CType(50, Byte), Integer), CType(CType(50, Byte), Integer), CType(CType(50, Byte), Integer))
+                .ForeColor = System.Drawing.Color.FromArgb(50, 50, 50)
             End With
             With MyBase.TabSettings.SelectedTabAppearance
                 .FontData.Bold = Infragistics.Win.DefaultableBoolean.True
-                .ForeColor = System.Drawing.Color.FromArgb(CType(CType(122, Byte), Integer), CType(CType(122, Byte), Integer), CType(CType(122, Byte), Integer))
+                .ForeColor = System.Drawing.Color.FromArgb(122, 122, 122)
             End With
 
         End If
@@ -110,20 +110,20 @@ Public Class TelnoToTabbedMdiManager : Inherits Infragistics.Win.UltraWinTabbedM
                 ' Active, hot-tracked and selected tabs share one light gradient, from grey
                 ' 224 to white. Plain tabs use a darker gradient, from 214 to 196, so
                 ' highlighted tabs stand out.
-                .ActiveTabAppearance.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
+                .ActiveTabAppearance.BackColor = System.Drawing.Color.FromArgb(224, 224, 224)
                 .ActiveTabAppearance.BackColor2 = System.Drawing.Color.White
                 .ActiveTabAppearance.BackGradientStyle = Infragistics.Win.GradientStyle.Vertical
 
-                .HotTrackTabAppearance.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
+                .HotTrackTabAppearance.BackColor = System.Drawing.Color.FromArgb(224, 224, 224)
                 .HotTrackTabAppearance.BackColor2 = System.Drawing.Color.White
                 .HotTrackTabAppearance.BackGradientStyle = Infragistics.Win.GradientStyle.Vertical
 
-                .SelectedTabAppearance.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
+                .SelectedTabAppearance.BackColor = System.Drawing.Color.FromArgb(224, 224, 224)
                 .SelectedTabAppearance.BackColor2 = System.Drawing.Color.White
                 .SelectedTabAppearance.BackGradientStyle = Infragistics.Win.GradientStyle.Vertical
 
-                .TabAppearance.BackColor = System.Drawing.Color.FromArgb(CType(CType(214, Byte), Integer), CType(CType(214, Byte), Integer), CType(CType(214, Byte), Integer))
-                .TabAppearance.BackColor2 = System.Drawing.Color.FromArgb(CType(CType(196, Byte), Integer), CType(CType(196, Byte), Integer), CType(CType(196, Byte), Integer))
+                .TabAppearance.BackColor = System.Drawing.Color.FromArgb(214, 214, 214)
+                .TabAppearance.BackColor2 = System.Drawing.Color.FromArgb(196, 196, 196)
                 .TabAppearance.BackGradientStyle = Infragistics.Win.GradientStyle.Vertical
             End With
             ' The manager's own background is set to white to match the lighter tabs.

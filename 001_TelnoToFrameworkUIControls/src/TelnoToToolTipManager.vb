@@ -52,7 +52,6 @@ Public Class TelnoToToolTipManager
 
     Private Sub TelnoToSetToolTipStyle()
 
-        Dim oColor As System.Drawing.Color
         ' FALSE and NONE leave the current appearance as it is. Nothing is reset.
         If meUseTelnoToStyle = PropertyListBAS.ENUM_TRUEFALSE.TRUE Then
             ' With the vertical gradient the colour fades from the first value at the top to the

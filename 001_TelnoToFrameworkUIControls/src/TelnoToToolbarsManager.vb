@@ -85,9 +85,6 @@ Public Class TelnoToToolbarsManager
 
     Private Sub TelnoToSetToolbarStyle()
 
-        Dim oColor As System.Drawing.Color
-        Dim oSize As System.Drawing.Size
-
         If meUseTelnoToStyle = PropertyListBAS.ENUM_TRUEFALSE.TRUE Then
 
             ' This replaces any CreationFilter set earlier on this manager.

@@ -78,12 +78,12 @@ Namespace ToolProvider
 
                         ' The tab index and button type were written as enums and are read back as
                         ' Integer.
-                        Me.SerializedProps.m_TabIndex = CStr(Infragistics.Shared.Serialization.Utils.DeserializeProperty(entry, GetType(Integer), Me.SerializedProps.m_TabIndex))
+                        Me.SerializedProps.m_TabIndex = CInt(Infragistics.Shared.Serialization.Utils.DeserializeProperty(entry, GetType(Integer), Me.SerializedProps.m_TabIndex))
                         Continue For
 
                     Case "TelnoToButtonTypeProp"
 
-                        Me.SerializedProps.m_ButtonType = CStr(Infragistics.Shared.Serialization.Utils.DeserializeProperty(entry, GetType(Integer), Me.SerializedProps.m_ButtonType))
+                        Me.SerializedProps.m_ButtonType = CInt(Infragistics.Shared.Serialization.Utils.DeserializeProperty(entry, GetType(Integer), Me.SerializedProps.m_ButtonType))
 
                         Continue For
                 End Select
@@ -169,8 +169,8 @@ Namespace ToolProvider
         ''' </summary>
         Friend Shared ReadOnly DEFAULTVALUE_NABIGROUPKEYPROP As String = "KeyValue"
         Friend Shared ReadOnly DEFAULTVALUE_NABIGROUPNAMEPROP As String = "NameValue"
-        Friend Shared ReadOnly DEFAULTVALUE_NABITABINDEXPROP As Integer = CInt(0)
-        Friend Shared ReadOnly DEFAULTVALUE_NABIBUTTONTYPEPROP As Integer = CInt(0)
+        Friend Shared ReadOnly DEFAULTVALUE_NABITABINDEXPROP As Integer = 0
+        Friend Shared ReadOnly DEFAULTVALUE_NABIBUTTONTYPEPROP As Integer = 0
 
         Private ReadOnly Property SerializedProps() As CustomButtonToolExtraSharedProps
             Get

@@ -54,7 +54,7 @@ Namespace ToolProvider
                         Me.SerializedProps.m_GroupName = CStr(Utils.DeserializeProperty(entry, GetType(System.String), Me.SerializedProps.m_GroupName))
 
                     Case "TelnoToTabIndexProp"
-                        Me.SerializedProps.m_TabIndex = CInt(CStr(Utils.DeserializeProperty(entry, GetType(System.Int32), Me.SerializedProps.m_TabIndex)))
+                        Me.SerializedProps.m_TabIndex = CInt(Utils.DeserializeProperty(entry, GetType(System.Int32), Me.SerializedProps.m_TabIndex))
 
                 End Select
 

@@ -113,7 +113,7 @@ Namespace ToolProvider
                       
                     case "TelnoToTabIndexProp"
                         Me.SerializedProps.m_TabIndex = _
-                            CStr( _
+                            CInt( _
                                 Utils.DeserializeProperty( _
                                     serializationEntry, _
                                     GetType(Integer), _

@@ -60,7 +60,7 @@ Namespace ToolProvider
 
                     Case "TelnoToTabIndexProp"
 
-                        SerializedProps.m_TabIndex = CStr(Utils.DeserializeProperty(entry, GetType(Integer), SerializedProps.m_TabIndex))
+                        SerializedProps.m_TabIndex = CInt(Utils.DeserializeProperty(entry, GetType(Integer), SerializedProps.m_TabIndex))
                 End Select
             Next
         End Sub
@@ -403,7 +403,7 @@ Namespace ToolProvider
 
                     Case "TelnoToTabIndexProp"
 
-                        SerializedProps.m_TabIndex = CStr(Utils.DeserializeProperty(entry, GetType(Integer), SerializedProps.m_TabIndex))
+                        SerializedProps.m_TabIndex = CInt(Utils.DeserializeProperty(entry, GetType(Integer), SerializedProps.m_TabIndex))
                 End Select
             Next
         End Sub
@@ -713,7 +713,7 @@ Namespace ToolProvider
 
                     Case "TelnoToTabIndexProp"
 
-                        SerializedProps.m_TabIndex = CStr(Utils.DeserializeProperty(entry, GetType(Integer), SerializedProps.m_TabIndex))
+                        SerializedProps.m_TabIndex = CInt(Utils.DeserializeProperty(entry, GetType(Integer), SerializedProps.m_TabIndex))
                 End Select
             Next
         End Sub

@@ -47,7 +47,7 @@ Namespace ToolProvider
                     Case "TelnoToGroupNameProp" : Me.SerializedProps.m_GroupName = CStr(Infragistics.Shared.Serialization.Utils.DeserializeProperty(ser, GetType(String), Me.SerializedProps.m_GroupName))
                     ' The tab index is written as the enum, so it is read back as Integer and then
                     ' converted.
-                    Case "TelnoToTabIndexProp" : Me.SerializedProps.m_TabIndex = CInt(CStr(Infragistics.Shared.Serialization.Utils.DeserializeProperty(ser, GetType(Integer), Me.SerializedProps.m_TabIndex)))
+                    Case "TelnoToTabIndexProp" : Me.SerializedProps.m_TabIndex = CInt(Infragistics.Shared.Serialization.Utils.DeserializeProperty(ser, GetType(Integer), Me.SerializedProps.m_TabIndex))
                 End Select
             Next
         End Sub
@@ -284,7 +284,7 @@ Namespace ToolProvider
                 Select Case ser.Name
                     Case "TelnoToGroupKeyProp" : Me.SerializedProps.m_GroupKey = CStr(Infragistics.Shared.Serialization.Utils.DeserializeProperty(ser, GetType(String), Me.SerializedProps.m_GroupKey))
                     Case "TelnoToGroupNameProp" : Me.SerializedProps.m_GroupName = CStr(Infragistics.Shared.Serialization.Utils.DeserializeProperty(ser, GetType(String), Me.SerializedProps.m_GroupName))
-                    Case "TelnoToTabIndexProp" : Me.SerializedProps.m_TabIndex = CInt(CStr(Infragistics.Shared.Serialization.Utils.DeserializeProperty(ser, GetType(Integer), Me.SerializedProps.m_TabIndex)))
+                    Case "TelnoToTabIndexProp" : Me.SerializedProps.m_TabIndex = CInt(Infragistics.Shared.Serialization.Utils.DeserializeProperty(ser, GetType(Integer), Me.SerializedProps.m_TabIndex))
                 End Select
             Next
         End Sub
@@ -492,7 +492,7 @@ Namespace ToolProvider
                 Select Case ser.Name
                     Case "TelnoToGroupKeyProp" : Me.SerializedProps.m_GroupKey = CStr(Infragistics.Shared.Serialization.Utils.DeserializeProperty(ser, GetType(String), Me.SerializedProps.m_GroupKey))
                     Case "TelnoToGroupNameProp" : Me.SerializedProps.m_GroupName = CStr(Infragistics.Shared.Serialization.Utils.DeserializeProperty(ser, GetType(String), Me.SerializedProps.m_GroupName))
-                    Case "TelnoToTabIndexProp" : Me.SerializedProps.m_TabIndex = CInt(CStr(Infragistics.Shared.Serialization.Utils.DeserializeProperty(ser, GetType(Integer), Me.SerializedProps.m_TabIndex)))
+                    Case "TelnoToTabIndexProp" : Me.SerializedProps.m_TabIndex = CInt(Infragistics.Shared.Serialization.Utils.DeserializeProperty(ser, GetType(Integer), Me.SerializedProps.m_TabIndex))
                 End Select
             Next
         End Sub
