@@ -76,8 +76,8 @@ Public Class TelnoToListBar
         ' TRUE sets the house font and FALSE clears it; NONE changes nothing, so the designer
         ' default stays.
         If peFontStyle = PropertyListBAS.ENUM_TRUEFALSE.TRUE Then
-            Me.Appearance.FontData.Name = "맑은 고딕"
-            Me.Appearance.FontData.SizeInPoints = 9
+            Me.Appearance.FontData.Name = PropertyListBAS.TELNOTO_FONTNAME
+            Me.Appearance.FontData.SizeInPoints = PropertyListBAS.TELNOTO_FONTSIZE
 
         ElseIf peFontStyle = PropertyListBAS.ENUM_TRUEFALSE.FALSE Then
             ' FALSE also clears the style library name, so turning the font off removes more
@@ -170,7 +170,7 @@ Public Class TelnoToListBox
         If peFontStyle = PropertyListBAS.ENUM_TRUEFALSE.TRUE Then
             ' A new Font object is built on every TRUE call; FALSE and NONE keep the current
             ' font rather than restoring the earlier one.
-            Me.Font = New System.Drawing.Font("맑은 고딕", 9, FontStyle.Regular)
+            Me.Font = New System.Drawing.Font(PropertyListBAS.TELNOTO_FONTNAME, PropertyListBAS.TELNOTO_FONTSIZE, FontStyle.Regular)
         End If
     End Sub
 
@@ -269,8 +269,8 @@ Public Class TelnoToListView
 #Region "TelnoToFont적용"
     Public Sub TelnoToSetFontStyle(ByVal peFontStyle As PropertyListBAS.ENUM_TRUEFALSE) Implements iTelnoToControlProperty.TelnoToSetFontStyle
         If peFontStyle = PropertyListBAS.ENUM_TRUEFALSE.TRUE Then
-            Me.Appearance.FontData.Name = "맑은 고딕"
-            Me.Appearance.FontData.SizeInPoints = 9
+            Me.Appearance.FontData.Name = PropertyListBAS.TELNOTO_FONTNAME
+            Me.Appearance.FontData.SizeInPoints = PropertyListBAS.TELNOTO_FONTSIZE
         End If
 
     End Sub

@@ -63,7 +63,7 @@ Public Class TelnoToCalendarLook
     ''' </summary>
     Public Sub TelnoToSetFontStyle(peFontStyle As PropertyListBAS.ENUM_TRUEFALSE) Implements iTelnoToControlProperty.TelnoToSetFontStyle
         If peFontStyle = PropertyListBAS.ENUM_TRUEFALSE.TRUE Then
-            Me.DayHeaderAppearance.FontData.Name = "맑은 고딕"
+            Me.DayHeaderAppearance.FontData.Name = PropertyListBAS.TELNOTO_FONTNAME
             Me.DayHeaderAppearance.FontData.SizeInPoints = 10
             Me.DayHeaderAppearance.FontData.Bold = DefaultableBoolean.True
         End If

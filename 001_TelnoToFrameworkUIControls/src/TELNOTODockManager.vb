@@ -98,7 +98,7 @@ Public Class TelnoToDockManager
             Me.DefaultPaneSettings.PaddingRight = 1
             Me.DefaultGroupSettings.TabLocation = CType(1, Infragistics.Win.UltraWinDock.Location)
             Me.DefaultGroupSettings.TabStyle = CType(10, Infragistics.Win.UltraWinTabs.TabStyle)
-            Me.DefaultPaneSettings.Appearance.FontData.Name = "맑은 고딕"
+            Me.DefaultPaneSettings.Appearance.FontData.Name = PropertyListBAS.TELNOTO_FONTNAME
             Me.SplitterBarWidth = 1
             Me.SplitterBarAppearance.BackColor = Color.White
             Me.UnpinnedTabStyle = CType(10, Infragistics.Win.UltraWinTabs.TabStyle)

@@ -10,7 +10,7 @@ Public Class TelnoToDropDownButton
     ''' </summary>
     Public Sub TelnoToSetFontStyle(peFontStyle As PropertyListBAS.ENUM_TRUEFALSE) Implements iTelnoToControlProperty.TelnoToSetFontStyle
         If peFontStyle = PropertyListBAS.ENUM_TRUEFALSE.TRUE Then
-            Appearance.FontData.Name = "맑은 고딕"
+            Appearance.FontData.Name = PropertyListBAS.TELNOTO_FONTNAME
             Appearance.FontData.SizeInPoints = 10
         End If
     End Sub

@@ -75,8 +75,8 @@ Public Property TelnoToUseFontStyle As PropertyListBAS.ENUM_TRUEFALSE
         ' The font goes on the body Appearance, not the header. FALSE does nothing, so once
         ' the font is set it stays until it is changed elsewhere.
         If peFontStyle = PropertyListBAS.ENUM_TRUEFALSE.TRUE Then
-            Me.Appearance.FontData.Name = "맑은 고딕"
-            Me.Appearance.FontData.SizeInPoints = 10
+            Me.Appearance.FontData.Name = PropertyListBAS.TELNOTO_FONTNAME
+            Me.Appearance.FontData.SizeInPoints = PropertyListBAS.TELNOTO_GROUPBOX_FONTSIZE
         ElseIf peFontStyle = PropertyListBAS.ENUM_TRUEFALSE.FALSE Then
 
         End If

@@ -228,8 +228,8 @@ Public Class TelnoToButton
         lbNameChange = peFontStyle = PropertyListBAS.ENUM_TRUEFALSE.TRUE
 
         If lbNameChange = True Then
-            Me.Appearance.FontData.Name = "맑은 고딕"
-            Me.Appearance.FontData.SizeInPoints = 9
+            Me.Appearance.FontData.Name = PropertyListBAS.TELNOTO_FONTNAME
+            Me.Appearance.FontData.SizeInPoints = PropertyListBAS.TELNOTO_FONTSIZE
             Exit Sub
         End If
 

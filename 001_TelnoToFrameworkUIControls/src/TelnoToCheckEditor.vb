@@ -263,8 +263,8 @@ Public Class TelnoToCheckEditor
 
        Public Sub TelnoToSetFontStyle(ByVal peFontStyle As PropertyListBAS.ENUM_TRUEFALSE) Implements TelnoTo.Framework.UIControls.iTelnoToControlProperty.TelnoToSetFontStyle
            If peFontStyle = PropertyListBAS.ENUM_TRUEFALSE.TRUE Then
-               Me.Appearance.FontData.Name = "맑은 고딕"
-               Me.Appearance.FontData.SizeInPoints = 9
+               Me.Appearance.FontData.Name = PropertyListBAS.TELNOTO_FONTNAME
+               Me.Appearance.FontData.SizeInPoints = PropertyListBAS.TELNOTO_FONTSIZE
            ElseIf peFontStyle = PropertyListBAS.ENUM_TRUEFALSE.FALSE Then
                ' An empty name and size 0 drop the fixed font. NONE leaves the current values as
                ' they are.
@@ -364,7 +364,7 @@ Public Class TelnoToCheckEditor
        ''' </summary>
        Public Sub TelnoToSetFontStyle(ByVal peFontStyle As PropertyListBAS.ENUM_TRUEFALSE) Implements TelnoTo.Framework.UIControls.iTelnoToControlProperty.TelnoToSetFontStyle
            If peFontStyle = PropertyListBAS.ENUM_TRUEFALSE.TRUE Then
-               Me.Font = New System.Drawing.Font("맑은 고딕", 9)
+               Me.Font = New System.Drawing.Font(PropertyListBAS.TELNOTO_FONTNAME, PropertyListBAS.TELNOTO_FONTSIZE)
            End If
        End Sub
 

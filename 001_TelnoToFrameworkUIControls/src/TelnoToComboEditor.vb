@@ -78,8 +78,8 @@ Public Class TelnoToComboEditor
 
         ' NONE matches neither branch, so the current font is kept.
         If peFontStyle = PropertyListBAS.ENUM_TRUEFALSE.TRUE Then
-            Me.Appearance.FontData.Name = "맑은 고딕"
-            Me.Appearance.FontData.SizeInPoints = 9
+            Me.Appearance.FontData.Name = PropertyListBAS.TELNOTO_FONTNAME
+            Me.Appearance.FontData.SizeInPoints = PropertyListBAS.TELNOTO_FONTSIZE
         ElseIf peFontStyle = PropertyListBAS.ENUM_TRUEFALSE.FALSE Then
             ' FALSE undoes the TRUE branch by clearing the name and setting the size to 0.
             Me.Appearance.FontData.Name = Nothing

@@ -68,8 +68,8 @@ Public Class TelnoToDateTimeEditor
     Public Sub TelnoToSetFontStyle(peFontStyle As PropertyListBAS.ENUM_TRUEFALSE) Implements iTelnoToControlProperty.TelnoToSetFontStyle
 
         If peFontStyle = PropertyListBAS.ENUM_TRUEFALSE.TRUE Then
-            Me.Appearance.FontData.Name = "맑은 고딕"
-            Me.Appearance.FontData.SizeInPoints = 9
+            Me.Appearance.FontData.Name = PropertyListBAS.TELNOTO_FONTNAME
+            Me.Appearance.FontData.SizeInPoints = PropertyListBAS.TELNOTO_FONTSIZE
         ElseIf peFontStyle = PropertyListBAS.ENUM_TRUEFALSE.FALSE Then
 
         End If

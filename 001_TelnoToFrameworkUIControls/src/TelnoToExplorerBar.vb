@@ -70,8 +70,8 @@ Public Class TelnoToExplorerBar
     Public Sub TelnoToSetFontStyle(ByVal peFontStyle As PropertyListBAS.ENUM_TRUEFALSE) Implements iTelnoToControlProperty.TelnoToSetFontStyle
         ' NONE falls through both branches and changes nothing.
         If peFontStyle = PropertyListBAS.ENUM_TRUEFALSE.TRUE Then
-            Me.Appearance.FontData.Name = "맑은 고딕"
-            Me.Appearance.FontData.SizeInPoints = 9
+            Me.Appearance.FontData.Name = PropertyListBAS.TELNOTO_FONTNAME
+            Me.Appearance.FontData.SizeInPoints = PropertyListBAS.TELNOTO_FONTSIZE
         ElseIf peFontStyle = PropertyListBAS.ENUM_TRUEFALSE.FALSE Then
             ' FALSE resets the name and size instead of keeping the last house font.
             Me.Appearance.StyleLibraryName = Nothing

@@ -139,7 +139,7 @@ Public Class TelnoToFormManager
             Me.FormStyleSettings.CaptionAreaActiveAppearance.BorderColor = Color.FromArgb(230, 230, 230)
             Me.FormStyleSettings.CaptionAreaActiveAppearance.BorderColor2 = Color.FromArgb(230, 230, 230)
             Me.FormStyleSettings.CaptionAreaActiveAppearance.FontData.Bold = DefaultableBoolean.True
-            Me.FormStyleSettings.CaptionAreaActiveAppearance.FontData.Name = "맑은 고딕"
+            Me.FormStyleSettings.CaptionAreaActiveAppearance.FontData.Name = PropertyListBAS.TELNOTO_FONTNAME
             Me.FormStyleSettings.CaptionAreaActiveAppearance.FontData.SizeInPoints = 10
             Me.FormStyleSettings.Style = UltraFormStyle.Office2010
             Me.FormStyleSettings.CaptionButtonsAppearances.CloseButtonAppearances.Appearance.Image = My.Resources.CLOSE

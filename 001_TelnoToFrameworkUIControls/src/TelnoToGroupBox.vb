@@ -75,8 +75,8 @@ Public Class TelnoToGroupBox
         ' Only TRUE sets the font. Other values keep the current font.
         If peFontStyle = PropertyListBAS.ENUM_TRUEFALSE.TRUE Then
             With Me.Appearance.FontData
-                .Name = "맑은 고딕"
-                .SizeInPoints = 10
+                .Name = PropertyListBAS.TELNOTO_FONTNAME
+                .SizeInPoints = PropertyListBAS.TELNOTO_GROUPBOX_FONTSIZE
             End With
         End If
 

@@ -215,8 +215,8 @@ Public Class TelnoToMaskedEdit
         '-----------------------
 
         If peFontStyle = PropertyListBAS.ENUM_TRUEFALSE.TRUE Then
-            Me.Appearance.FontData.Name = "맑은 고딕"
-            Me.Appearance.FontData.SizeInPoints = 10
+            Me.Appearance.FontData.Name = PropertyListBAS.TELNOTO_FONTNAME
+            Me.Appearance.FontData.SizeInPoints = PropertyListBAS.TELNOTO_MASKEDIT_FONTSIZE
 
 
         ElseIf peFontStyle = PropertyListBAS.ENUM_TRUEFALSE.FALSE Then

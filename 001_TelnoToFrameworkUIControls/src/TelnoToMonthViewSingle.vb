@@ -59,8 +59,8 @@ Public Class TelnoToMonthViewSingle
 
         If peFontStyle = PropertyListBAS.ENUM_TRUEFALSE.TRUE Then
 
-            Me.Appearance.FontData.Name = "맑은 고딕"
-            Me.Appearance.FontData.SizeInPoints = 9
+            Me.Appearance.FontData.Name = PropertyListBAS.TELNOTO_FONTNAME
+            Me.Appearance.FontData.SizeInPoints = PropertyListBAS.TELNOTO_FONTSIZE
             Me.Appearance.FontData.Bold = Infragistics.Win.DefaultableBoolean.True
 
         End If

@@ -85,8 +85,8 @@ Public Class TelnoToOptionSet
     Public Sub TelnoToSetFontStyle(peFontStyle As PropertyListBAS.ENUM_TRUEFALSE) Implements iTelnoToControlProperty.TelnoToSetFontStyle
 
         If peFontStyle = PropertyListBAS.ENUM_TRUEFALSE.TRUE Then
-            Me.Appearance.FontData.Name = "맑은 고딕"
-            Me.Appearance.FontData.SizeInPoints = 9.0F
+            Me.Appearance.FontData.Name = PropertyListBAS.TELNOTO_FONTNAME
+            Me.Appearance.FontData.SizeInPoints = PropertyListBAS.TELNOTO_FONTSIZE
         ElseIf peFontStyle = PropertyListBAS.ENUM_TRUEFALSE.FALSE Then
             Me.Appearance.FontData.Name = Nothing
             Me.Appearance.FontData.SizeInPoints = Nothing

@@ -257,11 +257,11 @@ Public Class TelnoToSpread
     ''' </summary>
     Public Sub TelnoToSetFontStyle(ByVal peFontStyle As PropertyListBAS.ENUM_TRUEFALSE) Implements iTelnoToControlProperty.TelnoToSetFontStyle
         If peFontStyle = PropertyListBAS.ENUM_TRUEFALSE.TRUE Then
-            Me.Font = New Drawing.Font("맑은 고딕", 9, FontStyle.Regular)
+            Me.Font = New Drawing.Font(PropertyListBAS.TELNOTO_FONTNAME, PropertyListBAS.TELNOTO_FONTSIZE, FontStyle.Regular)
 
             For Each loSheet As SheetView In Me.Sheets
                 With loSheet
-                    .ColumnHeader.DefaultStyle.Font = New Drawing.Font("맑은 고딕", 9, FontStyle.Bold)
+                    .ColumnHeader.DefaultStyle.Font = New Drawing.Font(PropertyListBAS.TELNOTO_FONTNAME, PropertyListBAS.TELNOTO_FONTSIZE, FontStyle.Bold)
                 End With
             Next
 

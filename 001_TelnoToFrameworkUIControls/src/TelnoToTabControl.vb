@@ -87,8 +87,8 @@ Public Class TelnoToTabControl : Inherits Infragistics.Win.UltraWinTabControl.Ul
     Public Sub TelnoToSetFontStyle(ByVal peFontStyle As PropertyListBAS.ENUM_TRUEFALSE) Implements iTelnoToControlProperty.TelnoToSetFontStyle
         If peFontStyle = PropertyListBAS.ENUM_TRUEFALSE.TRUE Then
             With MyBase.Appearance.FontData
-                .Name = "맑은 고딕"
-                .SizeInPoints = 9.0F
+                .Name = PropertyListBAS.TELNOTO_FONTNAME
+                .SizeInPoints = PropertyListBAS.TELNOTO_FONTSIZE
             End With
         End If
     End Sub

@@ -76,8 +76,8 @@ Public Class TelnoToTabbedMdiManager : Inherits Infragistics.Win.UltraWinTabbedM
     Public Sub TelnoToSetFontStyle(ByVal peFontStyle As PropertyListBAS.ENUM_TRUEFALSE) Implements iTelnoToControlProperty.TelnoToSetFontStyle
         If peFontStyle = PropertyListBAS.ENUM_TRUEFALSE.TRUE Then
             With MyBase.Appearance.FontData
-                .Name = "맑은 고딕"
-                .SizeInPoints = 9.0F
+                .Name = PropertyListBAS.TELNOTO_FONTNAME
+                .SizeInPoints = PropertyListBAS.TELNOTO_FONTSIZE
             End With
 
             ' Active tabs get darker text (grey 50) than selected tabs (grey 122), so the two

@@ -216,8 +216,8 @@ Public Class TelnoToTextBox
         ' TRUE sets the fixed font name at 9 pt, FALSE clears both back to defaults, and NONE
         ' leaves the font untouched.
         If peFontStyle = PropertyListBAS.ENUM_TRUEFALSE.TRUE Then
-            Appearance.FontData.Name = "맑은 고딕"
-            Appearance.FontData.SizeInPoints = 9.0F
+            Appearance.FontData.Name = PropertyListBAS.TELNOTO_FONTNAME
+            Appearance.FontData.SizeInPoints = PropertyListBAS.TELNOTO_FONTSIZE
         ElseIf peFontStyle = PropertyListBAS.ENUM_TRUEFALSE.FALSE Then
             Appearance.FontData.Name = Nothing
             Appearance.FontData.SizeInPoints = Nothing
